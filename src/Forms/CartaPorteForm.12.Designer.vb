@@ -1,0 +1,74 @@
+Namespace Forms
+Partial Class CartaPorteForm
+    Inherits LORVAVEX.MINETRA.WinForms.eBookGeneralRibbonForm
+
+    Friend WithEvents LayoutControlItem96 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem97 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents TFCarrosContenedoresGridView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents TFTipoContenedorGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents TFPesoContenedorVacioGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents TFPesoNetoMercanciaGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents EmptySpaceItem33 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem34 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem35 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem36 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents TabbedControlGroup3 As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents LayoutControlGroup20 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlGroup21 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents UbicacionesLayoutControlGroup As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem19 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem25 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem20 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem21 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup23 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlGroup24 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents MercanciasLayoutControlGroup As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem28 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem27 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem26 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents MercPesoBrutoTotalLayoutControlItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents MercUnidadPesoLayoutControlItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents MercNumTotalMercanciasLayoutControlItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents MercCargoPorTasacionLayoutControlItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem4 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents MercPesoNetoTotalLayoutControlItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents CtrL_UbicacionOrigen As CartaPorte.Controles.CTRL_Ubicacion
+    Friend WithEvents CtrL_UbicacionDestino As CartaPorte.Controles.CTRL_Ubicacion
+    Friend WithEvents LayoutControlItem89 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents TotalDIstanciaRecorridaSpinEdit As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents ViaEntradaSalidaButtonEdit As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents EntradaSalidaComboBoxEdit As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents TranspInternacionalCheckEdit As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LayoutControlGroup26 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents TransporteInternacionalLayoutControlItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EntradaSalidaLayoutControlItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents ViaEntradaSalidaLayoutControlItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents TotalDistanciaRecorridaLayoutControlItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem19 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents ReferenciaTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents NumInteriorTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents NumExteriorTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CalleTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents RazonSocialTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents NombreComercialTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlGroup27 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents PaisLayoutControlItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EstadoLayoutControlItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents CodigoPostalLayoutControlItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents MunicipioLayoutControlItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LocalidadLayoutControlItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem21 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem37 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents ColoniaLayoutControlItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents CalleLayoutControlItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents NumeroExteriorLayoutControlItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents ReferenciaLayoutControlItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents NumeroInteriorLayoutControlItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem38 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem39 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents NombreComercialLayoutControlItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents RazonSocialLayoutControlItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem40 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents NumOrdenTextEdit As DevExpress.XtraEditors.TextEdit
+End Class
+End Namespace

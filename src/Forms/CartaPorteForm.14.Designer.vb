@@ -1,0 +1,72 @@
+Namespace Forms
+Partial Class CartaPorteForm
+    Inherits LORVAVEX.MINETRA.WinForms.eBookGeneralRibbonForm
+
+    Friend WithEvents UbicMunicipioGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents UbicEstadoGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents UbicPaisGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents UbicCodigoPostalGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents CantidadTransportaGridView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents CanTrCantidadGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents CanTrIDOrigenGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents CanTrIDDestinoGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents CanTrCveTransporteGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents NotificadosGridControl As DevExpress.XtraGrid.GridControl
+    Friend WithEvents NotificadosGridView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents NotifRFCGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents NotifNombreGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents NotifNumRegIdTribGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents NotifResidenciaFiscalGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents NotifPaisGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents NotifEstadoGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents NotifMunicipioGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents NotifLocalidadGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents NotifColoniaGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents NotifCodigoPostalGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents NotifCalleGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents NotifNumExteriorGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents NotifNumInteriorGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents NotifReferenciaGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ArrendatariosGridControl As DevExpress.XtraGrid.GridControl
+    Friend WithEvents ArrendatariosGridView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents ArrenRFCGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ArrenNombreGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ArrenNumRegIdTribGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ArrenResidenciaFiscalGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ArrenPaisGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ArrenEstadoGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ArrenMunicipioGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ArrenLocalidadGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ArrenColoniaGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ArrenCodigoPostalGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ArrenCalleGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ArrenNumExteriorGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ArrenNumInteriorGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ArrenReferenciaGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PropietariosGridControl As DevExpress.XtraGrid.GridControl
+    Friend WithEvents PropietariosGridView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents PropRFCGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PropNombreGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PropNumRegIdTribGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PropResidenciaFiscalGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PropPaisGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PropEstadoGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PropMunicipioGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PropLocalidadGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PropColoniaGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PropCodigoPostalGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PropCalleGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PropNumExteriorGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PropNumInteriorGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents PropReferenciaGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents OperRFCGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents OperNombreGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents OperNumRegIdTribGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents OperResidenciaFiscalGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents OperNumLicenciaGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents OperPaisGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents OperEstadoGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents OperMunicipioGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents OperLocalidadGridColumn As DevExpress.XtraGrid.Columns.GridColumn
+End Class
+End Namespace
