@@ -2,18 +2,18 @@ Imports CartaPorte.Forms
 Imports CartaPorte.eBook
 Imports CartaPorte.Forms.eBook
 Imports CartaPorte.Common
-Imports NASA.PROCNASA.BusinessLayer
-Imports NASA.CONSOFT.CoreFoundation.eBOOK.BusinessLayer
-Imports NASA.CONSOFT.CoreFoundation.eBook.BusinessLayer.DefaultBooks
-Imports NASA.CONSOFT.CoreFoundation.eBook.EntityObjects.DefaultBooks
-Imports NASA.CONSOFT.WinForms
+Imports LORVAVEX.PROCNASA.BusinessLayer
+Imports LORVAVEX.MINETRA.CoreFoundation.eBOOK.BusinessLayer
+Imports LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.DefaultBooks
+Imports LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.DefaultBooks
+Imports LORVAVEX.MINETRA.WinForms
 Imports System.IO.Pipes
 Imports CartaPorteCore.BusinessLayer
-Imports NASA.CONSOFT.WinForms.Common
-Imports NASA.CONSOFT.WinForms.eBook
+Imports LORVAVEX.MINETRA.WinForms.Common
+Imports LORVAVEX.MINETRA.WinForms.eBook
 Imports CartaPorteCore.EntityObjects
 Imports CartaPorteCore.General.CLS_Enumeradores
-Imports NASA.CONSOFT.Satelites.Facturak.eFacturasWinForms
+Imports LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms
 
 
 Namespace Classes
@@ -217,7 +217,7 @@ Namespace Classes
 
         Private Sub PerformFormCertificados()
             Try
-                Using Frm As New NASA.CONSOFT.Satelites.Facturak.eFacturasWinForms.xFEC230011
+                Using Frm As New LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.xFEC230011
                     Frm.ShowDialog()
                 End Using
             Catch ex As Exception
@@ -247,7 +247,7 @@ Namespace Classes
                     MessageBox.Show("Solo es posible crear las series para la versión 3.3 en adelante de los Cfdi's. Verifique la configuración general.", "Información", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
                 End If
-                Using Frm As New NASA.CONSOFT.Satelites.Facturak.eFacturasWinForms.xFEC240012
+                Using Frm As New LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.xFEC240012
                     Frm.ShowDialog()
                 End Using
             Catch ex As Exception
@@ -257,7 +257,7 @@ Namespace Classes
 
         Private Sub PerformFormControlFolios()
             Try
-                Using Frm As New NASA.CONSOFT.Satelites.Facturak.eFacturasWinForms.xFEC260010
+                Using Frm As New LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.xFEC260010
                     Frm.ShowDialog()
                 End Using
             Catch ex As Exception

@@ -48,7 +48,7 @@ Public Class CLS_PerformOption
                     If (.DialogResult = DialogResult.OK) AndAlso (.OperationBook > 0) Then
                         Dim ConfiguracionInfo As LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo = Nothing
                         If IsNothing(ConfiguracionInfo) Then
-                            Dim ConfiguracionBAL As LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL = New LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.CLS_GeneralConfigBAL
+                            Dim ConfiguracionBAL As LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL = New LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL
                             ConfiguracionInfo = ConfiguracionBAL.LoadGeneralConfiguracion()
                         End If
                         ' This relies on eVersion ordering later CFDI versions above v3_3.
@@ -111,7 +111,7 @@ Public Class CLS_PerformOption
                     If (.DialogResult = DialogResult.OK) AndAlso (.OperationBook > 0) Then
                         Dim ConfiguracionInfo As LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo = Nothing
                         If IsNothing(ConfiguracionInfo) Then
-                            Dim ConfiguracionBAL As LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL = New LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.CLS_GeneralConfigBAL
+                            Dim ConfiguracionBAL As LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL = New LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL
                             ConfiguracionInfo = ConfiguracionBAL.LoadGeneralConfiguracion()
                         End If
                         If ConfiguracionInfo.CFDVersion >= LORVAVEX.MINETRA.Satelites.Facturak.eFacturasCore.General.eVersion.v3_3 Then

@@ -4,17 +4,17 @@ Imports CartaPorteCore.BusinessLayer
 Imports CartaPorteCore.eFactura.Vistas.eFacturak
 Imports CartaPorteCore.EntityObjects
 
-Imports NASA.CONSOFT
-Imports NASA.CONSOFT.CoreFoundation
+Imports LORVAVEX.MINETRA
+Imports LORVAVEX.MINETRA.CoreFoundation
 
-Imports NASA.CONSOFT.CoreFoundation.eBOOK.BusinessLayer
-Imports NASA.CONSOFT.CoreFoundation.eBOOK.BusinessLayer.InternalBooks
-Imports NASA.CONSOFT.CoreFoundation.eBook.EntityObjects
-Imports NASA.CONSOFT.CoreFoundation.eBOOK.EntityObjects.InternalBooks
+Imports LORVAVEX.MINETRA.CoreFoundation.eBOOK.BusinessLayer
+Imports LORVAVEX.MINETRA.CoreFoundation.eBOOK.BusinessLayer.InternalBooks
+Imports LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects
+Imports LORVAVEX.MINETRA.CoreFoundation.eBOOK.EntityObjects.InternalBooks
 
-Imports NASA.CONSOFT.Satelites.Facturak.BusinessLayer
-Imports NASA.PROCNASA
-Imports NASA.PROCNASA.BackgroundTask
+Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
+Imports LORVAVEX.PROCNASA
+Imports LORVAVEX.PROCNASA.BackgroundTask
 
 Namespace Controles
 Public Class CTRL_CrearIntegradores
@@ -119,7 +119,7 @@ Public Class CTRL_CrearIntegradores
                 ' The series name must be normalized the same way as in the worker
                 ' (RemoveSpecialCharacters, then ToUpper). Otherwise the "SERIE ..." row will not
                 ' match the progress reports.
-                Dim Serie = NASA.PROCNASA.Funciones.RemoveSpecialCharacters(rw("Series").ToString).ToUpper
+                Dim Serie = LORVAVEX.PROCNASA.Funciones.RemoveSpecialCharacters(rw("Series").ToString).ToUpper
                 Dim lst = Integradores.FindAll(Function(x) x.Contains(Serie))
                 If lst IsNot Nothing AndAlso lst.Count > 0 Then
                     DataRow = _ProcessTable.NewRow()
@@ -272,14 +272,14 @@ Public Class CTRL_CrearIntegradores
                         ' Each Series row must provide the BookId, OperationType and Series
                         ' columns.
                         Dim BookId As Integer = rw("BookId")
-                        Dim book As New NASA.CONSOFT.CoreFoundation.eBOOK.BusinessLayer.CLS_Book
+                        Dim book As New LORVAVEX.MINETRA.CoreFoundation.eBOOK.BusinessLayer.CLS_Book
                         Dim book_info = book.GetBook(BookId)
                         If book_info Is Nothing Then
                             Return
                         End If
                         Dim OperationType As Integer = rw("OperationType")
 
-                        Dim SerieName = NASA.PROCNASA.Funciones.RemoveSpecialCharacters(rw("Series").ToString).ToUpper
+                        Dim SerieName = LORVAVEX.PROCNASA.Funciones.RemoveSpecialCharacters(rw("Series").ToString).ToUpper
                         ItemProcess = ("SERIE " & SerieName)
                         CallBack.FireEvent(New CLS_BackgroundResponseInfo With {.StepCustom = "PROGRESS", .Obj = New CrearIntegradorResult With {.Mensaje = "Creando vistas...", .Elemento = ItemProcess, .Estatus = CartaPorteCore.General.CLS_Enumeradores.eStatusStepType.Process}})
                         ' The order matters: the subset needs the filter id. For series FAC this
@@ -476,10 +476,10 @@ Public Class CTRL_CrearIntegradores
     ''' </summary>
     Private Function getOrCreateFilter(FilterDescription As String, BookName As String) As Integer
         Try
-            Dim LstTemplateFilterDetail As New List(Of NASA.CONSOFT.CoreFoundation.eBook.BusinessLayer.CLS_TemplateFilters_Detail)
-            Dim tempalteFilterDetail As NASA.CONSOFT.CoreFoundation.eBook.BusinessLayer.CLS_TemplateFilters_Detail
+            Dim LstTemplateFilterDetail As New List(Of LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.CLS_TemplateFilters_Detail)
+            Dim tempalteFilterDetail As LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.CLS_TemplateFilters_Detail
 
-            tempalteFilterDetail = New NASA.CONSOFT.CoreFoundation.eBook.BusinessLayer.CLS_TemplateFilters_Detail With {
+            tempalteFilterDetail = New LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.CLS_TemplateFilters_Detail With {
                 .VariableName = "@ftro1",
                 .Concatena = "Y",
                 .FieldName = "isGenerated",
@@ -491,7 +491,7 @@ Public Class CTRL_CrearIntegradores
             }
             LstTemplateFilterDetail.Add(tempalteFilterDetail)
 
-            tempalteFilterDetail = New NASA.CONSOFT.CoreFoundation.eBook.BusinessLayer.CLS_TemplateFilters_Detail With {
+            tempalteFilterDetail = New LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.CLS_TemplateFilters_Detail With {
                 .VariableName = "@ftro2",
                 .Concatena = "Y",
                 .FieldName = "NUM_DOC",

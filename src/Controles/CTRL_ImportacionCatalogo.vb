@@ -1,6 +1,6 @@
-Imports NASA.PROCNASA.BackgroundTask
-Imports NASA.PROCNASA.General
-Imports NASA.PROCNASA.Controls
+Imports LORVAVEX.PROCNASA.BackgroundTask
+Imports LORVAVEX.PROCNASA.General
+Imports LORVAVEX.EVRERA.Controls
 Imports CartaPorteCore.General.CLS_Enumeradores
 Imports System.IO
 Imports CartaPorteCore.BusinessLayer
@@ -21,7 +21,7 @@ Public Class CTRL_ImportacionCatalogo
     ''' <summary>
     ''' The overlay is attached to this control and shows a linear, centered progress bar.
     ''' </summary>
-    Private splash As NASA.PROCNASA.Controls.CTRL_LoadingSplash = New CTRL_LoadingSplash(Me, CTRL_LoadingSplash.eLoadingType.Linear, DevExpress.Utils.HorzAlignment.Center)
+    Private splash As LORVAVEX.EVRERA.Controls.CTRL_LoadingSplash = New CTRL_LoadingSplash(Me, CTRL_LoadingSplash.eLoadingType.Linear, DevExpress.Utils.HorzAlignment.Center)
 #End Region
 
 #Region "Eventos"

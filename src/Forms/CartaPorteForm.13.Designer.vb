@@ -1,6 +1,6 @@
 Namespace Forms
 Partial Class CartaPorteForm
-    Inherits NASA.CONSOFT.WinForms.eBookGeneralRibbonForm
+    Inherits LORVAVEX.MINETRA.WinForms.eBookGeneralRibbonForm
 
     Friend WithEvents CondPagoTextEdit As DevExpress.XtraEditors.TextEdit
     Friend WithEvents CorreoTextEdit As DevExpress.XtraEditors.TextEdit

@@ -1,11 +1,11 @@
 Imports CartaPorteCore.BusinessLayer
 Imports CartaPorteCore.EntityObjects
-Imports NASA.CONSOFT.CoreFoundation.eBook.EntityObjects.InternalBooks
+Imports LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.InternalBooks
 
 Namespace Forms
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class InterfaceConfigForm
-    Inherits NASA.CONSOFT.WinForms.eBookGeneralRibbonForm
+    Inherits LORVAVEX.MINETRA.WinForms.eBookGeneralRibbonForm
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
@@ -14,7 +14,7 @@ Partial Public Class InterfaceConfigForm
     ''' This field name and type must match what the designer code creates for it. Changing only one
     ''' side leaves the field unset or fails to compile.
     ''' </summary>
-    Friend WithEvents InterfaseCtrL_SQLDatabaseConnectionXtraUserControl As NASA.CONSOFT.WinForms.CTRL_SQLDatabaseConnectionXtraUserControl
+    Friend WithEvents InterfaseCtrL_SQLDatabaseConnectionXtraUserControl As LORVAVEX.MINETRA.WinForms.CTRL_SQLDatabaseConnectionXtraUserControl
     Friend WithEvents LayoutControlItem27 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents SimpleSeparator1 As DevExpress.XtraLayout.SimpleSeparator
     Friend WithEvents SimpleSeparator2 As DevExpress.XtraLayout.SimpleSeparator
@@ -33,7 +33,7 @@ Partial Public Class InterfaceConfigForm
     Friend WithEvents DataGridView1 As Global.System.Windows.Forms.DataGridView
     Friend WithEvents AutoPrintPreInvoiceCheckEdit As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents CachedRpt_Fctrk_CFDsListado1 As NASA.CONSOFT.Satelites.Facturak.CachedRpt_Fctrk_CFDsListado
+    Friend WithEvents CachedRpt_Fctrk_CFDsListado1 As LORVAVEX.MINETRA.Satelites.Facturak.CachedRpt_Fctrk_CFDsListado
     Friend WithEvents ComboBoxEdit1 As DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents LayoutControlItem3 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents VerifyCFDI33SimpleButton1 As DevExpress.XtraEditors.SimpleButton

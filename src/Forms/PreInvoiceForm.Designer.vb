@@ -1,7 +1,7 @@
 Namespace Forms
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class PreInvoiceForm
-    Inherits NASA.CONSOFT.WinForms.eBookGeneralRibbonForm
+    Inherits LORVAVEX.MINETRA.WinForms.eBookGeneralRibbonForm
 
     'Form reemplaza a Dispose para limpiar la lista de componentes.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -34,8 +34,8 @@ Partial Class PreInvoiceForm
         Me.EmptySpaceItem3 = New DevExpress.XtraLayout.EmptySpaceItem()
         Me.LayoutControlItem6 = New DevExpress.XtraLayout.LayoutControlItem()
         Me.LayoutControlItem5 = New DevExpress.XtraLayout.LayoutControlItem()
-        Me.CachedRpt_Fctrk_CFDsListado1 = New NASA.CONSOFT.Satelites.Facturak.CachedRpt_Fctrk_CFDsListado()
-        Me.CachedRpt_Fctrk_CFDsListado2 = New NASA.CONSOFT.Satelites.Facturak.CachedRpt_Fctrk_CFDsListado()
+        Me.CachedRpt_Fctrk_CFDsListado1 = New LORVAVEX.MINETRA.Satelites.Facturak.CachedRpt_Fctrk_CFDsListado()
+        Me.CachedRpt_Fctrk_CFDsListado2 = New LORVAVEX.MINETRA.Satelites.Facturak.CachedRpt_Fctrk_CFDsListado()
         CType(Me.RibbonControl, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ClientPanel, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.ClientPanel.SuspendLayout()
@@ -259,8 +259,8 @@ Partial Class PreInvoiceForm
     End Sub
     Friend WithEvents CancelarSimpleButton As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents AceptarSimpleButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents CachedRpt_Fctrk_CFDsListado1 As NASA.CONSOFT.Satelites.Facturak.CachedRpt_Fctrk_CFDsListado
-    Friend WithEvents CachedRpt_Fctrk_CFDsListado2 As NASA.CONSOFT.Satelites.Facturak.CachedRpt_Fctrk_CFDsListado
+    Friend WithEvents CachedRpt_Fctrk_CFDsListado1 As LORVAVEX.MINETRA.Satelites.Facturak.CachedRpt_Fctrk_CFDsListado
+    Friend WithEvents CachedRpt_Fctrk_CFDsListado2 As LORVAVEX.MINETRA.Satelites.Facturak.CachedRpt_Fctrk_CFDsListado
     Friend WithEvents LayoutControl1 As DevExpress.XtraLayout.LayoutControl
     Friend WithEvents Root As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem

@@ -1,6 +1,6 @@
 Namespace Forms
 Public Class PreInvoiceForm
-    Inherits NASA.CONSOFT.WinForms.eBookGeneralRibbonForm
+    Inherits LORVAVEX.MINETRA.WinForms.eBookGeneralRibbonForm
 
 #Region "Fields"
     Private m_OperationBook As Integer
@@ -119,13 +119,13 @@ Public Class PreInvoiceForm
                             If GetType(DataRowView).Equals(SerieComboBox.SelectedItem.GetType) Then
                                 'Validar que el tipo de operación posea las tablas con que trabajará el eBook 
                                 'ya que este proceso afecta a MODULOS DE USUARIO.
-                                Dim operationBAL As New NASA.CONSOFT.Satelites.Facturak.CLS_TipoComprobanteBAL
-                                Dim operation As New NASA.CONSOFT.Satelites.Facturak.CLS_TipoComprobanteInfo
+                                Dim operationBAL As New LORVAVEX.MINETRA.Satelites.Facturak.CLS_TipoComprobanteBAL
+                                Dim operation As New LORVAVEX.MINETRA.Satelites.Facturak.CLS_TipoComprobanteInfo
                                 operation = operationBAL.GetTipoComprobante(CInt(OperationTypeComboBox.SelectedValue))
                                 ' An operation type of Ninguno keeps the dialog open. Exit Sub
                                 ' still runs the Finally block, so the cursor and bEnableEvents
                                 ' are restored.
-                                If operation.TipoOperacion = NASA.CONSOFT.Satelites.Facturak.TipoOperacion.Ninguno Then
+                                If operation.TipoOperacion = LORVAVEX.MINETRA.Satelites.Facturak.TipoOperacion.Ninguno Then
                                     MessageBox.Show(String.Format("Debe configurar el tipo de operación"), "Información", MessageBoxButtons.OK, MessageBoxIcon.Information)
                                     Exit Sub
                                 End If
@@ -159,15 +159,15 @@ Public Class PreInvoiceForm
 #Region "Functions"
     Private Sub LoadCombos()
         Try
-            Dim operationBAL As New NASA.CONSOFT.Satelites.Facturak.CLS_TipoComprobanteBAL
-            Dim userSerie As New NASA.CONSOFT.Satelites.Facturak.BusinessLayer.CLS_SerieBAL
+            Dim operationBAL As New LORVAVEX.MINETRA.Satelites.Facturak.CLS_TipoComprobanteBAL
+            Dim userSerie As New LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.CLS_SerieBAL
             If Not String.IsNullOrWhiteSpace(ViewOperation) Then
-                Dim operationList As New List(Of NASA.CONSOFT.Satelites.Facturak.CLS_TipoComprobanteInfo)
-                Dim operationToBind As New List(Of NASA.CONSOFT.Satelites.Facturak.CLS_TipoComprobanteInfo)
+                Dim operationList As New List(Of LORVAVEX.MINETRA.Satelites.Facturak.CLS_TipoComprobanteInfo)
+                Dim operationToBind As New List(Of LORVAVEX.MINETRA.Satelites.Facturak.CLS_TipoComprobanteInfo)
                 operationList = operationBAL.GetTiposComprobanteParaEmision()
                 Dim availableList As String()
                 availableList = ViewOperation.Split(","c)
-                For Each opration As NASA.CONSOFT.Satelites.Facturak.CLS_TipoComprobanteInfo In operationList
+                For Each opration As LORVAVEX.MINETRA.Satelites.Facturak.CLS_TipoComprobanteInfo In operationList
                     For Each available As String In availableList
                         ' The IDs are split without trimming, so "1, 3" matches only 1. The bound
                         ' list keeps the order of GetTiposComprobanteParaEmision, and IDs it does
@@ -188,16 +188,16 @@ Public Class PreInvoiceForm
             Dim data As DataTable
             data = userSerie.GetSeriesTable()
 
-            Dim userbook As New NASA.CONSOFT.CoreFoundation.eBOOK.BusinessLayer.CLS_Book
-            Dim bookeFact_UserSerie As NASA.CONSOFT.CoreFoundation.eBook.EntityObjects.CLS_BookInfo
+            Dim userbook As New LORVAVEX.MINETRA.CoreFoundation.eBOOK.BusinessLayer.CLS_Book
+            Dim bookeFact_UserSerie As LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.CLS_BookInfo
             Dim headerTableName As String
             bookeFact_UserSerie = userbook.GetBook("eFact_UserSerie")
             headerTableName = bookeFact_UserSerie.HeaderTableName
             'Series asignadas al usuario
             If Not String.IsNullOrEmpty(headerTableName) Then
-                Dim userSeriesBAL As New NASA.CONSOFT.Satelites.Facturak.BusinessLayer.CLS_UserSerieBAL
+                Dim userSeriesBAL As New LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.CLS_UserSerieBAL
                 'Verifica que si existan las tablas
-                Dim existsUserSerie As List(Of NASA.CONSOFT.Satelites.Facturak.EntityObjects.CLS_UserSerieInfo)
+                Dim existsUserSerie As List(Of LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.CLS_UserSerieInfo)
                 ' The "0=0" condition returns every row. Any row at all is taken as proof that the
                 ' user-series tables exist. With none, data keeps the full table from
                 ' GetSeriesTable.
@@ -206,7 +206,7 @@ Public Class PreInvoiceForm
                 If existsUserSerie.Count > 0 Then
                     ' Single quotes in the login are doubled so the value stays one SQL string
                     ' literal.
-                    data = userSeriesBAL.GetUserSerieAsDataTable("us.AsignadoAUsuario='" & Replace(NASA.PROCNASA.GLOBAL.gUsuario.Login, "'", "''") & "'")
+                    data = userSeriesBAL.GetUserSerieAsDataTable("us.AsignadoAUsuario='" & Replace(LORVAVEX.PROCNASA.GLOBAL.gUsuario.Login, "'", "''") & "'")
                 End If
             End If
 

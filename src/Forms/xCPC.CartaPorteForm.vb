@@ -2,7 +2,7 @@ Imports DevExpress.XtraLayout
 
 Namespace Forms
 Partial Public Class CartaPorteForm
-    Inherits NASA.CONSOFT.WinForms.eBookGeneralRibbonForm
+    Inherits LORVAVEX.MINETRA.WinForms.eBookGeneralRibbonForm
 
 End Class
 End Namespace
