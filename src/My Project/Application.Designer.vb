@@ -11,7 +11,7 @@ Namespace My
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = Global.CartaPorte.Forms.xTPM100010
+            Me.MainForm = New Global.CartaPorte.Forms.xTPM100010()
         End Sub
     End Class
 End Namespace
