@@ -326,5 +326,6 @@ Namespace DevExpress.XtraBars.Ribbon
             IconOptions = New FormIconOptions(Me)
         End Sub
         Public ReadOnly Property IconOptions As FormIconOptions
+        Public ReadOnly Property Appearance As New AppearanceObject
     End Class
 End Namespace

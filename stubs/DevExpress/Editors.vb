@@ -73,6 +73,14 @@ Namespace DevExpress.XtraEditors
         Public Property StyleController As Object
         Public Property SuperTip As SuperToolTip
 
+        ''' <summary>Runs the editor's Validating handlers now; False when one cancelled.</summary>
+        Public Function DoValidate() As Boolean
+            Dim e As New CancelEventArgs
+            OnValidating(e)
+            If Not e.Cancel Then OnValidated(EventArgs.Empty)
+            Return Not e.Cancel
+        End Function
+
         Friend Overridable Sub ApplyProperties()
             MyBase.ReadOnly = _properties.ReadOnly
             MyBase.MaxLength = If(_properties.MaxLength > 0, _properties.MaxLength, 32767)

@@ -379,6 +379,17 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End Get
         End Property
 
+        Public ReadOnly Property RowCount As Integer
+            Get
+                Return DataRowCount
+            End Get
+        End Property
+
+        ''' <summary>Rows are never grouped here.</summary>
+        Public Function IsGroupRow(rowHandle As Integer) As Boolean
+            Return False
+        End Function
+
         Public Property FocusedRowHandle As Integer
             Get
                 Dim g = Dgv

@@ -69,6 +69,7 @@ Namespace DevExpress.Utils
         Public Property UseFont As Boolean
         Public Property UseForeColor As Boolean
         Public Property UseBackColor As Boolean
+        Public Property UseImage As Boolean
     End Class
 
     ''' <summary>Colors and font of an element; the controls read what they can show.</summary>
@@ -78,6 +79,7 @@ Namespace DevExpress.Utils
         Public ReadOnly Property Options As New AppearanceOptions
         Public ReadOnly Property TextOptions As New TextOptions
         Public Property BackColor2 As Color
+        Public Property Image As Image
         Public Property Font As Font
             Get
                 Return _font
