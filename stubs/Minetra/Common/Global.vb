@@ -1,0 +1,35 @@
+' Stand-in for the host framework's session globals (LORVAVEX.PROCNASA.GLOBAL): the licence serial
+' and the logged-in user, read from the program's appSettings ("LicenseSerial", "UserLogin").
+Imports System.Configuration
+
+Namespace LORVAVEX.PROCNASA
+    Public NotInheritable Class [GLOBAL]
+        Private Sub New()
+        End Sub
+
+        Public NotInheritable Class CONFIG
+            Private Sub New()
+            End Sub
+
+            ''' <summary>The licence serial of this installation (appSetting "LicenseSerial").</summary>
+            Public Shared ReadOnly Property LicenseSerial As String
+                Get
+                    Return If(ConfigurationManager.AppSettings("LicenseSerial"), String.Empty)
+                End Get
+            End Property
+        End Class
+
+        Public Class UserInfo
+            Public Property Login As String
+        End Class
+
+        ''' <summary>The user the host started the module for (appSetting "UserLogin", else the OS user).</summary>
+        Public Shared ReadOnly Property gUsuario As UserInfo
+            Get
+                Dim login As String = ConfigurationManager.AppSettings("UserLogin")
+                If String.IsNullOrEmpty(login) Then login = Environment.UserName
+                Return New UserInfo With {.Login = login}
+            End Get
+        End Property
+    End Class
+End Namespace
