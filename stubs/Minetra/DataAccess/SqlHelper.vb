@@ -56,6 +56,34 @@ Namespace LORVAVEX.EVRERA.DataAccess
             End Using
         End Function
 
+        ''' <summary>
+        ''' A connection string for another MariaDB database. The server may carry its port as
+        ''' "host:port" or "host,port".
+        ''' </summary>
+        Public Shared Function BuildConnectionString(server As String, userName As String, password As String, database As String) As String
+            Dim builder As New MySqlConnectionStringBuilder()
+            Dim host As String = If(server, "").Trim()
+            Dim sep As Integer = host.LastIndexOfAny({":"c, ","c})
+            If sep > 0 Then
+                builder.Port = CUInt(host.Substring(sep + 1).Trim())
+                host = host.Substring(0, sep).Trim()
+            End If
+            builder.Server = host
+            builder.UserID = If(userName, "")
+            builder.Password = If(password, "")
+            If Not String.IsNullOrEmpty(database) Then builder.Database = database
+            builder.CharacterSet = "utf8mb4"
+            builder.AllowUserVariables = True
+            Return builder.ConnectionString
+        End Function
+
+        ''' <summary>Opens and closes a connection to the database; throws when that fails.</summary>
+        Public Shared Sub VerifyDatabaseConnection(server As String, userName As String, password As String, database As String)
+            Using cn As New MySqlConnection(BuildConnectionString(server, userName, password, database))
+                cn.Open()
+            End Using
+        End Sub
+
         Public Shared Function Scalar(sql As String, ParamArray values() As Object) As Object
             Using cn As MySqlConnection = OpenConnection(), cmd As MySqlCommand = CreateCommand(cn, sql, values)
                 Dim result As Object = cmd.ExecuteScalar()
