@@ -44,11 +44,14 @@ Namespace LORVAVEX.MINETRA.WinForms
             group.Controls.Add(grid)
         End Sub
 
+        Private showGeneral As Boolean = True
+
         Public Property ShowGeneralInfoGroup As Boolean
             Get
-                Return generalGroup.Visible
+                Return showGeneral
             End Get
             Set(value As Boolean)
+                showGeneral = value
                 generalGroup.Visible = value
             End Set
         End Property
