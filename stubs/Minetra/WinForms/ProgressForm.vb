@@ -7,7 +7,7 @@ Namespace LORVAVEX.MINETRA.WinForms
     Public Class xFrmProgress
         Inherits Form
 
-        Public WithEvents ProgressBarControl1 As New DevExpress.XtraEditors.ProgressBarControl()
+        Public ReadOnly ProgressBarControl1 As New PercentBar()
         Private ReadOnly grid As New DataGridView()
         Private WithEvents progressTable As DataTable
 
@@ -28,14 +28,29 @@ Namespace LORVAVEX.MINETRA.WinForms
             grid.DataSource = progressTable
         End Sub
 
-        ''' <summary>The work runs on the UI thread, so each new step repaints the window at once.</summary>
+        ''' <summary>The work runs on the UI thread: each new step lets the window paint itself.</summary>
         Private Sub progressTable_RowChanged(sender As Object, e As DataRowChangeEventArgs) Handles progressTable.RowChanged
             If IsDisposed Then Return
             If e.Row.Table.Columns.Contains("Porcentaje") AndAlso Not e.Row.IsNull("Porcentaje") Then
                 ProgressBarControl1.EditValue = CInt(e.Row("Porcentaje"))
             End If
             If grid.Rows.Count > 0 Then grid.FirstDisplayedScrollingRowIndex = grid.Rows.Count - 1
-            Refresh()
+            Application.DoEvents()
         End Sub
+    End Class
+
+    ''' <summary>A 0-100 bar whose value is set through EditValue, as the callers do.</summary>
+    Public Class PercentBar
+        Inherits ProgressBar
+
+        Public Property EditValue As Object
+            Get
+                Return Value
+            End Get
+            Set(v As Object)
+                Value = Math.Max(Minimum, Math.Min(Maximum, Convert.ToInt32(v)))
+                Refresh()
+            End Set
+        End Property
     End Class
 End Namespace
