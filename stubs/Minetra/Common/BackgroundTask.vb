@@ -1,8 +1,8 @@
-' Stand-in for the host framework's background task helper (LORVAVEX.PROCNASA.BackgroundTask): runs
+' Stand-in for the host framework's background task helper (LORVAVEX.EVRERA.BackgroundTask): runs
 ' a worker thread and brings its reports back to the thread that created the callback (the UI).
 Imports System.Threading
 
-Namespace LORVAVEX.PROCNASA.BackgroundTask
+Namespace LORVAVEX.EVRERA.BackgroundTask
     ''' <summary>One report of a worker: a step name and whatever values go with it.</summary>
     Public Class CLS_BackgroundResponseInfo
         Public Property StepCustom As String

@@ -1,10 +1,10 @@
-' Stand-in for the host framework's general functions (LORVAVEX.PROCNASA.Funciones): the lookup
+' Stand-in for the host framework's general functions (LORVAVEX.EVRERA.Funciones): the lookup
 ' dialog over a table (ayudaF4x_) and the cleaning of names.
 Imports System.Drawing
 Imports System.Text.RegularExpressions
 Imports System.Windows.Forms
 
-Namespace LORVAVEX.PROCNASA
+Namespace LORVAVEX.EVRERA
     Public NotInheritable Class Funciones
         Private Sub New()
         End Sub

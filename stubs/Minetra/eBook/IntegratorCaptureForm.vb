@@ -95,7 +95,7 @@ Namespace LORVAVEX.MINETRA.WinForms.eBook.Forms
                 End If
                 Dim shown = all.Columns.Cast(Of DataColumn).Take(4).Select(Function(c) c.ColumnName).ToList()
                 While shown.Count < 4 : shown.Add("") : End While
-                Dim row As DataRow = LORVAVEX.PROCNASA.Funciones.ayudaF4x_(all, "", Text, shown(0), shown(0), shown(1), shown(1), shown(2), shown(2), shown(3), shown(3))
+                Dim row As DataRow = LORVAVEX.EVRERA.Funciones.ayudaF4x_(all, "", Text, shown(0), shown(0), shown(1), shown(1), shown(2), shown(2), shown(3), shown(3))
                 If row IsNot Nothing Then OpenDocument(CInt(row(header.KeyField)))
             Catch ex As Exception
                 MessageBox.Show(String.Format("Abrir: {0}", ex.Message), "Información", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
