@@ -266,10 +266,10 @@ Namespace LORVAVEX.MINETRA.Satelites.Facturak
 End Namespace
 
 Namespace LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
-    ''' <summary>A series assigned to a user (table eFact_UserSerie).</summary>
+    ''' <summary>A series (by name) assigned to a user (the host's table eFact_UserSerie).</summary>
     Public Class CLS_UserSerieInfo
         Public Property Id As Integer
-        Public Property SerieId As Integer
+        Public Property Serie As String = String.Empty
         Public Property AsignadoAUsuario As String = String.Empty
     End Class
 End Namespace

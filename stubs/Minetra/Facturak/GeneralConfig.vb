@@ -1,6 +1,6 @@
 ' Stand-in for the e-invoicing satellite's general configuration
-' (LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL, also reached as
-' LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.CLS_GeneralConfigBAL): one row of eFact_GeneralConfig.
+' (LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL): one row of
+' eFact_GeneralConfig.
 Imports System.Data
 Imports LORVAVEX.EVRERA.DataAccess
 Imports LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak
@@ -35,12 +35,5 @@ Namespace LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.Facturak
                                   CInt(info.CFDVersion), info.RegimenFiscal, info.EnProduccion, CInt(info.PSECFDI), info.Id)
             End If
         End Sub
-    End Class
-End Namespace
-
-Namespace LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
-    ''' <summary>The satellite's name for the same general configuration.</summary>
-    Public Class CLS_GeneralConfigBAL
-        Inherits CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL
     End Class
 End Namespace

@@ -86,20 +86,21 @@ Namespace LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
     End Class
 
     ''' <summary>
-    ''' Series assigned to users. The callers pass a condition in SQL over the alias "us" (the user
-    ''' series) and "s" (the series), e.g. "us.AsignadoAUsuario='ANA'".
+    ''' Series assigned to users (the host's table eFact_UserSerie: Serie, AsignadoAUsuario). The
+    ''' callers pass a condition in SQL over the aliases "us" (user series) and "s" (series), e.g.
+    ''' "us.AsignadoAUsuario='ANA'".
     ''' </summary>
     Public Class CLS_UserSerieBAL
         Public Function GetUserSerie(where As String) As List(Of CLS_UserSerieInfo)
-            Dim dt = SqlHelper.GetTable("SELECT us.NUM_DOC, us.SerieId, us.AsignadoAUsuario FROM eFact_UserSerie us LEFT JOIN eFact_Series s ON s.NUM_DOC = us.SerieId WHERE " & where)
+            Dim dt = SqlHelper.GetTable("SELECT us.Id, us.Serie, us.AsignadoAUsuario FROM eFact_UserSerie us LEFT JOIN eFact_Series s ON s.Series = us.Serie WHERE " & where)
             Return (From r As DataRow In dt.Rows Select New CLS_UserSerieInfo With {
-                        .Id = Num(r, "NUM_DOC"), .SerieId = Num(r, "SerieId"), .AsignadoAUsuario = Txt(r, "AsignadoAUsuario")}).ToList()
+                        .Id = Num(r, "Id"), .Serie = Txt(r, "Serie"), .AsignadoAUsuario = Txt(r, "AsignadoAUsuario")}).ToList()
         End Function
 
         ''' <summary>The series (columns as CLS_SerieBAL.GetSeriesTable) assigned by the rows that meet the condition.</summary>
         Public Function GetUserSerieAsDataTable(where As String) As DataTable
             Return SqlHelper.GetTable("SELECT DISTINCT s.NUM_DOC, s.Series, s.OperationType, s.BookId, s.NextFolio, s.Active, s.ApprovalYear, s.ApprovalNumber, " &
-                                      "s.FirstFolio, s.LastFolio FROM eFact_UserSerie us JOIN eFact_Series s ON s.NUM_DOC = us.SerieId WHERE " & where & " ORDER BY s.Series")
+                                      "s.FirstFolio, s.LastFolio FROM eFact_UserSerie us JOIN eFact_Series s ON s.Series = us.Serie WHERE " & where & " ORDER BY s.Series")
         End Function
     End Class
 End Namespace

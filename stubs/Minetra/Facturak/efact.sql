@@ -1,9 +1,10 @@
 -- Stand-in for the host's e-invoicing satellite (Facturak) tables: company, general configuration,
--- voucher types (seeded), series, user series, certificates, the SAT certificate list, folio
--- purchases, operations (pre-invoices) and their lines. Harmless to apply twice.
+-- voucher types (seeded), series, certificates, the SAT certificate list, folio purchases, operations
+-- (pre-invoices) and their lines, and the book of the operations. Applied after host.sql (the eBook
+-- registry and the user series eFact_UserSerie live there). Harmless to apply twice.
 
 CREATE TABLE IF NOT EXISTS eFact_CompanyInfo (
-  NUM_DOC INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  Id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   Rfc VARCHAR(13) NOT NULL DEFAULT '',
   RazonSocial VARCHAR(254) NOT NULL DEFAULT '',
   Telefono VARCHAR(50) NOT NULL DEFAULT '',
@@ -17,7 +18,7 @@ CREATE TABLE IF NOT EXISTS eFact_CompanyInfo (
   Estado VARCHAR(100) NOT NULL DEFAULT '',
   Pais VARCHAR(100) NOT NULL DEFAULT '',
   CodigoPostal VARCHAR(10) NOT NULL DEFAULT ''
-);
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE IF NOT EXISTS eFact_GeneralConfig (
   NUM_DOC INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
@@ -25,14 +26,14 @@ CREATE TABLE IF NOT EXISTS eFact_GeneralConfig (
   RegimenFiscal VARCHAR(10) NOT NULL DEFAULT '',
   EnProduccion TINYINT NOT NULL DEFAULT 0,
   PSECFDI INT NOT NULL DEFAULT 7
-);
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE IF NOT EXISTS eFact_TipoComprobante (
   NUM_DOC INT NOT NULL PRIMARY KEY,
   TypeDescription VARCHAR(100) NOT NULL,
   TipoOperacion INT NOT NULL DEFAULT 0,
   TipoCfd INT NOT NULL DEFAULT 0
-);
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 INSERT IGNORE INTO eFact_TipoComprobante (NUM_DOC, TypeDescription, TipoOperacion, TipoCfd) VALUES
   (1, 'Factura (Ingreso)', 1, 0),
@@ -50,14 +51,7 @@ CREATE TABLE IF NOT EXISTS eFact_Series (
   FirstFolio INT NOT NULL DEFAULT 1,
   LastFolio INT NOT NULL DEFAULT 0,
   UNIQUE KEY UX_eFact_Series_Series (Series)
-);
-
-CREATE TABLE IF NOT EXISTS eFact_UserSerie (
-  NUM_DOC INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  SerieId INT NOT NULL,
-  AsignadoAUsuario VARCHAR(50) NOT NULL,
-  KEY IX_eFact_UserSerie_User (AsignadoAUsuario)
-);
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE IF NOT EXISTS eFact_Certificados (
   NUM_DOC INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
@@ -70,7 +64,7 @@ CREATE TABLE IF NOT EXISTS eFact_Certificados (
   PrivateKey LONGBLOB NULL,
   KeyPassword VARCHAR(100) NOT NULL DEFAULT '',
   UNIQUE KEY UX_eFact_Certificados_Serial (SerialNumber)
-);
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE IF NOT EXISTS eFact_SatCertificados (
   SerialNumber VARCHAR(40) NOT NULL,
@@ -80,17 +74,17 @@ CREATE TABLE IF NOT EXISTS eFact_SatCertificados (
   Estado VARCHAR(5) NOT NULL,
   KEY IX_eFact_SatCertificados_Serial (SerialNumber),
   KEY IX_eFact_SatCertificados_Rfc (Rfc)
-);
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE IF NOT EXISTS eFact_FoliosCompra (
   NUM_DOC INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   FechaCompra DATETIME NOT NULL,
   Cantidad INT NOT NULL,
   SerialKeyDET VARCHAR(100) NOT NULL DEFAULT ''
-);
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE IF NOT EXISTS eFact_Operacion (
-  NUM_DOC INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  Id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   BookId INT NOT NULL DEFAULT 0,
   SerieId INT NOT NULL DEFAULT 0,
   Serie VARCHAR(25) NOT NULL DEFAULT '',
@@ -141,10 +135,10 @@ CREATE TABLE IF NOT EXISTS eFact_Operacion (
   FechaTimbrado DATETIME NULL,
   KEY IX_eFact_Operacion_Serie (SerieId),
   KEY IX_eFact_Operacion_Book (BookId)
-);
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE IF NOT EXISTS eFact_OperacionDetalle (
-  NUM_DOC INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  Id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   OperacionId INT NOT NULL,
   Linea INT NOT NULL,
   Identificacion VARCHAR(100) NOT NULL DEFAULT '',
@@ -159,4 +153,8 @@ CREATE TABLE IF NOT EXISTS eFact_OperacionDetalle (
   IvaImporte DECIMAL(18,6) NOT NULL DEFAULT 0,
   Importe DECIMAL(18,6) NOT NULL DEFAULT 0,
   KEY IX_eFact_OperacionDetalle_Operacion (OperacionId)
-);
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- The book of the operations, which a series names as its BookId.
+INSERT IGNORE INTO eBook_Books (Name, Description, HeaderTableName, KeyField) VALUES
+  ('eFact_Operacion', 'Operaciones (prefacturas)', 'eFact_Operacion', 'Id');
