@@ -133,6 +133,7 @@ CREATE TABLE IF NOT EXISTS eFact_Operacion (
   Folio INT NULL,
   UUID VARCHAR(36) NULL,
   FechaTimbrado DATETIME NULL,
+  NoCertificado VARCHAR(40) NULL,
   KEY IX_eFact_Operacion_Serie (SerieId),
   KEY IX_eFact_Operacion_Book (BookId)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
