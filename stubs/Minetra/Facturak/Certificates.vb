@@ -24,7 +24,7 @@ Namespace LORVAVEX.MINETRA.Satelites.Facturak
             End Set
         End Property
 
-        ''' <summary>Working folder for the certificate files handed to the signing step.</summary>
+        ''' <summary>The caller's working folder for certificate files; this stand-in signs from the stored bytes and only keeps it.</summary>
         Public Property TempPath As String
 
         ''' <summary>The stored certificates, without their files: NUM_DOC, SerialNumber, Rfc, ValidFrom, ValidTo, Active.</summary>

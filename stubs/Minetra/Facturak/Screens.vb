@@ -21,6 +21,7 @@ Namespace LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms
             StartPosition = FormStartPosition.CenterParent
             Controls.Add(Grid)
             Controls.Add(Bar)
+            AddHandler Grid.DataBindingComplete, Sub() Grid.AutoResizeColumns()
         End Sub
 
         ''' <summary>Adds a button to the bar; its errors are shown in a message box.</summary>
