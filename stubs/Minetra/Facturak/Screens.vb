@@ -227,7 +227,7 @@ Namespace LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms
         End Sub
     End Class
 
-    ''' <summary>Adds a series: name, voucher type, folio range, approval, and the book of its operations.</summary>
+    ''' <summary>Adds a series: name, voucher type, folio range, approval. Its operations go to the book eFact_Operacion.</summary>
     Public Class xFEC240112
         Inherits FacturakEditForm
         Private ReadOnly SerieTextBox As TextBox
@@ -236,7 +236,6 @@ Namespace LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms
         Private ReadOnly LastFolio As NumericUpDown
         Private ReadOnly ApprovalYear As NumericUpDown
         Private ReadOnly ApprovalNumber As TextBox
-        Private ReadOnly BookId As NumericUpDown
 
         Public Sub New()
             Text = "Alta de Serie"
@@ -247,7 +246,6 @@ Namespace LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms
             LastFolio = AddField("Folio final", Number(1, Integer.MaxValue, 999999))
             ApprovalYear = AddField("Año de aprobación", Number(0, 9999, Date.Today.Year))
             ApprovalNumber = AddField("No. de aprobación", New TextBox With {.MaxLength = 25})
-            BookId = AddField("Book de operaciones", Number(0, Integer.MaxValue, 0))
             AddHandler Load, Sub()
                                  TipoComboBox.DataSource = New CLS_TipoComprobanteBAL().GetTiposComprobanteParaEmision()
                                  TipoComboBox.DisplayMember = "Descripcion"
@@ -257,10 +255,12 @@ Namespace LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms
 
         Protected Overrides Function Accept() As Boolean
             If TipoComboBox.SelectedValue Is Nothing Then Throw New ArgumentException("Elija el tipo de comprobante.")
+            Dim bookId = New CoreFoundation.eBook.BusinessLayer.CLS_Book().GetId("eFact_Operacion")
+            If bookId <= 0 Then Throw New InvalidOperationException("No existe el book de operaciones (eFact_Operacion): ejecute la verificación de tablas.")
             Call New CLS_SerieBAL().Save(New CLS_SerieInfo With {
                 .Serie = SerieTextBox.Text, .OperationType = CInt(TipoComboBox.SelectedValue), .FirstFolio = CInt(FirstFolio.Value),
                 .NextFolio = CInt(FirstFolio.Value), .LastFolio = CInt(LastFolio.Value), .ApprovalYear = CInt(ApprovalYear.Value),
-                .ApprovalNumber = ApprovalNumber.Text.Trim(), .BookId = CInt(BookId.Value), .Active = True})
+                .ApprovalNumber = ApprovalNumber.Text.Trim(), .BookId = bookId, .Active = True})
             Return True
         End Function
     End Class

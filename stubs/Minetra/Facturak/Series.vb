@@ -31,7 +31,7 @@ Namespace LORVAVEX.MINETRA.Satelites.Facturak
 End Namespace
 
 Namespace LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
-    Public Class CLS_SerieBAL
+    Partial Public Class CLS_SerieBAL
         Private Const SeriesColumns As String = "NUM_DOC, Series, OperationType, BookId, NextFolio, Active, ApprovalYear, ApprovalNumber, FirstFolio, LastFolio"
 
         ''' <summary>All series as the grids and combos bind them (columns named as eFact_Series).</summary>
