@@ -72,7 +72,8 @@ Namespace LORVAVEX.MINETRA.Satelites.Facturak
 
         ''' <summary>
         ''' Reads a certificate from its .cer file (DER or PEM) with its .key file and password, ready to
-        ''' Save. The serial number is the SAT's certificate number (the serial's bytes are its digits).
+        ''' Save; the password must open the key and the key must be the certificate's. The serial
+        ''' number is the SAT's certificate number (the serial's bytes are its digits).
         ''' </summary>
         Public Function ReadCertificateFiles(cerPath As String, keyPath As String, password As String) As CLS_CertificadoInfo
             If Not IO.File.Exists(cerPath) Then Throw New IO.FileNotFoundException("No se encuentra el archivo del certificado (.cer).", cerPath)
@@ -87,6 +88,7 @@ Namespace LORVAVEX.MINETRA.Satelites.Facturak
             Dim key As Byte() = IO.File.ReadAllBytes(keyPath)
             ' A .key file is an encrypted PKCS#8 structure in DER: one SEQUENCE (tag 0x30).
             If key.Length < 2 OrElse key(0) <> &H30 Then Throw New ArgumentException("El archivo .key no es una llave privada válida.")
+            CheckKeyPair(cer, key, password)
             Dim rfc = Text.RegularExpressions.Regex.Match(cer.Subject, "2\.5\.4\.45=""?([A-Z&Ñ0-9]+)")
             Return New CLS_CertificadoInfo With {
                 .SerialNumber = SatSerial(cer.GetSerialNumber()), .Rfc = If(rfc.Success, rfc.Groups(1).Value, String.Empty),
