@@ -76,8 +76,9 @@ Namespace General
             DestinoMercancia = 2
         End Enum
 
-        ' Section of the waybill a catalog field belongs to; every name is its own section
-        ' (TRANSPORTE_AEREO and TransporteAereo are one VB name). Contenedor is the maritime
+        ' Section of the waybill a catalog field belongs to. TRANSPORTE_AEREO = TransporteAereo (the
+        ' quantities carried, CantidadTransportaForm, are filed under the air section; no field name
+        ' repeats between them). Every other name is its own section: Contenedor is the maritime
         ' container, ContenedorCarta the rail car's container, Cct_Complementos the rights of way,
         ' X_Figura the figure's own fields and X the figure's address.
         Public Enum eCartaPorteSeccion
@@ -97,6 +98,7 @@ Namespace General
             TransporteMaritimo
             Contenedor
             TransporteAereo
+            TRANSPORTE_AEREO = TransporteAereo
             TransporteFerroviario
             Cct_Complementos
             CarroTransporteFerroviario
