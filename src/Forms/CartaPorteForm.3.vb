@@ -12,7 +12,7 @@ Partial Public Class CartaPorteForm
     ''' Runs before the first Activated, so the business object and the help DataSet exist before
     ''' LoadOperation uses them.
     ''' </summary>
-    Private Sub xCPC100010_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub xCPC100010_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Try
             ' Shows the form's Name on the status bar so messages can be matched to the screen.
             FormNameBarStaticItem.Caption = Name
@@ -36,7 +36,7 @@ Partial Public Class CartaPorteForm
     ''' Activated fires every time the form regains focus; bStart limits loading to the first
     ''' activation so edits are not overwritten by a reload.
     ''' </summary>
-    Private Sub xCPC100010_Activated(sender As Object, e As System.EventArgs)
+    Private Sub xCPC100010_Activated(sender As Object, e As System.EventArgs) Handles MyBase.Activated
         If bStart Then
             ' Cleared before loading, so a failed load is not retried on the next activation.
             bStart = False

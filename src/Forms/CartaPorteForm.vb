@@ -122,24 +122,6 @@ Partial Public Class CartaPorteForm
     Private CamposCartaPorte As List(Of CartaPorteCore.EntityObjects.CLS_Field_Info)
     Private FieldsControls As List(Of Control)
 
-    ''' <summary>
-    ''' This is the only public member among the declarations, so a caller can set the series from
-    ''' outside the form. It stays Nothing if no caller assigns it.
-    ''' </summary>
-    Public Property SerieInfo As CLS_SerieInfo
-
-    ''' <summary>
-    ''' This auto-property holds 0 until it is assigned. A stored value of 0 cannot be told apart
-    ''' from one that was never set.
-    ''' </summary>
-    Private Property OperationId As Integer
-
-    ''' <summary>
-    ''' This holds the zero value of eTipoTransporte until it is assigned, and that value need not
-    ''' match a named member of the enumeration.
-    ''' </summary>
-    Private Property TipoTransporte As CartaPorteCore.General.CLS_Enumeradores.eTipoTransporte
-
 #End Region
 
 End Class

@@ -11,14 +11,6 @@ Partial Public Class CartaPorteForm2
 
 #Region " Propiedades "
 
-    Public Property MercanciaInfo As CLS_CartaPorteMercancia_Info
-    Public Property ds_helps As DataSet
-    Public Property TipoTransporte As CLS_Enumeradores.eTipoTransporte
-    Public Property TransporteInternacional As Boolean
-    Public Property EntradaSalida As CLS_Enumeradores.eEntradaSalidaMercancia
-    Public Property TipoComprobante As LORVAVEX.MINETRA.Satelites.Facturak.TypeCFD
-    Public Property Ubicaciones As List(Of CLS_CartaPorteUbicacion_Info)
-
 #End Region
 
 #Region " Eventos "

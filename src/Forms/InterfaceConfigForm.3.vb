@@ -120,7 +120,7 @@ Partial Public Class InterfaceConfigForm
           Case CLS_ConfiguracionInfo.eImportProcess.XMLQR
             .PerformXMLQRConfigForm()
           Case CLS_ConfiguracionInfo.eImportProcess.OasisHotel
-            .PerformOasisHotelConfigForm()
+            .PerformDradaLinConfigForm()
           Case CLS_ConfiguracionInfo.eImportProcess.StoreProcedure
             .PerformStoreProcedureConfigForm()
         End Select
