@@ -16,7 +16,7 @@ Public Class CTRL_Certificados
 
     ''' <summary>
     ''' Runs only when the grid has a data source and at least one row. It reads the focused row's
-    ''' record after confirmation.
+    ''' record after confirmation, turns its Active state over, saves it and reloads the grid.
     ''' </summary>
     Private Sub bbtnActivar_Click(sender As Object, e As EventArgs) Handles bbtnActivar.Click
         Try
@@ -26,6 +26,9 @@ Public Class CTRL_Certificados
                     Dim SerialNumber As String = CStr(GridView1.GetFocusedRowCellValue("SerialNumber"))
                     Dim objBAL As New CLS_CertificadoBAL()
                     Dim objInfo As CLS_CertificadoInfo = objBAL.GetCertificado(Id)
+                    objInfo.Active = Not objInfo.Active
+                    objBAL.Save(objInfo)
+                    InitData()
                 End If
             End If
         Catch ex As Exception
@@ -48,7 +51,7 @@ Public Class CTRL_Certificados
                     objBAL.Delete(objInfo)
                     ' The row is only removed from the view, without reloading from the data
                     ' layer.
-                    GridView1.DeleteRow(GridView1.GetFocusedDataSourceRowIndex())
+                    GridView1.DeleteRow(GridView1.FocusedRowHandle)
                 End If
             End If
         Catch ex As Exception

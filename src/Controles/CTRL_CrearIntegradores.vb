@@ -120,7 +120,7 @@ Public Class CTRL_CrearIntegradores
                 ' (RemoveSpecialCharacters, then ToUpper). Otherwise the "SERIE ..." row will not
                 ' match the progress reports.
                 Dim Serie = LORVAVEX.PROCNASA.Funciones.RemoveSpecialCharacters(rw("Series").ToString).ToUpper
-                Dim lst = Integradores.FindAll(Function(x) x.Contains(Serie))
+                Dim lst = Integradores.FindAll(Function(x) x.EndsWith("_" & Serie & If(CInt(rw("OperationType")) = 1, "_I", If(CInt(rw("OperationType")) = 5, "_T", "_"))))
                 If lst IsNot Nothing AndAlso lst.Count > 0 Then
                     DataRow = _ProcessTable.NewRow()
                     DataRow(ColumnNames.Elemento) = ("SERIE " & Serie)

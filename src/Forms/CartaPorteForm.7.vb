@@ -73,11 +73,11 @@ Namespace Forms
                         Select Case .EntradaSalidaMercancia
                             Case CartaPorteCore.General.CLS_Enumeradores.eEntradaSalidaMercancia.SALIDA
                                 ' These index values must follow the item order of
-                                ' EntradaSalidaComboBoxEdit: SALIDA is item 0 and ENTRADA is item
-                                ' 1. Any other enum value leaves the current selection untouched.
-                                Me.EntradaSalidaComboBoxEdit.SelectedIndex = 0
-                            Case CartaPorteCore.General.CLS_Enumeradores.eEntradaSalidaMercancia.ENTRADA
+                                ' EntradaSalidaComboBoxEdit: SALIDA is item 1 and ENTRADA is item
+                                ' 0. Any other enum value leaves the current selection untouched.
                                 Me.EntradaSalidaComboBoxEdit.SelectedIndex = 1
+                            Case CartaPorteCore.General.CLS_Enumeradores.eEntradaSalidaMercancia.ENTRADA
+                                Me.EntradaSalidaComboBoxEdit.SelectedIndex = 0
                         End Select
                         Me.ViaEntradaSalidaButtonEdit.Text = .ViaEntradaSalida
                         Me.TotalDIstanciaRecorridaSpinEdit.Value = .TotalDistanciaRecorrida

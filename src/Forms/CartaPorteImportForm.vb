@@ -15,6 +15,7 @@ Namespace Forms
 Public Class CartaPorteImportForm
     Inherits LORVAVEX.MINETRA.WinForms.eBookGeneralRibbonForm
     Dim OnlyFile As Boolean
+    Dim ImportFolder As String
 
     Dim dtData As DataTable
     Dim LoadingSplash As LORVAVEX.EVRERA.Controls.CTRL_LoadingSplash
@@ -303,6 +304,7 @@ Public Class CartaPorteImportForm
             Me.SetProgramMessage("Obteniendo información del directorio...")
             Dim FuncionesEDI As New EDICartaPorteCore.Funciones.FuncionesEDICP
             OnlyFile = False
+            ImportFolder = Directory
             Dim dirInfo = New System.IO.DirectoryInfo(Directory)
             ' AllDirectories includes subfolders. If nothing matches, the grid keeps the empty
             ' table set by the caller and dtData is left unchanged.
@@ -372,11 +374,9 @@ Public Class CartaPorteImportForm
                                                                                                 .MssgDet = "Importando registros"})
 
             Dim FuncionesEDI As New EDICartaPorteCore.Funciones.FuncionesEDICP
-            Dim NewFilePath As String = FilePath.Split("\"c).Last
-            ' Strips the file name to get its folder, e.g. "C:\in\a.xml" becomes "C:\in\". That
-            ' folder and its subfolders are scanned again here, so the files imported are the ones
-            ' on disk now, not the rows listed in the grid.
-            Dim FilePathN As String = FilePath.Replace(NewFilePath, "")
+            ' The folder chosen for the listing and its subfolders are scanned again here, so the
+            ' files imported are the ones on disk now, not the rows listed in the grid.
+            Dim FilePathN As String = ImportFolder
             Dim ImportDT As DataTable = TryCast(ValidatedFilesGridControl.DataSource, DataTable)
             Dim ImportBAL As New CartaPorteCore.BusinessLayer.CLS_EDICartaPorte_BAL
             If Not String.IsNullOrWhiteSpace(FilePathN) Then
