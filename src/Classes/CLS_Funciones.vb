@@ -2,7 +2,7 @@ Imports CartaPorteCore.EntityObjects
 Imports CartaPorteCore.BusinessLayer
 Imports CartaPorteCore.General
 Imports CartaPorteCore.General.CLS_Enumeradores
-Imports LORVAVEX.PROCNASA
+Imports LORVAVEX.EVRERA
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraGrid.Views.Grid
 Imports DevExpress.XtraGrid.Views.Grid.ViewInfo

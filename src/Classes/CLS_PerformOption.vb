@@ -134,7 +134,7 @@ Public Class CLS_PerformOption
                             Dim RSerieIBAL As New CartaPorteCore.BusinessLayer.CLS_RelacionSerieIntegrador_BAL
                             ' The series code is looked up under the key the captures were saved
                             ' with (CTRL_CrearIntegradores: special characters removed, upper case).
-                            Dim RSerieIInfo = RSerieIBAL.GetEntityObject(LORVAVEX.PROCNASA.Funciones.RemoveSpecialCharacters(xSerieInfo.Serie).ToUpper.Trim)
+                            Dim RSerieIInfo = RSerieIBAL.GetEntityObject(LORVAVEX.EVRERA.Funciones.RemoveSpecialCharacters(xSerieInfo.Serie).ToUpper.Trim)
                             ' A series with no integrator relation stops here with a message
                             ' instead of opening capture.
                             If RSerieIInfo Is Nothing Then

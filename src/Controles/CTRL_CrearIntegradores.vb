@@ -14,7 +14,7 @@ Imports LORVAVEX.MINETRA.CoreFoundation.eBOOK.EntityObjects.InternalBooks
 
 Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 Imports LORVAVEX.PROCNASA
-Imports LORVAVEX.PROCNASA.BackgroundTask
+Imports LORVAVEX.EVRERA.BackgroundTask
 
 Namespace Controles
 Public Class CTRL_CrearIntegradores
@@ -119,7 +119,7 @@ Public Class CTRL_CrearIntegradores
                 ' The series name must be normalized the same way as in the worker
                 ' (RemoveSpecialCharacters, then ToUpper). Otherwise the "SERIE ..." row will not
                 ' match the progress reports.
-                Dim Serie = LORVAVEX.PROCNASA.Funciones.RemoveSpecialCharacters(rw("Series").ToString).ToUpper
+                Dim Serie = LORVAVEX.EVRERA.Funciones.RemoveSpecialCharacters(rw("Series").ToString).ToUpper
                 Dim lst = Integradores.FindAll(Function(x) x.EndsWith("_" & Serie & If(CInt(rw("OperationType")) = 1, "_I", If(CInt(rw("OperationType")) = 5, "_T", "_"))))
                 If lst IsNot Nothing AndAlso lst.Count > 0 Then
                     DataRow = _ProcessTable.NewRow()
@@ -279,7 +279,7 @@ Public Class CTRL_CrearIntegradores
                         End If
                         Dim OperationType As Integer = rw("OperationType")
 
-                        Dim SerieName = LORVAVEX.PROCNASA.Funciones.RemoveSpecialCharacters(rw("Series").ToString).ToUpper
+                        Dim SerieName = LORVAVEX.EVRERA.Funciones.RemoveSpecialCharacters(rw("Series").ToString).ToUpper
                         ItemProcess = ("SERIE " & SerieName)
                         CallBack.FireEvent(New CLS_BackgroundResponseInfo With {.StepCustom = "PROGRESS", .Obj = New CrearIntegradorResult With {.Mensaje = "Creando vistas...", .Elemento = ItemProcess, .Estatus = CartaPorteCore.General.CLS_Enumeradores.eStatusStepType.Process}})
                         ' The order matters: the subset needs the filter id. For series FAC this

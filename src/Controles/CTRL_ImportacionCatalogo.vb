@@ -1,4 +1,4 @@
-Imports LORVAVEX.PROCNASA.BackgroundTask
+Imports LORVAVEX.EVRERA.BackgroundTask
 Imports LORVAVEX.PROCNASA.General
 Imports LORVAVEX.EVRERA.Controls
 Imports CartaPorteCore.General.CLS_Enumeradores

@@ -210,7 +210,7 @@ Public Class CTRL_SeleccionarIntegradores
                 End If
 
                 Dim tipoOperacion As Integer = itm("OperationType")
-                Dim serie As String = LORVAVEX.PROCNASA.Funciones.RemoveSpecialCharacters(itm("Series").ToString).ToUpper
+                Dim serie As String = LORVAVEX.EVRERA.Funciones.RemoveSpecialCharacters(itm("Series").ToString).ToUpper
 
                 For Each item In cp
                     If item.HasChildren = False Then

@@ -198,7 +198,7 @@ Public Class CantidadTransportaForm
             If ds_helps.Tables.Contains("Origenes") Then
                 Dim ButtonEdit1 As DevExpress.XtraEditors.ButtonEdit = CType(sender, DevExpress.XtraEditors.ButtonEdit)
                 ' When the help returns Nothing, the text is left unchanged.
-                Dim selected_helpbook_dr As DataRow = LORVAVEX.PROCNASA.Funciones.ayudaF4x_(ds_helps.Tables("Origenes"), ButtonEdit1.Text, "Origen", "IDUbicacion", "IDOrigen",
+                Dim selected_helpbook_dr As DataRow = LORVAVEX.EVRERA.Funciones.ayudaF4x_(ds_helps.Tables("Origenes"), ButtonEdit1.Text, "Origen", "IDUbicacion", "IDOrigen",
                                                                                         "Nombre", "Nombre", "", "", "", "")
                 If selected_helpbook_dr IsNot Nothing Then
                     ButtonEdit1.Text = CType(selected_helpbook_dr("IDUbicacion"), String)
@@ -216,7 +216,7 @@ Public Class CantidadTransportaForm
         Try
             If ds_helps.Tables.Contains("Destinos") Then
                 Dim ButtonEdit1 As DevExpress.XtraEditors.ButtonEdit = CType(sender, DevExpress.XtraEditors.ButtonEdit)
-                Dim selected_helpbook_dr As DataRow = LORVAVEX.PROCNASA.Funciones.ayudaF4x_(ds_helps.Tables("Destinos"), ButtonEdit1.Text, "Destino", "IDUbicacion", "IDDestino",
+                Dim selected_helpbook_dr As DataRow = LORVAVEX.EVRERA.Funciones.ayudaF4x_(ds_helps.Tables("Destinos"), ButtonEdit1.Text, "Destino", "IDUbicacion", "IDDestino",
                                                                                         "Nombre", "Nombre", "", "", "", "")
                 If selected_helpbook_dr IsNot Nothing Then
                     ButtonEdit1.Text = CType(selected_helpbook_dr("IDUbicacion"), String)

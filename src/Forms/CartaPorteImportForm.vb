@@ -28,7 +28,7 @@ Public Class CartaPorteImportForm
     ''' Set by the Cancel button and read by the worker thread before each file.
     ''' </summary>
     Dim CancelProcess As Boolean
-    Dim CallBack As LORVAVEX.PROCNASA.BackgroundTask.CLS_BackgroundCallBack
+    Dim CallBack As LORVAVEX.EVRERA.BackgroundTask.CLS_BackgroundCallBack
 #End Region
 
     Public Sub New()
@@ -54,7 +54,7 @@ Public Class CartaPorteImportForm
 
                 VerifyDirectories()
                 VisibleFields(False)
-                CallBack = New LORVAVEX.PROCNASA.BackgroundTask.CLS_BackgroundCallBack()
+                CallBack = New LORVAVEX.EVRERA.BackgroundTask.CLS_BackgroundCallBack()
                 AddHandler CallBack.GralCallBack, AddressOf EventCallBackGral
                 dtData = New DataTable
                 LoadingSplash = New LORVAVEX.EVRERA.Controls.CTRL_LoadingSplash(Me, LORVAVEX.EVRERA.Controls.CTRL_LoadingSplash.eLoadingType.Circular)
@@ -72,7 +72,7 @@ Public Class CartaPorteImportForm
     ''' <summary>
     ''' Dispatches worker updates by StepCustom. Unknown step names are ignored.
     ''' </summary>
-    Private Sub EventCallBackGral(sender As Object, e As LORVAVEX.PROCNASA.BackgroundTask.CLS_BackgroundResponse)
+    Private Sub EventCallBackGral(sender As Object, e As LORVAVEX.EVRERA.BackgroundTask.CLS_BackgroundResponse)
         Try
 
             Select Case e.Response.StepCustom
@@ -369,7 +369,7 @@ Public Class CartaPorteImportForm
     Private Sub ImportFilesXML(ByVal FilePath As String)
         Try
             ' The splash opens first so the PROGRESS steps have something to update.
-            CallBack.FireEvent(New LORVAVEX.PROCNASA.BackgroundTask.CLS_BackgroundResponseInfo With {.StepCustom = "SHOWSPLASH",
+            CallBack.FireEvent(New LORVAVEX.EVRERA.BackgroundTask.CLS_BackgroundResponseInfo With {.StepCustom = "SHOWSPLASH",
                                                                                                 .MssgGral = "Por favor espere...",
                                                                                                 .MssgDet = "Importando registros"})
 
@@ -391,13 +391,13 @@ Public Class CartaPorteImportForm
                         ' counting.
                         If Not CancelProcess Then
 
-                            CallBack.FireEvent(New LORVAVEX.PROCNASA.BackgroundTask.CLS_BackgroundResponseInfo With {.StepCustom = "PROGRESS",
+                            CallBack.FireEvent(New LORVAVEX.EVRERA.BackgroundTask.CLS_BackgroundResponseInfo With {.StepCustom = "PROGRESS",
                                                                                                                     .IntValue = index})
 
 
                             Dim ComplementoCP As CLS_ComplementoCartaPorte_Info = FuncionesEDI.Deserialize(FileInfo.FullName)
                             Dim dt = ImportBAL.ImportDocument(FileInfo.FullName, ComplementoCP, ImportDT)
-                            CallBack.FireEvent(New LORVAVEX.PROCNASA.BackgroundTask.CLS_BackgroundResponseInfo With {.StepCustom = "UPDATEGRID",
+                            CallBack.FireEvent(New LORVAVEX.EVRERA.BackgroundTask.CLS_BackgroundResponseInfo With {.StepCustom = "UPDATEGRID",
                                                                                                                                 .TableValue = dt})
 
                             index += 1
@@ -410,11 +410,11 @@ Public Class CartaPorteImportForm
         Catch ex As Exception
             ' Errors on the worker thread are reported through the callback instead of being
             ' rethrown, because no UI handler would catch them there.
-            CallBack.FireEvent(New LORVAVEX.PROCNASA.BackgroundTask.CLS_BackgroundResponseInfo With {.StepCustom = "SHOWMSSG",
+            CallBack.FireEvent(New LORVAVEX.EVRERA.BackgroundTask.CLS_BackgroundResponseInfo With {.StepCustom = "SHOWMSSG",
                                                                                                     .MssgGral = ex.Message})
         Finally
             ' This is in Finally so the splash closes after an error or a cancel as well.
-            CallBack.FireEvent(New LORVAVEX.PROCNASA.BackgroundTask.CLS_BackgroundResponseInfo With {.StepCustom = "HIDESPLASH"})
+            CallBack.FireEvent(New LORVAVEX.EVRERA.BackgroundTask.CLS_BackgroundResponseInfo With {.StepCustom = "HIDESPLASH"})
         End Try
     End Sub
     Private Sub ImportFileXml(ByVal FilePath As String)
