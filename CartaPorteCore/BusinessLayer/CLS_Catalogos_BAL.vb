@@ -7,7 +7,7 @@ Imports System.Text
 Imports System.Threading
 Imports CartaPorteCore.DataLayer
 Imports CartaPorteCore.General.CLS_Enumeradores
-Imports LORVAVEX.PROCNASA.BackgroundTask
+Imports LORVAVEX.EVRERA.BackgroundTask
 
 Namespace BusinessLayer
     ''' <summary>

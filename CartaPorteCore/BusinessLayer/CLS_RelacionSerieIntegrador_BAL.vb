@@ -20,7 +20,7 @@ Namespace BusinessLayer
         End Sub
 
         Private Shared Function Clave(serie As String) As String
-            Return LORVAVEX.PROCNASA.Funciones.RemoveSpecialCharacters(serie).Trim().ToUpperInvariant()
+            Return LORVAVEX.EVRERA.Funciones.RemoveSpecialCharacters(serie).Trim().ToUpperInvariant()
         End Function
     End Class
 End Namespace

@@ -2,6 +2,7 @@ Option Strict Off
 Imports MinetraPresentation.WinForms
 
 Imports CartaPorte.Classes
+Imports CLS_Funciones = CartaPorte.Classes.CLS_Funciones
 Imports CartaPorte.Forms
 Imports DevExpress.XtraGrid.Views.Base
 Imports CartaPorteCore

@@ -1,6 +1,7 @@
 Imports System.ComponentModel
 Imports DevExpress.XtraEditors.Controls
 Imports CartaPorte.Classes
+Imports CLS_Funciones = CartaPorte.Classes.CLS_Funciones
 Imports CartaPorteCore.EntityObjects
 Imports CartaPorteCore.BusinessLayer
 Imports CartaPorteCore.General

@@ -1,5 +1,6 @@
 Imports System.ComponentModel
 Imports CartaPorte.Classes
+Imports CLS_Funciones = CartaPorte.Classes.CLS_Funciones
 Imports CartaPorteCore.BusinessLayer
 Imports CartaPorteCore.EntityObjects
 Imports CartaPorteCore.General

@@ -1,4 +1,5 @@
 Imports CartaPorte.Classes
+Imports CLS_Funciones = CartaPorte.Classes.CLS_Funciones
 Imports eFacturasCore.General
 Imports CartaPorteCore.EntityObjects
 Imports CartaPorteCore.General.CLS_Enumeradores

@@ -5,6 +5,7 @@ Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.Controls
 Imports DevExpress.XtraLayout
 Imports CartaPorte.Classes
+Imports CLS_Funciones = CartaPorte.Classes.CLS_Funciones
 Imports CartaPorteCore.DataLayer
 Imports CartaPorteCore.BusinessLayer
 Imports CartaPorteCore.EntityObjects
