@@ -214,7 +214,7 @@ Namespace DataLayer
                 linea += 1
                 InsertRow(cn, tx, "CP_Ubicacion",
                           "OperacionId, Linea, TipoUbicacion, Intermedio, IDUbicacion, Extranjero, RFC, Nombre, NumRegIdTrib, ResidenciaFiscal, NumEstacion, NombreEstacion, NavegacionTrafico, FechaHora, TipoEstacion, DistanciaRecorrida, TieneDomicilio, " & ColsDomicilio,
-                          {id, linea, CInt(u.TipoUbicacion), u.Intermedio, u.IDUbicacion, u.Extranjero, u.RFC, u.Nombre, u.NumRegIdTrib, u.ResidenciaFiscal,
+                          New Object() {id, linea, CInt(u.TipoUbicacion), u.Intermedio, u.IDUbicacion, u.Extranjero, u.RFC, u.Nombre, u.NumRegIdTrib, u.ResidenciaFiscal,
                            u.NumEstacion, u.NombreEstacion, CInt(u.NavegacionTrafico), u.FechaHora, u.TipoEstacion, u.DistanciaRecorrida}.Concat(DomicilioValues(u.Domicilio)).ToArray())
             Next
 
@@ -226,7 +226,7 @@ Namespace DataLayer
                           "OperacionId, Linea, BienesTransportados, ClaveSTCC, Descripcion, Cantidad, ClaveUnidad, Unidad, Dimensiones, PesoEnKg, Moneda, ValorMercancia, MaterialPeligroso, CveMaterialPeligroso, Embalaje, DescripcionEmbalaje, FraccionArancelaria, UUIDComercioExterior, TieneDetalle, DetUnidadPeso, DetPesoBruto, DetPesoNeto, DetPesoTara, DetNumPiezas",
                           id, linea, m.BienesTransportados, m.ClaveSTCC, m.Descripcion, m.Cantidad, m.ClaveUnidad, m.Unidad, m.Dimensiones, m.PesoEnKg,
                           m.Moneda, m.ValorMercancia, m.MaterialPeligroso, m.CveMaterialPeligroso, m.Embalaje, m.DescripcionEmbalaje, m.FraccionArancelaria,
-                          m.UUIDComercioExterior, det IsNot Nothing, det?.UnidadPeso, If(det?.PesoBruto, 0D), If(det?.PesoNeto, 0D), If(det?.PesoTara, 0D), If(det?.NumPiezas, 0))
+                          m.UUIDComercioExterior, det IsNot Nothing, det?.UnidadPeso, If(det?.PesoBruto, 0D), If(det?.PesoNeto, 0D), If(det?.PesoTara, 0D), If(det?.NumPiezas, 0D))
                 Dim sub_linea As Integer = 0
                 For Each c In Lista(m.CantidadesTransportadas)
                     sub_linea += 1
@@ -310,14 +310,14 @@ Namespace DataLayer
                 Dim licencia As String = TryCast(f, CLS_CartaPorteOperador_Info)?.NumLicencia
                 InsertRow(cn, tx, "CP_FiguraTransporte",
                           "OperacionId, TipoFigura, Linea, Extranjero, RFC, Nombre, NumRegIdTrib, ResidenciaFiscal, NumLicencia, TieneDomicilio, " & ColsDomicilio,
-                          {id, CInt(tipo), linea, f.Extranjero, f.RFC, f.Nombre, f.NumRegIdTrib, f.ResidenciaFiscal, licencia}.Concat(DomicilioValues(f.Domicilio)).ToArray())
+                          New Object() {id, CInt(tipo), linea, f.Extranjero, f.RFC, f.Nombre, f.NumRegIdTrib, f.ResidenciaFiscal, licencia}.Concat(DomicilioValues(f.Domicilio)).ToArray())
             Next
         End Sub
 
         ''' <summary>TieneDomicilio and the ten address columns.</summary>
         Private Shared Function DomicilioValues(d As CLS_Domicilio_Info) As Object()
-            If d Is Nothing Then Return {False, "", "", "", "", "", "", "", "", "", ""}
-            Return {True, d.Calle, d.NumeroExterior, d.NumeroInterior, d.Colonia, d.Localidad, d.Referencia, d.Municipio, d.Estado, d.Pais, d.CodigoPostal}
+            If d Is Nothing Then Return New Object() {False, "", "", "", "", "", "", "", "", "", ""}
+            Return New Object() {True, d.Calle, d.NumeroExterior, d.NumeroInterior, d.Colonia, d.Localidad, d.Referencia, d.Municipio, d.Estado, d.Pais, d.CodigoPostal}
         End Function
 
         Private Shared Function Lista(Of T)(items As List(Of T)) As List(Of T)

@@ -62,11 +62,11 @@ Namespace EntityObjects
                 If DetalleMercancia IsNot Nothing Then DetalleMercancia.PesoTara = value
             End Set
         End Property
-        Public Property DetNumPiezas As Integer
+        Public Property DetNumPiezas As Decimal
             Get
-                Return If(DetalleMercancia Is Nothing, 0, DetalleMercancia.NumPiezas)
+                Return If(DetalleMercancia Is Nothing, 0D, DetalleMercancia.NumPiezas)
             End Get
-            Set(value As Integer)
+            Set(value As Decimal)
                 If DetalleMercancia IsNot Nothing Then DetalleMercancia.NumPiezas = value
             End Set
         End Property
@@ -84,7 +84,8 @@ Namespace EntityObjects
             Public Property PesoBruto As Decimal
             Public Property PesoNeto As Decimal
             Public Property PesoTara As Decimal
-            Public Property NumPiezas As Integer
+            ''' <summary>Whole pieces; Decimal as the form's spin editor (Option Strict On there) gives it.</summary>
+            Public Property NumPiezas As Decimal
 
             Public Function Clone() As CLS_DetalleMercancia_Info
                 Return DirectCast(MemberwiseClone(), CLS_DetalleMercancia_Info)
