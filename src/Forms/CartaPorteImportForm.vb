@@ -15,6 +15,7 @@ Namespace Forms
 Public Class CartaPorteImportForm
     Inherits LORVAVEX.MINETRA.WinForms.eBookGeneralRibbonForm
     Dim OnlyFile As Boolean
+    Dim ImportFolder As String
 
     Dim dtData As DataTable
     Dim LoadingSplash As LORVAVEX.EVRERA.Controls.CTRL_LoadingSplash
@@ -27,7 +28,7 @@ Public Class CartaPorteImportForm
     ''' Set by the Cancel button and read by the worker thread before each file.
     ''' </summary>
     Dim CancelProcess As Boolean
-    Dim CallBack As LORVAVEX.PROCNASA.BackgroundTask.CLS_BackgroundCallBack
+    Dim CallBack As LORVAVEX.EVRERA.BackgroundTask.CLS_BackgroundCallBack
 #End Region
 
     Public Sub New()
@@ -53,7 +54,7 @@ Public Class CartaPorteImportForm
 
                 VerifyDirectories()
                 VisibleFields(False)
-                CallBack = New LORVAVEX.PROCNASA.BackgroundTask.CLS_BackgroundCallBack()
+                CallBack = New LORVAVEX.EVRERA.BackgroundTask.CLS_BackgroundCallBack()
                 AddHandler CallBack.GralCallBack, AddressOf EventCallBackGral
                 dtData = New DataTable
                 LoadingSplash = New LORVAVEX.EVRERA.Controls.CTRL_LoadingSplash(Me, LORVAVEX.EVRERA.Controls.CTRL_LoadingSplash.eLoadingType.Circular)
@@ -71,7 +72,7 @@ Public Class CartaPorteImportForm
     ''' <summary>
     ''' Dispatches worker updates by StepCustom. Unknown step names are ignored.
     ''' </summary>
-    Private Sub EventCallBackGral(sender As Object, e As LORVAVEX.PROCNASA.BackgroundTask.CLS_BackgroundResponse)
+    Private Sub EventCallBackGral(sender As Object, e As LORVAVEX.EVRERA.BackgroundTask.CLS_BackgroundResponse)
         Try
 
             Select Case e.Response.StepCustom
@@ -303,6 +304,7 @@ Public Class CartaPorteImportForm
             Me.SetProgramMessage("Obteniendo información del directorio...")
             Dim FuncionesEDI As New EDICartaPorteCore.Funciones.FuncionesEDICP
             OnlyFile = False
+            ImportFolder = Directory
             Dim dirInfo = New System.IO.DirectoryInfo(Directory)
             ' AllDirectories includes subfolders. If nothing matches, the grid keeps the empty
             ' table set by the caller and dtData is left unchanged.
@@ -367,16 +369,14 @@ Public Class CartaPorteImportForm
     Private Sub ImportFilesXML(ByVal FilePath As String)
         Try
             ' The splash opens first so the PROGRESS steps have something to update.
-            CallBack.FireEvent(New LORVAVEX.PROCNASA.BackgroundTask.CLS_BackgroundResponseInfo With {.StepCustom = "SHOWSPLASH",
+            CallBack.FireEvent(New LORVAVEX.EVRERA.BackgroundTask.CLS_BackgroundResponseInfo With {.StepCustom = "SHOWSPLASH",
                                                                                                 .MssgGral = "Por favor espere...",
                                                                                                 .MssgDet = "Importando registros"})
 
             Dim FuncionesEDI As New EDICartaPorteCore.Funciones.FuncionesEDICP
-            Dim NewFilePath As String = FilePath.Split("\"c).Last
-            ' Strips the file name to get its folder, e.g. "C:\in\a.xml" becomes "C:\in\". That
-            ' folder and its subfolders are scanned again here, so the files imported are the ones
-            ' on disk now, not the rows listed in the grid.
-            Dim FilePathN As String = FilePath.Replace(NewFilePath, "")
+            ' The folder chosen for the listing and its subfolders are scanned again here, so the
+            ' files imported are the ones on disk now, not the rows listed in the grid.
+            Dim FilePathN As String = ImportFolder
             Dim ImportDT As DataTable = TryCast(ValidatedFilesGridControl.DataSource, DataTable)
             Dim ImportBAL As New CartaPorteCore.BusinessLayer.CLS_EDICartaPorte_BAL
             If Not String.IsNullOrWhiteSpace(FilePathN) Then
@@ -391,13 +391,13 @@ Public Class CartaPorteImportForm
                         ' counting.
                         If Not CancelProcess Then
 
-                            CallBack.FireEvent(New LORVAVEX.PROCNASA.BackgroundTask.CLS_BackgroundResponseInfo With {.StepCustom = "PROGRESS",
+                            CallBack.FireEvent(New LORVAVEX.EVRERA.BackgroundTask.CLS_BackgroundResponseInfo With {.StepCustom = "PROGRESS",
                                                                                                                     .IntValue = index})
 
 
                             Dim ComplementoCP As CLS_ComplementoCartaPorte_Info = FuncionesEDI.Deserialize(FileInfo.FullName)
                             Dim dt = ImportBAL.ImportDocument(FileInfo.FullName, ComplementoCP, ImportDT)
-                            CallBack.FireEvent(New LORVAVEX.PROCNASA.BackgroundTask.CLS_BackgroundResponseInfo With {.StepCustom = "UPDATEGRID",
+                            CallBack.FireEvent(New LORVAVEX.EVRERA.BackgroundTask.CLS_BackgroundResponseInfo With {.StepCustom = "UPDATEGRID",
                                                                                                                                 .TableValue = dt})
 
                             index += 1
@@ -410,11 +410,11 @@ Public Class CartaPorteImportForm
         Catch ex As Exception
             ' Errors on the worker thread are reported through the callback instead of being
             ' rethrown, because no UI handler would catch them there.
-            CallBack.FireEvent(New LORVAVEX.PROCNASA.BackgroundTask.CLS_BackgroundResponseInfo With {.StepCustom = "SHOWMSSG",
+            CallBack.FireEvent(New LORVAVEX.EVRERA.BackgroundTask.CLS_BackgroundResponseInfo With {.StepCustom = "SHOWMSSG",
                                                                                                     .MssgGral = ex.Message})
         Finally
             ' This is in Finally so the splash closes after an error or a cancel as well.
-            CallBack.FireEvent(New LORVAVEX.PROCNASA.BackgroundTask.CLS_BackgroundResponseInfo With {.StepCustom = "HIDESPLASH"})
+            CallBack.FireEvent(New LORVAVEX.EVRERA.BackgroundTask.CLS_BackgroundResponseInfo With {.StepCustom = "HIDESPLASH"})
         End Try
     End Sub
     Private Sub ImportFileXml(ByVal FilePath As String)
