@@ -10,7 +10,7 @@ Namespace Catalog
 
         Public Shared ReadOnly Property FilePath As String
             Get
-                Return Path.Combine(Path.GetDirectoryName(GetType(CLS_CamposCartaPorte).Assembly.Location), "Catalog", "CamposCartaPorte.xml")
+                Return Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Catalog", "CamposCartaPorte.xml")
             End Get
         End Property
 

@@ -23,8 +23,8 @@ Public Class FieldRulesTests
         descripcion.Control.Text = "Cajas de cartón"
         CLS_Funciones.FieldIsValid(descripcion)
 
-        Dim optional = Field(New TextEdit(), "EntradaSalidaMerc", eCartaPorteSeccion.Encabezado, eTipoTransporte.Autotransporte)
-        CLS_Funciones.FieldIsValid(optional)
+        Dim opcional = Field(New TextEdit(), "EntradaSalidaMerc", eCartaPorteSeccion.Encabezado, eTipoTransporte.Autotransporte)
+        CLS_Funciones.FieldIsValid(opcional)
     End Sub
 
     <Fact>
