@@ -8,6 +8,8 @@ Imports System.Threading
 Imports CartaPorteCore.DataLayer
 Imports CartaPorteCore.General.CLS_Enumeradores
 Imports LORVAVEX.EVRERA.BackgroundTask
+Imports LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
+Imports LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects
 
 Namespace BusinessLayer
     ''' <summary>
@@ -46,24 +48,29 @@ Namespace BusinessLayer
         ''' ([Column] = 'value' ...). The table is named as the catalog.
         ''' </summary>
         Public Shared Function GetSimpleHelpTable(catalogo As String, filter As String) As DataTable
-            CheckCatalog(catalogo)
-            Dim dt As DataTable = CLS_Catalogos_DAL.GetTable(catalogo, filter)
+            Dim dt As DataTable = CLS_Catalogos_DAL.GetTable(Tabla(catalogo), filter)
             dt.TableName = catalogo
             Return dt
         End Function
 
         ''' <summary>True when a row of the catalog meets the condition (e.g. [Clave] = '01').</summary>
         Public Function ValueExists(catalogo As String, condition As String) As Boolean
-            CheckCatalog(catalogo)
-            Return CLS_Catalogos_DAL.Exists(catalogo, condition)
+            Return CLS_Catalogos_DAL.Exists(Tabla(catalogo), condition)
         End Function
 
-        Private Shared Sub CheckCatalog(catalogo As String)
+        ''' <summary>
+        ''' The table behind a help: a book of the host (its masters, e.g. eClient) reads its header
+        ''' table; a SAT catalog its downloaded table of the same name.
+        ''' </summary>
+        Private Shared Function Tabla(catalogo As String) As String
             If String.IsNullOrWhiteSpace(catalogo) Then Throw New ArgumentException("No se indicó el catálogo de ayuda.")
-            If Not CLS_Catalogos_DAL.TableExists(catalogo) Then
+            Dim book As CLS_BookInfo = New CLS_Book().GetBook(catalogo)
+            Dim nombre As String = If(book Is Nothing, catalogo, book.HeaderTableName)
+            If Not CLS_Catalogos_DAL.TableExists(nombre) Then
                 Throw New Exception(String.Format("El catálogo ""{0}"" no existe. Descargue los catálogos del SAT.", catalogo))
             End If
-        End Sub
+            Return nombre
+        End Function
 
         ''' <summary>
         ''' Downloads every catalog and stores it as its help table, reporting through the
