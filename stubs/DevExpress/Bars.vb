@@ -259,6 +259,8 @@ Namespace DevExpress.XtraBars.Ribbon
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             _init = Math.Max(0, _init - 1)
+            ' A form whose ribbon has no pages shows no ribbon band.
+            If _init = 0 Then Visible = Pages.Count > 0
             If _init = 0 AndAlso IsHandleCreated Then Rebuild()
         End Sub
     End Class

@@ -124,8 +124,7 @@ Namespace DevExpress.XtraEditors
                 If Not eb.Visible Then Continue For
                 Dim captured = eb
                 Dim b As New Button With {.Dock = DockStyle.Right, .Width = 18, .TabStop = False, .Cursor = Cursors.Default,
-                    .FlatStyle = FlatStyle.System, .Enabled = eb.Enabled AndAlso Not Properties.ReadOnly, .Text = eb.Glyph,
-                    .Font = New Font(FontFamily.GenericSansSerif, 6.5!)}
+                    .Enabled = eb.Enabled AndAlso Not Properties.ReadOnly, .Text = eb.Glyph, .Padding = New Padding(0)}
                 AddHandler b.Click, Sub() PerformButtonClick(captured)
                 Controls.Add(b)
             Next

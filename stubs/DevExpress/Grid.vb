@@ -298,15 +298,17 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Dim src = _grid.DataSource
             If src Is Nothing Then Return
             Dim cols = Columns.Where(Function(c) c.Visible OrElse c.VisibleIndex >= 0).OrderBy(Function(c) c.VisibleIndex).ToList()
+            Dim fields = ListBindingHelper.GetListItemProperties(src)
             If Columns.Count = 0 Then
                 g.AutoGenerateColumns = True
             Else
                 g.AutoGenerateColumns = False
                 For Each c In cols
                     Dim dc As DataGridViewColumn
-                    If TypeOf c.ColumnEdit Is RepositoryItemCheckEdit Then
+                    Dim fieldType = fields.Find(c.FieldName, True)?.PropertyType
+                    If TypeOf c.ColumnEdit Is RepositoryItemCheckEdit OrElse fieldType Is GetType(Boolean) Then
                         dc = New DataGridViewCheckBoxColumn
-                    ElseIf TypeOf c.ColumnEdit Is RepositoryItemPictureEdit Then
+                    ElseIf TypeOf c.ColumnEdit Is RepositoryItemPictureEdit OrElse fieldType Is GetType(Byte()) Then
                         dc = New DataGridViewImageColumn With {.ImageLayout = DataGridViewImageCellLayout.Zoom}
                     Else
                         dc = New DataGridViewTextBoxColumn

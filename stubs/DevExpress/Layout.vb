@@ -336,6 +336,11 @@ Namespace DevExpress.XtraLayout
             If _updating = 0 AndAlso Not _inLayout Then PerformLayout()
         End Sub
 
+        Protected Overrides Sub OnResize(e As EventArgs)
+            MyBase.OnResize(e)
+            RequestLayout()
+        End Sub
+
         Protected Overrides Sub OnLayout(levent As LayoutEventArgs)
             MyBase.OnLayout(levent)
             If _updating = 0 AndAlso Not _inLayout Then Arrange()
@@ -350,7 +355,15 @@ Namespace DevExpress.XtraLayout
                 _captions.Clear() : _frames.Clear() : _tabs.Clear()
                 Dim placed As New HashSet(Of Control)
                 Dim width = ClientSize.Width - If(VerticalScroll.Visible, 0, SystemInformation.VerticalScrollBarWidth)
-                Dim h = Place(_root, New Rectangle(0, 0, Math.Max(width, 50), 0), True, True, placed, True)
+                Dim area As New Rectangle(0, 0, Math.Max(width, 50), 0)
+                ' The tallest grid, tree or tab control takes the height left below the layout.
+                _stretch = Nothing : _bonus = 0
+                Dim natural = Place(_root, area, False, True, placed, True)
+                Dim grower = AllItems(_root).OfType(Of LayoutControlItem)().Where(Function(i) i.Control IsNot Nothing AndAlso
+                    (TypeOf i.Control Is XtraGrid.GridControl OrElse TypeOf i.Control Is TreeView OrElse TypeOf i.Control Is XtraTab.XtraTabControl) AndAlso
+                    IsShown(i)).OrderByDescending(Function(i) i.Size.Height).FirstOrDefault()
+                If grower IsNot Nothing AndAlso natural < ClientSize.Height Then _stretch = grower : _bonus = ClientSize.Height - natural
+                Dim h = Place(_root, area, True, True, placed, True)
                 For Each it In AllItems(_root).OfType(Of LayoutControlItem)()
                     If it.Control IsNot Nothing AndAlso Not placed.Contains(it.Control) AndAlso Controls.Contains(it.Control) Then it.Control.Visible = False
                 Next
@@ -361,6 +374,23 @@ Namespace DevExpress.XtraLayout
             End Try
             Invalidate()
         End Sub
+
+        Private _stretch As BaseLayoutItem
+        Private _bonus As Integer
+
+        ''' <summary>True when the item and every group above it are shown (selected tab pages only).</summary>
+        Private Function IsShown(item As BaseLayoutItem) As Boolean
+            Return IsShownUnder(_root, item)
+        End Function
+
+        Private Function IsShownUnder(g As BaseLayoutItem, item As BaseLayoutItem) As Boolean
+            If g Is item Then Return g.Shown
+            If Not g.Shown Then Return False
+            Dim t = TryCast(g, TabbedControlGroup)
+            If t IsNot Nothing Then Return t.SelectedTabPage IsNot Nothing AndAlso IsShownUnder(t.SelectedTabPage, item)
+            Dim grp = TryCast(g, LayoutControlGroup)
+            Return grp IsNot Nothing AndAlso grp.Items.Any(Function(c) IsShownUnder(c, item))
+        End Function
 
         Private Iterator Function AllItems(g As BaseLayoutItem) As IEnumerable(Of BaseLayoutItem)
             Yield g
@@ -429,8 +459,15 @@ Namespace DevExpress.XtraLayout
                 heights(i) = h
                 If Not TypeOf i Is EmptySpaceItem Then covered.Add(Tuple.Create(i.Location.Y, i.Location.Y + Math.Min(h, i.Size.Height)))
             Next
+            Dim growth As New Dictionary(Of Integer, Integer)
+            For Each i In shown
+                Dim grow = heights(i) - i.Size.Height
+                If grow <= 0 OrElse TypeOf i Is EmptySpaceItem Then Continue For
+                Dim at = i.Location.Y + i.Size.Height
+                growth(at) = Math.Max(grow, If(growth.ContainsKey(at), growth(at), 0))
+            Next
             Dim mapY = Function(y As Integer) As Integer
-                           Dim gap = 0, cursor = 0
+                           Dim gap = -growth.Where(Function(kv) kv.Key <= y).Sum(Function(kv) kv.Value), cursor = 0
                            For Each c In covered.OrderBy(Function(t) t.Item1)
                                If c.Item1 >= y Then Exit For
                                If c.Item1 > cursor Then gap += c.Item1 - cursor
@@ -462,7 +499,7 @@ Namespace DevExpress.XtraLayout
         End Function
 
         Private Function PlaceLeaf(item As BaseLayoutItem, r As Rectangle, place As Boolean, enabled As Boolean, placed As HashSet(Of Control)) As Integer
-            Dim h = item.Size.Height
+            Dim h = item.Size.Height + If(item Is _stretch, _bonus, 0)
             If Not place Then Return h
             r.Height = h
             Dim inner = Rectangle.Inflate(r, -2, -2)
@@ -478,7 +515,7 @@ Namespace DevExpress.XtraLayout
             If ci Is Nothing OrElse ci.Control Is Nothing Then Return h
             Dim controlRect = inner
             If ci.TextVisible AndAlso ci.Text <> "" Then
-                Dim capW = If(ci.TextSize.Width > 0, ci.TextSize.Width, TextRenderer.MeasureText(ci.Text, Font).Width)
+                Dim capW = Math.Min(Math.Max(ci.TextSize.Width, TextRenderer.MeasureText(ci.Text, If(ci.AppearanceItemCaption.Font, Font)).Width), inner.Width \ 2)
                 If ci.TextLocation = Locations.Top Then
                     Dim capH = Math.Max(ci.TextSize.Height, Font.Height)
                     _captions.Add(Tuple.Create(item, New Rectangle(inner.X, inner.Y, inner.Width, capH), enabled))

@@ -232,6 +232,11 @@ End Namespace
 Namespace DevExpress.Utils.Behaviors
     Public Class BehaviorManager
         Inherits Component
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Public Sub New()
         End Sub
         Public Sub New(container As IContainer)

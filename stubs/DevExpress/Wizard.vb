@@ -179,6 +179,22 @@ Namespace DevExpress.XtraWizard
 
     Public Class WizardControl
         Inherits UserControl
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            If _selected IsNot Nothing Then ShowPage(_selected, Direction.Forward, False)
+        End Sub
+
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            If _selected IsNot Nothing Then ShowPage(_selected, Direction.Forward, False)
+        End Sub
+
+        Protected Overrides Sub OnLayout(e As LayoutEventArgs)
+            MyBase.OnLayout(e)
+            UpdateButtons()
+        End Sub
 
         Public Event SelectedPageChanged As WizardPageChangedEventHandler
         Public Event CustomizeCommandButtons As CustomizeCommandButtonsEventHandler
@@ -331,7 +347,7 @@ Namespace DevExpress.XtraWizard
             CancelButton.Visible = _useCancel
             CancelButton.Enabled = _selected Is Nothing OrElse _selected.AllowCancel
             If _selected IsNot Nothing Then RaiseEvent CustomizeCommandButtons(Me, New CustomizeCommandButtonsEventArgs(Me))
-            Dim x = ButtonBar.ClientSize.Width - 10
+            Dim x = ClientSize.Width - 10
             For Each b In {CancelButton, FinishButton, NextButton, PrevButton}
                 If Not b.Visible Then Continue For
                 x -= b.Width
