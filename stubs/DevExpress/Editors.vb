@@ -116,18 +116,32 @@ Namespace DevExpress.XtraEditors
         Friend Overrides Sub ApplyProperties()
             MyBase.ApplyProperties()
             If Properties.TextEditStyle = TextEditStyles.DisableTextEditor Then MyBase.ReadOnly = True
-            For Each b In Controls.OfType(Of Button)().ToList()
+            For Each b In Controls.OfType(Of EditorButtonControl)().ToList()
                 Controls.Remove(b) : b.Dispose()
             Next
             If Not ShowsButtons Then Return
             For Each eb In Properties.Buttons
                 If Not eb.Visible Then Continue For
                 Dim captured = eb
-                Dim b As New Button With {.Dock = DockStyle.Right, .Width = 18, .TabStop = False, .Cursor = Cursors.Default,
-                    .Enabled = eb.Enabled AndAlso Not Properties.ReadOnly, .Text = eb.Glyph, .Padding = New Padding(0)}
+                Dim b As New EditorButtonControl With {.Width = 20, .Enabled = eb.Enabled AndAlso Not Properties.ReadOnly, .Text = eb.Glyph}
                 AddHandler b.Click, Sub() PerformButtonClick(captured)
                 Controls.Add(b)
             Next
+            PlaceButtons()
+        End Sub
+
+        ''' <summary>The buttons stand at the right edge, over the full height of the box.</summary>
+        Private Sub PlaceButtons()
+            Dim x = ClientSize.Width
+            For Each b In Controls.OfType(Of EditorButtonControl)()
+                x -= b.Width
+                b.SetBounds(x, 0, b.Width, ClientSize.Height)
+            Next
+        End Sub
+
+        Protected Overrides Sub OnResize(e As EventArgs)
+            MyBase.OnResize(e)
+            PlaceButtons()
         End Sub
 
         Protected Overridable ReadOnly Property ShowsButtons As Boolean
@@ -153,6 +167,20 @@ Namespace DevExpress.XtraEditors
                 Return
             End If
             MyBase.OnKeyDown(e)
+        End Sub
+    End Class
+
+    ''' <summary>A button drawn inside a ButtonEdit.</summary>
+    Friend Class EditorButtonControl
+        Inherits Control
+        Public Sub New()
+            SetStyle(ControlStyles.Selectable, False)
+            Cursor = Cursors.Default
+        End Sub
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            ControlPaint.DrawButton(e.Graphics, ClientRectangle, If(Enabled, ButtonState.Normal, ButtonState.Inactive))
+            TextRenderer.DrawText(e.Graphics, Text, Font, ClientRectangle, If(Enabled, SystemColors.ControlText, SystemColors.GrayText),
+                                  TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
         End Sub
     End Class
 
