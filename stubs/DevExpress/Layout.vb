@@ -401,13 +401,13 @@ Namespace DevExpress.XtraLayout
             Next
         End Function
 
-        Private Shared Function Insets(g As LayoutControlGroup, isRoot As Boolean) As Windows.Forms.Padding
+        Private Function Insets(g As LayoutControlGroup, isRoot As Boolean) As Windows.Forms.Padding
             Dim p = g.Padding
             If g.GroupBordersVisible AndAlso Not isRoot Then
                 Dim extra = If(p.HasValue, p.Value, New Utils.Padding(4))
                 Return New Windows.Forms.Padding(2 + extra.Left, If(g.TextVisible, 20, 4) + extra.Top, 2 + extra.Right, 2 + extra.Bottom)
             End If
-            Dim d = If(p.HasValue, p.Value, New Utils.Padding(If(isRoot, 10, 0)))
+            Dim d = If(p.HasValue, p.Value, New Utils.Padding(If(g Is _root, 10, If(isRoot, 4, 0))))
             Return New Windows.Forms.Padding(d.Left, d.Top, d.Right, d.Bottom)
         End Function
 
@@ -424,7 +424,7 @@ Namespace DevExpress.XtraLayout
                 For Each p In tabbed.TabPages.OfType(Of LayoutControlGroup)()
                     p.Owner = Me
                 Next
-                Dim inner = If(page Is Nothing, 0, Place(page, New Rectangle(r.X + 2, r.Y + header + 2, r.Width - 4, 0), doPlace, enabled, placed))
+                Dim inner = If(page Is Nothing, 0, Place(page, New Rectangle(r.X + 2, r.Y + header + 2, r.Width - 4, 0), doPlace, enabled, placed, True))
                 If doPlace AndAlso header > 0 Then
                     Dim x = r.X + 2
                     Using g = CreateGraphics()
@@ -445,6 +445,7 @@ Namespace DevExpress.XtraLayout
             For Each t In group.Items.OfType(Of TabbedControlGroup)()
                 t.Parent = group
             Next
+            ' A tab page (like Root) draws no frame of its own.
             Dim ins = Insets(group, isRoot)
             Dim content As New Rectangle(r.X + ins.Left, r.Y + ins.Top, Math.Max(1, r.Width - ins.Horizontal), 0)
             Dim shown = group.Items.Where(Function(i) i.Shown).ToList()
