@@ -27,6 +27,8 @@ Namespace LORVAVEX.MINETRA.WinForms.eBook
             Text = "Documento"
             Size = New Size(560, 600)
             StartPosition = FormStartPosition.CenterParent
+            KeyPreview = True
+            AddHandler KeyDown, Sub(s, e) If e.KeyCode = Keys.Escape Then Close()
             Dim saveButton As New ToolStripButton("Guardar")
             Dim docButton As New ToolStripButton("Documentación")
             Dim closeButton As New ToolStripButton("Cerrar")

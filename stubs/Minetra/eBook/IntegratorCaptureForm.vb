@@ -27,6 +27,8 @@ Namespace LORVAVEX.MINETRA.WinForms.eBook.Forms
             Text = "Captura"
             Size = New Size(900, 680)
             StartPosition = FormStartPosition.CenterScreen
+            KeyPreview = True
+            AddHandler KeyDown, Sub(s, e) If e.KeyCode = Keys.Escape Then Close()
             Dim tools As New ToolStrip()
             Dim newButton As New ToolStripButton("Nuevo")
             Dim openButton As New ToolStripButton("Abrir")

@@ -51,6 +51,8 @@ Namespace LORVAVEX.MINETRA.WinForms.eBook
             Text = If(String.IsNullOrEmpty(subset.Description), subset.Key, subset.Description)
             Size = New Size(900, 560)
             StartPosition = FormStartPosition.CenterScreen
+            KeyPreview = True
+            AddHandler KeyDown, Sub(s, e) If e.KeyCode = Keys.Escape Then Close()
             grid.Dock = DockStyle.Fill
             grid.ReadOnly = True
             grid.AllowUserToAddRows = False
