@@ -112,6 +112,7 @@ Partial Class IssuedVouchersForm
         Me.EmitidosGridView.GridControl = Me.EmitidosGridControl
         Me.EmitidosGridView.Name = "EmitidosGridView"
         Me.EmitidosGridView.OptionsBehavior.Editable = False
+        Me.EmitidosGridView.OptionsView.ColumnAutoWidth = False
         Me.EmitidosGridView.OptionsView.ShowGroupPanel = False
         '
         'SerieGridColumn
@@ -130,7 +131,7 @@ Partial Class IssuedVouchersForm
         Me.FolioGridColumn.Name = "FolioGridColumn"
         Me.FolioGridColumn.Visible = True
         Me.FolioGridColumn.VisibleIndex = 1
-        Me.FolioGridColumn.Width = 60
+        Me.FolioGridColumn.Width = 50
         '
         'FechaGridColumn
         '
@@ -141,7 +142,7 @@ Partial Class IssuedVouchersForm
         Me.FechaGridColumn.Name = "FechaGridColumn"
         Me.FechaGridColumn.Visible = True
         Me.FechaGridColumn.VisibleIndex = 2
-        Me.FechaGridColumn.Width = 110
+        Me.FechaGridColumn.Width = 105
         '
         'RfcGridColumn
         '
@@ -150,7 +151,7 @@ Partial Class IssuedVouchersForm
         Me.RfcGridColumn.Name = "RfcGridColumn"
         Me.RfcGridColumn.Visible = True
         Me.RfcGridColumn.VisibleIndex = 3
-        Me.RfcGridColumn.Width = 105
+        Me.RfcGridColumn.Width = 100
         '
         'ReceptorGridColumn
         '
@@ -159,7 +160,7 @@ Partial Class IssuedVouchersForm
         Me.ReceptorGridColumn.Name = "ReceptorGridColumn"
         Me.ReceptorGridColumn.Visible = True
         Me.ReceptorGridColumn.VisibleIndex = 4
-        Me.ReceptorGridColumn.Width = 180
+        Me.ReceptorGridColumn.Width = 170
         '
         'TotalGridColumn
         '
@@ -170,7 +171,7 @@ Partial Class IssuedVouchersForm
         Me.TotalGridColumn.Name = "TotalGridColumn"
         Me.TotalGridColumn.Visible = True
         Me.TotalGridColumn.VisibleIndex = 5
-        Me.TotalGridColumn.Width = 90
+        Me.TotalGridColumn.Width = 85
         '
         'UUIDGridColumn
         '
@@ -179,7 +180,7 @@ Partial Class IssuedVouchersForm
         Me.UUIDGridColumn.Name = "UUIDGridColumn"
         Me.UUIDGridColumn.Visible = True
         Me.UUIDGridColumn.VisibleIndex = 6
-        Me.UUIDGridColumn.Width = 240
+        Me.UUIDGridColumn.Width = 250
         '
         'FechaTimbradoGridColumn
         '
@@ -214,7 +215,7 @@ Partial Class IssuedVouchersForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(960, 560)
+        Me.ClientSize = New System.Drawing.Size(960, 500)
         Me.Name = "IssuedVouchersForm"
         Me.Text = "Comprobantes emitidos"
         CType(Me.RibbonControl, System.ComponentModel.ISupportInitialize).EndInit()

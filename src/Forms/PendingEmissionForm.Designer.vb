@@ -117,6 +117,7 @@ Partial Class PendingEmissionForm
         Me.PendientesGridView.GridControl = Me.PendientesGridControl
         Me.PendientesGridView.Name = "PendientesGridView"
         Me.PendientesGridView.OptionsBehavior.Editable = False
+        Me.PendientesGridView.OptionsView.ColumnAutoWidth = False
         Me.PendientesGridView.OptionsView.ShowGroupPanel = False
         '
         'IdGridColumn
@@ -208,7 +209,7 @@ Partial Class PendingEmissionForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(780, 560)
+        Me.ClientSize = New System.Drawing.Size(780, 500)
         Me.Name = "PendingEmissionForm"
         Me.Text = "Pendientes por emitir"
         CType(Me.RibbonControl, System.ComponentModel.ISupportInitialize).EndInit()
