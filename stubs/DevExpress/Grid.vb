@@ -343,7 +343,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
 
         Private Sub GridCellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs)
-            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse Dgv Is Nothing Then Return
             Dim rs As New RowStyleEventArgs(e.RowIndex)
             RaiseEvent RowStyle(Me, rs)
             If Not rs.Appearance.BackColor.IsEmpty Then e.CellStyle.BackColor = rs.Appearance.BackColor
@@ -362,7 +362,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         ''' <summary>Progress bar cells draw their percentage as a bar.</summary>
         Private Sub GridCellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs)
-            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse Dgv Is Nothing Then Return
             Dim col = TryCast(Dgv.Columns(e.ColumnIndex).Tag, GridColumn)
             If col Is Nothing OrElse Not TypeOf col.ColumnEdit Is RepositoryItemProgressBar Then Return
             Dim v As Double
