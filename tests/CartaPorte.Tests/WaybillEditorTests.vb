@@ -45,6 +45,13 @@ Public Class WaybillEditorTests
                           "EKU9003173C9", "Matriz Guadalajara", "44100", "MEX", "44100", "JAL", "039", "03", "0001", "Av. Juárez", "10", "", "")
         SqlHelper.Execute("INSERT INTO eProduct (Clave, Descripcion, ClaveProdServ, ClaveUnidad, Medida, ValorUnitario, Descuento) VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6)",
                           "FLETE", "Flete Guadalajara - CDMX", "78101800", "E48", "Servicio", 1500D, 0D)
+        For Each u In {New Object() {"000001", "EKU9003173C9", "Matriz Guadalajara", "MEX", "44100", "JAL", "039", "03", "0001", "Av. Juárez", "10"},
+                       New Object() {"000002", "XAXX010101000", "Distribuidora del Centro", "MEX", "06000", "CMX", "015", "01", "0001", "Reforma", "222"}}
+            SqlHelper.Execute("INSERT INTO eUbicaciones (IDUbicacion, RFC, Nombre, Pais, CodigoPostal, Estado, Municipio, Localidad, Colonia, Calle, NumeroExterior) " &
+                              "VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10)", u)
+        Next
+        SqlHelper.Execute("INSERT INTO eOperadores (RFC, Nombre, NumLicencia, Pais, CodigoPostal, Estado, Municipio, Calle) VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)",
+                          "MOPJ800101AB1", "Juan Morales Pérez", "LFD0012345", "MEX", "44100", "JAL", "039", "Av. Vallarta")
         Return serie
     End Function
 
@@ -68,7 +75,9 @@ Public Class WaybillEditorTests
     Private Shared Sub Lookup(ui As UiDriver, owner As Object, name As String, Optional typed As String = Nothing)
         Dim editor = Part(Of ButtonEdit)(owner, name)
         If typed IsNot Nothing Then editor.Text = typed
-        Modal(ui, Sub(inner) inner.OnForm(Of Form)(Sub(f) Press(f, "Aceptar")), Sub() editor.PerformButtonClick(editor.Properties.Buttons(0)))
+        Modal(ui, Sub(inner) inner.OnForm(Of Form)(Sub(f)
+                                                       Press(f, "Aceptar")
+                                                   End Sub), Sub() editor.PerformButtonClick(editor.Properties.Buttons(0)))
     End Sub
 
     ''' <summary>
@@ -81,6 +90,11 @@ Public Class WaybillEditorTests
             open()
             ui.Messages.AddRange(inner.Messages)
         End Using
+    End Sub
+
+    ''' <summary>Brings a tab page of the waybill to the front, as a click on its header does.</summary>
+    Private Shared Sub ShowTab(f As CartaPorteForm, page As String)
+        Part(Of DevExpress.XtraLayout.TabbedControlGroup)(f, "TabbedControlGroup3").SelectedTabPage = Part(Of DevExpress.XtraLayout.LayoutControlGroup)(f, page)
     End Sub
 
     Private Shared Sub Click(owner As Object, name As String)
@@ -103,19 +117,35 @@ Public Class WaybillEditorTests
                                          Part(Of ComboBox)(f, "SerieComboBox").SelectedIndex = 0
                                          Click(f, "AceptarSimpleButton")
                                      End Sub)
-        ui.OnForm(Of CartaPorteForm)(fill)
-        Return CLS_PerformOption.PerformFormNuevaPrefactura("5,1", "", eTipoTransporte.Autotransporte)
+        Dim failure As Exception = Nothing
+        ui.OnForm(Of CartaPorteForm)(Sub(f) Guard(f, Sub() fill(f), failure))
+        Dim result = CLS_PerformOption.PerformFormNuevaPrefactura("5,1", "", eTipoTransporte.Autotransporte)
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+        Return result
     End Function
+
+    ''' <summary>A check that fails inside a window's step closes the window; the caller raises it
+    ''' again once the window has returned.</summary>
+    Private Shared Sub Guard(f As Form, act As Action, ByRef failure As Exception)
+        Try
+            act()
+        Catch ex As Exception
+            failure = ex
+            f.Close()
+        End Try
+    End Sub
 
     ''' <summary>Opens a saved waybill as the host does (OperationId &gt; 0) and hands the form to read.</summary>
     Private Shared Sub Reopen(ui As UiDriver, serie As CLS_SerieInfo, id As Integer, read As Action(Of CartaPorteForm))
+        Dim failure As Exception = Nothing
         ui.OnForm(Of CartaPorteForm)(Sub(f)
-                                         read(f)
-                                         f.Close()
+                                         Guard(f, Sub() read(f), failure)
+                                         If f.Visible Then f.Close()
                                      End Sub)
         Using f As New CartaPorteForm With {.TipoTransporte = eTipoTransporte.Autotransporte, .OperationId = id, .SerieInfo = New CLS_SerieBAL().GetSerie(serie.Id)}
             f.ShowDialog()
         End Using
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
     Private Shared Sub FillHeader(ui As UiDriver, f As CartaPorteForm)
@@ -138,25 +168,200 @@ Public Class WaybillEditorTests
         Return CInt(SqlHelper.Scalar("SELECT MAX(Id) FROM eFact_Operacion"))
     End Function
 
+
+    Private Shared Sub FillLocations(ui As UiDriver, f As CartaPorteForm)
+        ShowTab(f, "UbicacionesLayoutControlGroup")
+        Dim origen = Part(Of CTRL_Ubicacion)(f, "CtrL_UbicacionOrigen")
+        Lookup(ui, origen, "IDUbicacionButtonEdit", "000001")
+        Part(Of DateEdit)(origen, "FechaHoraDateEdit").EditValue = New Date(2024, 5, 1, 8, 0, 0)
+        Dim destino = Part(Of CTRL_Ubicacion)(f, "CtrL_UbicacionDestino")
+        Lookup(ui, destino, "IDUbicacionButtonEdit", "000002")
+        Part(Of DateEdit)(destino, "FechaHoraDateEdit").EditValue = New Date(2024, 5, 2, 9, 30, 0)
+        Type(destino, "DistanciaRecorridaSpinEdit", "540")
+    End Sub
+
+    Private Shared Sub AddGoods(ui As UiDriver, f As CartaPorteForm)
+        ShowTab(f, "MercanciasLayoutControlGroup")
+        Modal(ui, Sub(inner) inner.OnForm(Of CartaPorteForm2)(Sub(m)
+                                                                  Lookup(inner, m, "BienesTransportadosButtonEdit", "50202306")
+                                                                  Type(m, "DescripcionTextEdit", "Refrescos en lata")
+                                                                  Type(m, "CantidadSpinEdit", "120")
+                                                                  Lookup(inner, m, "ClaveUnidadButtonEdit", "H87")
+                                                                  Type(m, "PesoEnKgSpinEdit", "480")
+                                                                  Type(m, "ValorMercanciaSpinEdit", "36000")
+                                                                  Lookup(inner, m, "MonedaButtonEdit", "MXN")
+                                                                  Click(m, "AceptarBarButtonItem")
+                                                              End Sub),
+              Sub() Click(f, "MercAgregarSimpleButton"))
+        Lookup(ui, f, "MercUnidadPesoButtonEdit", "KGM")
+        Type(f, "MercPesoBrutoTotalSpinEdit", "480")
+    End Sub
+
+    Private Shared Sub FillRoad(ui As UiDriver, f As CartaPorteForm)
+        Lookup(ui, f, "ATFPermSCTButtonEdit", "TPAF01")
+        Type(f, "ATFNumPermSCTTextEdit", "0X2XTXZ0X5X0X3X2X1X0")
+        Type(f, "ATFNombreAsegTextEdit", "Seguros del Bajío")
+        Type(f, "ATFNumPolizaSeguroTextEdit", "POL-778812")
+        Lookup(ui, f, "ATFConfigVehicularButtonEdit", "C2")
+        Type(f, "ATFPlacaVMTextEdit", "JAL4521")
+        Type(f, "ATFAnioModeloSpinEdit", "2019")
+        ShowTab(f, "TransporteLayoutControlGroup")
+        Modal(ui, Sub(inner) inner.OnForm(Of TrailerEditForm)(Sub(t)
+                                                                  Lookup(inner, t, "SubTipoRemolqueButtonEdit", "CTR002")
+                                                                  Type(t, "PlacaTextEdit", "REM1234")
+                                                                  Click(t, "AceptarBarButtonItem")
+                                                              End Sub),
+              Sub() Click(f, "ATFRemolquesAgregarSimpleButton"))
+        ShowTab(f, "FiguraTransporteLayoutControlGroup")
+        Modal(ui, Sub(inner) inner.OnForm(Of TransportFigureDialog)(Sub(d)
+                                                                        Lookup(inner, d, "RFCButtonEdit", "MOPJ")
+                                                                        Click(d, "AceptarBarButtonItem")
+                                                                    End Sub),
+              Sub() Click(f, "OperAgregarSimpleButton"))
+    End Sub
+
+    Private Shared Function SavedIds() As List(Of Integer)
+        Return SqlHelper.GetTable("SELECT Id FROM eFact_Operacion ORDER BY Id").Rows.Cast(Of DataRow)().Select(Function(r) CInt(r("Id"))).ToList()
+    End Function
+
+    Private Shared Function Rows(f As CartaPorteForm, grid As String) As Integer
+        Return DirectCast(Part(Of DevExpress.XtraGrid.GridControl)(f, grid).DataSource, ICollection).Count
+    End Function
+
 #End Region
 
     <Fact>
-    Public Sub Draft_SavedWithoutChecks_ReopensWithItsData()
+    Public Sub Waybill_DraftThenFinal_SavedThroughTheForm_ReopensWithWhatWasSaved()
         Dim serie = SetUpUserData()
         Using ui As New UiDriver()
+            ' Draft: only the header and one concept; nothing else is checked.
             NewWaybill(ui, Sub(f)
                                FillHeader(ui, f)
                                AddConcept(ui, f, "2", "1500", "16")
                                Modal(ui, Sub(inner) Return, Sub() Click(f, "GuardarBorradorBarButtonItem"))
                            End Sub)
-            Console.WriteLine(String.Join(" | ", ui.Messages))
-            Dim id = LastId()
-            Dim rfc As String = Nothing, total As String = Nothing
+            Dim id = SavedIds().Single()
+            Assert.Contains($"Borrador guardado correctamente: Id ({id})", ui.Messages)
+            Assert.Equal(1, CInt(SqlHelper.Scalar("SELECT IsDraft FROM eFact_Operacion WHERE Id=@p0", id)))
+
+            ' Reopened by its id, the draft shows its data; completed, it is saved for good.
             Reopen(ui, serie, id, Sub(f)
-                                      rfc = Text(f, "RFCReceptorButtonEdit")
-                                      total = Text(f, "TotalAPagarTextEdit")
+                                      Assert.Equal("XAXX010101000", Text(f, "RFCReceptorButtonEdit"))
+                                      Assert.Equal("Distribuidora del Centro SA de CV", Text(f, "RazonSocialTextEdit"))
+                                      Assert.Equal("Matriz Guadalajara", Text(f, "ExpedidoEnButtonEdit"))
+                                      Assert.Equal(1, Rows(f, "ConceptosGridControl"))
+                                      FillLocations(ui, f)
+                                      AddGoods(ui, f)
+                                      FillRoad(ui, f)
+                                      Modal(ui, Sub(inner) Return, Sub() Click(f, "GuardarBarButtonItem"))
                                   End Sub)
-            Console.WriteLine(rfc & " " & total & " | " & String.Join(" | ", ui.Messages))
+            Assert.Contains($"Operación guardada correctamente: Id ({id})", ui.Messages)
+            Assert.Equal(id, SavedIds().Single())
+            Assert.Equal(0, CInt(SqlHelper.Scalar("SELECT IsDraft FROM eFact_Operacion WHERE Id=@p0", id)))
+
+            Reopen(ui, serie, id, Sub(f)
+                                      Dim origen = Part(Of CTRL_Ubicacion)(f, "CtrL_UbicacionOrigen")
+                                      Dim destino = Part(Of CTRL_Ubicacion)(f, "CtrL_UbicacionDestino")
+                                      Assert.Equal("000001", Text(origen, "IDUbicacionButtonEdit"))
+                                      Assert.Equal("JAL", Text(origen, "EstadoButtonEdit"))
+                                      Assert.Equal("000002", Text(destino, "IDUbicacionButtonEdit"))
+                                      Assert.Equal(540D, Part(Of SpinEdit)(f, "TotalDIstanciaRecorridaSpinEdit").Value)
+                                      Assert.Equal(1, Rows(f, "MercanciasGridControl"))
+                                      Assert.Equal("KGM", Text(f, "MercUnidadPesoButtonEdit"))
+                                      Assert.Equal("TPAF01", Text(f, "ATFPermSCTButtonEdit"))
+                                      Assert.Equal("JAL4521", Text(f, "ATFPlacaVMTextEdit"))
+                                      Assert.Equal(1, Rows(f, "ATFRemolquesGridControl"))
+                                      Assert.Equal(1, Rows(f, "OperadoresGridControl"))
+                                  End Sub)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Guardar_RequiredFieldLeftEmpty_IsRefusedWithItsMessage_AndNothingIsSaved()
+        SetUpUserData()
+        Using ui As New UiDriver()
+            NewWaybill(ui, Sub(f)
+                               FillHeader(ui, f)
+                               Type(f, "CorreoTextEdit", "")
+                               Modal(ui, Sub(inner) Return, Sub() Click(f, "GuardarBarButtonItem"))
+                               Assert.True(f.Visible)
+                               f.Close()
+                           End Sub)
+            Assert.Contains("El campo [Correo] es obligatorio.", ui.Messages)
+            Assert.Empty(SavedIds())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CatalogKeyThatDoesNotExist_IsRefusedOnLeaveAndOnSave()
+        SetUpUserData()
+        Dim onLeave As String = Nothing, focused As Boolean
+        Using ui As New UiDriver()
+            NewWaybill(ui, Sub(f)
+                               FillHeader(ui, f)
+                               Dim codigoPostal = Part(Of ButtonEdit)(f, "CodigoPostalButtonEdit")
+                               Type(f, "CodigoPostalButtonEdit", "99999")
+                               codigoPostal.DoValidate()
+                               onLeave = codigoPostal.ErrorText
+                               Modal(ui, Sub(inner) Return, Sub() Click(f, "GuardarBarButtonItem"))
+                               focused = f.ActiveControl Is codigoPostal
+                               Type(f, "CodigoPostalButtonEdit", "06000")
+                               f.Close()
+                           End Sub)
+            Assert.Equal("La clave ""99999"" no existe en el catálogo.", onLeave)
+            Assert.Contains("El valor del campo [Código Postal] no es válido: La clave ""99999"" no existe en el catálogo.", ui.Messages)
+            Assert.True(focused)
+            Assert.Empty(SavedIds())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Concepts_AddEditDelete_KeepTheTotals()
+        SetUpUserData()
+        Dim totals As New List(Of String)
+        Using ui As New UiDriver()
+            NewWaybill(ui, Sub(f)
+                               Dim read = Sub() totals.Add(String.Join(" ", {"SubtotalTextEdit", "IVACalculadoTextEdit", "TotalAPagarTextEdit"}.Select(Function(n) Part(Of SpinEdit)(f, n).Value.ToString("0.00", Globalization.CultureInfo.InvariantCulture))))
+                               AddConcept(ui, f, "2", "1500", "16")
+                               AddConcept(ui, f, "1", "500", "0")
+                               read()
+                               ' The second line is edited to 3 x 500 with 16 % VAT, then the first is deleted.
+                               Part(Of DevExpress.XtraGrid.Views.Grid.GridView)(f, "ConceptosGridView").FocusedRowHandle = 1
+                               Modal(ui, Sub(inner) inner.OnForm(Of ConceptoForm)(Sub(c)
+                                                                                      Type(c, "CantidadSpinEdit", "3")
+                                                                                      Type(c, "IVAPorcientoSpinEdit", "16")
+                                                                                      Click(c, "AceptarBarButtonItem")
+                                                                                  End Sub),
+                                     Sub() Click(f, "ConcEditarSimpleButton"))
+                               read()
+                               Part(Of DevExpress.XtraGrid.Views.Grid.GridView)(f, "ConceptosGridView").FocusedRowHandle = 0
+                               Modal(ui, Sub(inner) Return, Sub() Click(f, "ConcBorrarSimpleButton"))
+                               read()
+                               f.Close()
+                           End Sub)
+        End Using
+        Assert.Equal({"3500.00 480.00 3980.00", "4500.00 720.00 5220.00", "1500.00 240.00 1740.00"}, totals)
+    End Sub
+
+    <Fact>
+    Public Sub EntryOrExit_SurvivesAReload()
+        Dim serie = SetUpUserData()
+        Using ui As New UiDriver()
+            For Each direction In {1, 0}
+                NewWaybill(ui, Sub(f)
+                                   FillHeader(ui, f)
+                                   Part(Of CheckEdit)(f, "TranspInternacionalCheckEdit").Checked = True
+                                   Part(Of ComboBoxEdit)(f, "EntradaSalidaComboBoxEdit").SelectedIndex = direction
+                                   Lookup(ui, f, "ViaEntradaSalidaButtonEdit", "01")
+                                   Modal(ui, Sub(inner) Return, Sub() Click(f, "GuardarBorradorBarButtonItem"))
+                               End Sub)
+                Dim shown As String = Nothing
+                Reopen(ui, serie, SavedIds().Last(), Sub(f)
+                                                         Assert.True(Part(Of CheckEdit)(f, "TranspInternacionalCheckEdit").Checked)
+                                                         shown = Part(Of ComboBoxEdit)(f, "EntradaSalidaComboBoxEdit").Text
+                                                     End Sub)
+                Assert.Equal(If(direction = 1, "Salida", "Entrada"), shown)
+            Next
         End Using
     End Sub
 
