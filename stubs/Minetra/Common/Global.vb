@@ -11,9 +11,15 @@ Namespace LORVAVEX.PROCNASA
             Private Sub New()
             End Sub
 
-            ''' <summary>The licence serial of this installation (appSetting "LicenseSerial").</summary>
+            ''' <summary>
+            ''' The licence serial of this installation (appSetting "LicenseSerial"); the environment
+            ''' variable CARTAPORTE_LICENSE, when set, takes its place, as CARTAPORTE_CONNECTION does
+            ''' for the connection string.
+            ''' </summary>
             Public Shared ReadOnly Property LicenseSerial As String
                 Get
+                    Dim fromEnvironment As String = Environment.GetEnvironmentVariable("CARTAPORTE_LICENSE")
+                    If Not String.IsNullOrEmpty(fromEnvironment) Then Return fromEnvironment
                     Return If(ConfigurationManager.AppSettings("LicenseSerial"), String.Empty)
                 End Get
             End Property
