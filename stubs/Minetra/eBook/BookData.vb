@@ -33,10 +33,12 @@ Namespace LORVAVEX.MINETRA.WinForms.eBook
             For Each row As DataRow In table.Rows.Cast(Of DataRow).ToList()
                 Select Case row.RowState
                     Case DataRowState.Added
+                        ' Fields left empty are not named, so the table's defaults apply to them.
+                        Dim given = data.Where(Function(c) Not row.IsNull(c)).ToList()
                         Dim sql As String = String.Format("INSERT INTO {0} ({1}) VALUES ({2})", name,
-                            String.Join(", ", data.Select(Function(c) CLS_Book.Quote(c.ColumnName))),
-                            String.Join(", ", data.Select(Function(c, i) "@p" & i)))
-                        row(key) = SqlHelper.Insert(sql, data.Select(Function(c) row(c)).ToArray())
+                            String.Join(", ", given.Select(Function(c) CLS_Book.Quote(c.ColumnName))),
+                            String.Join(", ", given.Select(Function(c, i) "@p" & i)))
+                        row(key) = SqlHelper.Insert(sql, given.Select(Function(c) row(c)).ToArray())
                     Case DataRowState.Modified
                         Dim values As New List(Of Object) From {row(key, DataRowVersion.Original)}
                         values.AddRange(data.Select(Function(c) row(c)))
