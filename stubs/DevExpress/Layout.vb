@@ -349,6 +349,8 @@ Namespace DevExpress.XtraLayout
             Try
                 _captions.Clear() : _frames.Clear() : _tabs.Clear()
                 Dim placed As New HashSet(Of Control)
+                ' Hidden items too, so that showing one later arranges the layout again.
+                For Each it In AllItems(_root) : it.Owner = Me : Next
                 Dim width = ClientSize.Width - If(VerticalScroll.Visible, 0, SystemInformation.VerticalScrollBarWidth)
                 Dim h = Place(_root, New Rectangle(0, 0, Math.Max(width, 50), 0), True, True, placed, True)
                 For Each it In AllItems(_root).OfType(Of LayoutControlItem)()

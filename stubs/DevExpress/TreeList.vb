@@ -27,6 +27,7 @@ Namespace DevExpress.XtraTreeList.Nodes
     Public Class TreeListNode
         Friend ReadOnly Node As TreeNode
         Friend ReadOnly Values As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
+        Friend Columns As List(Of TreeListColumn)
         Private _state As CheckState
 
         Friend Sub New(id As Integer, parent As TreeListNode, text As String)
@@ -76,17 +77,24 @@ Namespace DevExpress.XtraTreeList.Nodes
             For Each n In Nodes : n.UncheckAll() : Next
         End Sub
 
+        ''' <summary>The first column's value is the node's text.</summary>
         Public Sub SetValue(column As Object, value As Object)
-            Dim key = If(TypeOf column Is TreeListColumn, DirectCast(column, TreeListColumn).FieldName, Convert.ToString(column))
+            Dim key = KeyOf(column)
             Values(key) = value
-            If Values.Keys.First() = key Then Node.Text = Convert.ToString(value)
+            If key = KeyOf(0) Then Node.Text = Convert.ToString(value)
         End Sub
 
         Public Function GetValue(column As Object) As Object
-            Dim key = If(TypeOf column Is TreeListColumn, DirectCast(column, TreeListColumn).FieldName, Convert.ToString(column))
             Dim v As Object = Nothing
-            Values.TryGetValue(key, v)
+            Values.TryGetValue(KeyOf(column), v)
             Return v
+        End Function
+
+        ''' <summary>A column is named by itself, its field name or its index.</summary>
+        Private Function KeyOf(column As Object) As String
+            If TypeOf column Is TreeListColumn Then Return DirectCast(column, TreeListColumn).FieldName
+            If TypeOf column Is Integer AndAlso Columns IsNot Nothing AndAlso CInt(column) >= 0 AndAlso CInt(column) < Columns.Count Then Return Columns(CInt(column)).FieldName
+            Return Convert.ToString(column)
         End Function
 
         Public Sub Expand()
@@ -194,9 +202,9 @@ Namespace DevExpress.XtraTreeList
         ''' array of column values or a single value.</summary>
         Public Function AppendNode(nodeData As Object, parentNodeId As Integer, imageIndex As Integer, selectImageIndex As Integer,
                                    stateImageIndex As Integer, checkState As CheckState, checkBoxStyle As NodeCheckBoxStyle, tag As Object) As TreeListNode
-            Dim values = If(TryCast(nodeData, Object()), New Object() {nodeData})
+            Dim values = If(TryCast(nodeData, Object()), If(nodeData Is Nothing, New Object() {}, New Object() {nodeData}))
             Dim parent = If(parentNodeId >= 0 AndAlso parentNodeId < _all.Count, _all(parentNodeId), Nothing)
-            Dim n As New TreeListNode(_all.Count, parent, If(values.Length > 0, Convert.ToString(values(0)), ""))
+            Dim n As New TreeListNode(_all.Count, parent, If(values.Length > 0, Convert.ToString(values(0)), "")) With {.Columns = Columns}
             For i = 0 To values.Length - 1
                 n.Values(If(i < Columns.Count, Columns(i).FieldName, i.ToString())) = values(i)
             Next
