@@ -156,6 +156,11 @@ CREATE TABLE IF NOT EXISTS eFact_OperacionDetalle (
   KEY IX_eFact_OperacionDetalle_Operacion (OperacionId)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
+-- The host's filters over the operations book name the document number NUM_DOC and the issued
+-- mark isGenerated (the captures' FILTER_PREFACTURAS_<SERIE>); the database computes both.
+ALTER TABLE eFact_Operacion ADD COLUMN IF NOT EXISTS NUM_DOC INT AS (Id) VIRTUAL;
+ALTER TABLE eFact_Operacion ADD COLUMN IF NOT EXISTS isGenerated TINYINT AS (UUID IS NOT NULL) VIRTUAL;
+
 -- The book of the operations, which a series names as its BookId.
 INSERT IGNORE INTO eBook_Books (Name, Description, HeaderTableName, KeyField) VALUES
   ('eFact_Operacion', 'Operaciones (prefacturas)', 'eFact_Operacion', 'Id');

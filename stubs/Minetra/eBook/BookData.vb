@@ -17,8 +17,11 @@ Namespace LORVAVEX.MINETRA.WinForms.eBook
             Dim sql As String = "SELECT * FROM " & CLS_Book.Quote(book.HeaderTableName) & If(String.IsNullOrEmpty(where), "", " WHERE " & where) & " ORDER BY " & CLS_Book.Quote(book.KeyField)
             Dim table As DataTable = SqlHelper.GetTable(sql, values)
             table.TableName = book.HeaderTableName
+            ' Columns the database computes (generated columns) are shown but never written.
+            Dim computed As New HashSet(Of String)(SqlHelper.GetTable("SELECT COLUMN_NAME FROM information_schema.COLUMNS WHERE TABLE_SCHEMA = DATABASE() AND TABLE_NAME = @p0 AND IS_GENERATED = 'ALWAYS'",
+                                                                      book.HeaderTableName).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))), StringComparer.OrdinalIgnoreCase)
             For Each c As DataColumn In table.Columns
-                c.ReadOnly = False
+                c.ReadOnly = computed.Contains(c.ColumnName)
                 c.AllowDBNull = True
                 c.MaxLength = -1
             Next
@@ -28,17 +31,20 @@ Namespace LORVAVEX.MINETRA.WinForms.eBook
         ''' <summary>Writes added, changed and deleted rows; new rows get the key the database gave them.</summary>
         Public Shared Sub Save(book As CLS_BookInfo, table As DataTable)
             Dim key As String = book.KeyField
-            Dim data = table.Columns.Cast(Of DataColumn).Where(Function(c) Not String.Equals(c.ColumnName, key, StringComparison.OrdinalIgnoreCase)).ToList()
+            Dim data = table.Columns.Cast(Of DataColumn).Where(Function(c) Not c.ReadOnly AndAlso Not String.Equals(c.ColumnName, key, StringComparison.OrdinalIgnoreCase)).ToList()
             Dim name As String = CLS_Book.Quote(book.HeaderTableName)
             For Each row As DataRow In table.Rows.Cast(Of DataRow).ToList()
                 Select Case row.RowState
                     Case DataRowState.Added
-                        ' Fields left empty are not named, so the table's defaults apply to them.
+                        ' Fields left empty are not named, so the table's defaults apply to them. A key
+                        ' given (a detail keyed by its header's id) is written; else the database gives it.
                         Dim given = data.Where(Function(c) Not row.IsNull(c)).ToList()
+                        If Not row.IsNull(key) Then given.Add(table.Columns(key))
                         Dim sql As String = String.Format("INSERT INTO {0} ({1}) VALUES ({2})", name,
                             String.Join(", ", given.Select(Function(c) CLS_Book.Quote(c.ColumnName))),
                             String.Join(", ", given.Select(Function(c, i) "@p" & i)))
-                        row(key) = SqlHelper.Insert(sql, given.Select(Function(c) row(c)).ToArray())
+                        Dim newKey As Integer = SqlHelper.Insert(sql, given.Select(Function(c) row(c)).ToArray())
+                        If row.IsNull(key) Then row(key) = newKey
                     Case DataRowState.Modified
                         Dim values As New List(Of Object) From {row(key, DataRowVersion.Original)}
                         values.AddRange(data.Select(Function(c) row(c)))
@@ -79,7 +85,7 @@ Namespace LORVAVEX.MINETRA.WinForms.eBook
                 If c.DataType Is GetType(Boolean) Then
                     editor = New CheckBox With {.Checked = Not row.IsNull(c) AndAlso CBool(row(c))}
                 Else
-                    editor = New TextBox With {.Text = If(row.IsNull(c), "", If(c.DataType Is GetType(DateTime), CDate(row(c)).ToString("yyyy-MM-dd HH:mm:ss"), Convert.ToString(row(c))))}
+                    editor = New TextBox With {.Text = If(row.IsNull(c), "", If(c.DataType Is GetType(DateTime), CDate(row(c)).ToString("yyyy-MM-dd HH:mm:ss"), Convert.ToString(row(c)))), .ReadOnly = c.ReadOnly}
                 End If
                 editor.Name = c.ColumnName
                 editor.Dock = DockStyle.Fill
@@ -99,6 +105,7 @@ Namespace LORVAVEX.MINETRA.WinForms.eBook
         Public Sub StoreRow()
             For Each pair In editors
                 Dim c As DataColumn = row.Table.Columns(pair.Key)
+                If c.ReadOnly Then Continue For
                 Dim check = TryCast(pair.Value, CheckBox)
                 Dim value As Object
                 If check IsNot Nothing Then
