@@ -1,5 +1,6 @@
 ' Stands in for the DevExpress control suite (DevExpress.XtraTab): a tab control whose pages can be
 ' hidden (PageVisible) or disabled (PageEnabled); the page headers are a ToolStrip.
+Imports System.ComponentModel
 Imports System.Drawing
 Imports System.Windows.Forms
 
@@ -61,6 +62,11 @@ Namespace DevExpress.XtraTab
 
     Public Class XtraTabControl
         Inherits UserControl
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Private ReadOnly _headers As New ToolStrip With {.Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden, .RenderMode = ToolStripRenderMode.System}
         Friend ReadOnly Body As New Panel With {.Dock = DockStyle.Fill, .BorderStyle = BorderStyle.FixedSingle}
         Private _selected As XtraTabPage
