@@ -124,9 +124,9 @@ Partial Public Class InterfaceConfigForm
                 If Me.FormIsValid Then
                     ' The database connection is stored only for these three interface types. For
                     ' other types, values entered in the connection control are not saved.
-                    If (InterfazConfig.InterfaseType = LORVAVEX.MINETRA.Satelites.Facturak.CLS_ConfiguracionInfo.eInterfaseType.eInterfaseTypeGenericSQL_Dos) _
-                       OrElse (InterfazConfig.InterfaseType = LORVAVEX.MINETRA.Satelites.Facturak.CLS_ConfiguracionInfo.eInterfaseType.eInterfaseTypeGenericSQL_Uno) _
-                       OrElse (InterfazConfig.InterfaseType = LORVAVEX.MINETRA.Satelites.Facturak.CLS_ConfiguracionInfo.eInterfaseType.eInterfaseTypeXML_SONDAR) Then
+                    If (InterfazConfig.InterfaseType = LORVAVEX.MINETRA.Satelites.Facturak.CLS_ConfiguracionInfo.eInterfaseType.SQLGeneric) _
+                       OrElse (InterfazConfig.InterfaseType = LORVAVEX.MINETRA.Satelites.Facturak.CLS_ConfiguracionInfo.eInterfaseType.SQLGenericv1_0) _
+                       OrElse (InterfazConfig.InterfaseType = LORVAVEX.MINETRA.Satelites.Facturak.CLS_ConfiguracionInfo.eInterfaseType.SQLGenericv2_0Ver3_2) Then
                         '--ahora salvamos lo correspondiente a la Interfase
                         Me.InterfaseCtrL_SQLDatabaseConnectionXtraUserControl.Save()
                     End If

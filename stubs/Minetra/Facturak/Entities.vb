@@ -227,9 +227,6 @@ Namespace LORVAVEX.MINETRA.Satelites.Facturak
             SQLGenericv1_0 = 2
             SQLGenericv2_0Ver3_2 = 3
             eWebServices = 4
-            eInterfaseTypeGenericSQL_Uno = 5
-            eInterfaseTypeGenericSQL_Dos = 6
-            eInterfaseTypeXML_SONDAR = 7
         End Enum
 
         Public Enum eImportProcess
