@@ -55,8 +55,14 @@ Public Class EdiImportTests
     ''' <summary>Answers the host's file or folder picker (a Mono common dialog) with a path.</summary>
     Private Shared Sub AnswerPicker(dialogForm As Form, path As String)
         Dim owner As Object = dialogForm.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialogForm)
-        If TypeOf owner Is FolderBrowserDialog Then CType(owner, FolderBrowserDialog).SelectedPath = path Else CType(owner, FileDialog).FileName = path
-        dialogForm.DialogResult = DialogResult.OK
+        If TypeOf owner Is FolderBrowserDialog Then
+            CType(owner, FolderBrowserDialog).SelectedPath = path
+            dialogForm.DialogResult = DialogResult.OK
+        Else
+            ' The file dialog takes what is typed in its file-name box when Open is pressed.
+            dialogForm.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+            dialogForm.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
+        End If
     End Sub
 
     <Fact>
