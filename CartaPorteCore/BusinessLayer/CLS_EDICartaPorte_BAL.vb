@@ -87,7 +87,8 @@ Namespace BusinessLayer
             SetValue(row, "S_ResidenciaFiscal", origen?.ResidenciaFiscal)
             SetValue(row, "S_PaisOrigen", origen?.Domicilio?.Pais)
             SetValue(row, "S_PaisDestino", destino?.Domicilio?.Pais)
-            SetValue(row, "S_TranspInternacional", If(cp.TransporteInternacional, "Sí", "No"))
+            ' The grid shows this column with a check editor whose checked value is "0" (unchecked "1").
+            SetValue(row, "S_TranspInternacional", If(cp.TransporteInternacional, "0", "1"))
             Dim entrada As Boolean = cp.EntradaSalidaMercancia = eEntradaSalidaMercancia.Entrada
             Dim salida As Boolean = cp.EntradaSalidaMercancia = eEntradaSalidaMercancia.Salida
             SetValue(row, "S_EntradaMercancia", If(entrada, "Sí", "No"))
