@@ -43,8 +43,9 @@ Public NotInheritable Class UiDriver
             handled.Add(f)
             Dim stepAction = steps(stepIndex).Value
             steps.RemoveAt(stepIndex)
-            ' The timer keeps ticking inside any dialog that the step opens, so it is answered too.
-            stepAction(f)
+            ' Posted, not run inside Tick: Mono raises no Tick while one runs, and the step may open
+            ' dialogs of its own that the timer must answer.
+            f.BeginInvoke(stepAction, f)
         Next
     End Sub
 
