@@ -7,7 +7,7 @@ export MONO_IOMAP=all
 bash scripts/setup-db.sh
 dotnet build CartaPorte.sln -nologo -v q
 set +e
-xvfb-run -a -s "-screen 0 1280x1024x24" dotnet test CartaPorte.sln --no-build -nologo 2>&1 | tee /tmp/cartaporte-test.log
+timeout 2400 xvfb-run -a -s "-screen 0 1280x1024x24" dotnet test CartaPorte.sln --no-build -nologo --logger "console;verbosity=normal" 2>&1 | tee /tmp/cartaporte-test.log
 rc=${PIPESTATUS[0]}
 set -e
 summary=$(grep -E "Failed: +[0-9]+, Passed: +[0-9]+" /tmp/cartaporte-test.log | tail -1)
