@@ -1,6 +1,7 @@
 ' Stands in for the DevExpress control suite (DevExpress.XtraGrid): the grid control, its grid view
 ' and columns. A Windows Forms DataGridView shows the DataSource (DataTable, DataView, lists,
-' BindingSource) through the view's columns (FieldName, Caption, Visible, VisibleIndex, format);
+' BindingSource) through the view's columns (FieldName, Caption, Visible, VisibleIndex, format, check
+' values) and the preview field's text under each row;
 ' a row handle is the DataGridView row index.
 Imports System.ComponentModel
 Imports System.Drawing
@@ -103,7 +104,7 @@ Namespace DevExpress.XtraGrid
             Dim start = If(Grid.CurrentRow Is Nothing, -1, Grid.CurrentRow.Index)
             For k = 1 To Grid.Rows.Count
                 Dim row = Grid.Rows((start + k) Mod Grid.Rows.Count)
-                If row.Cells.Cast(Of DataGridViewCell)().Any(Function(c) Convert.ToString(c.FormattedValue).IndexOf(text, StringComparison.CurrentCultureIgnoreCase) >= 0) Then
+                If row.Cells.Cast(Of DataGridViewCell)().Any(Function(c) c.Visible AndAlso Convert.ToString(c.FormattedValue).IndexOf(text, StringComparison.CurrentCultureIgnoreCase) >= 0) Then
                     Dim col = Grid.Columns.Cast(Of DataGridViewColumn)().FirstOrDefault(Function(c) c.Visible)
                     If col IsNot Nothing Then Grid.CurrentCell = row.Cells(col.Index)
                     Return
@@ -135,17 +136,55 @@ Namespace DevExpress.XtraGrid.Columns
         Public Property Name As String = ""
         Public Property FieldName As String = ""
         Public Property Caption As String = ""
-        Public Property Visible As Boolean
-        Public Property VisibleIndex As Integer = -1
         Public Property Width As Integer = 75
         Public Property ColumnEdit As RepositoryItem
         Public ReadOnly Property DisplayFormat As New FormatInfo
         Public ReadOnly Property OptionsColumn As New OptionsColumn
         Public ReadOnly Property Summary As New GridColumnSummary
+        Private _visibleIndex As Integer = -1
+        Friend Property View As GridView
+
+        ''' <summary>A column is shown while it has a visible index; showing a hidden one puts it at the end.</summary>
+        Public Property Visible As Boolean
+            Get
+                Return _visibleIndex >= 0
+            End Get
+            Set(value As Boolean)
+                If value = Visible Then Return
+                If Not value OrElse View Is Nothing Then
+                    VisibleIndex = If(value, 0, -1)
+                Else
+                    VisibleIndex = View.Columns.Max(Function(c) c.VisibleIndex) + 1
+                End If
+            End Set
+        End Property
+
+        ''' <summary>The place among the shown columns; -1 hides the column. A view that shows data
+        ''' shows the change at once.</summary>
+        Public Property VisibleIndex As Integer
+            Get
+                Return _visibleIndex
+            End Get
+            Set(value As Integer)
+                _visibleIndex = Math.Max(-1, value)
+                View?.ShowColumns()
+            End Set
+        End Property
     End Class
 
     Public Class GridColumnCollection
         Inherits System.Collections.ObjectModel.Collection(Of GridColumn)
+        Private ReadOnly _view As GridView
+
+        Friend Sub New(view As GridView)
+            _view = view
+        End Sub
+
+        Protected Overrides Sub InsertItem(index As Integer, item As GridColumn)
+            MyBase.InsertItem(index, item)
+            item.View = _view
+        End Sub
+
         Public Sub AddRange(columns As GridColumn())
             For Each c In columns : Add(c) : Next
         End Sub
@@ -208,10 +247,20 @@ Namespace DevExpress.XtraGrid.Views.Grid
     End Class
 
     Public Class GridOptionsView
+        Private _showPreview As Boolean
+        Friend Event Changed As EventHandler
         Public Property ColumnAutoWidth As Boolean = True
         Public Property ShowFooter As Boolean
         Public Property ShowGroupPanel As Boolean = True
         Public Property ShowPreview As Boolean
+            Get
+                Return _showPreview
+            End Get
+            Set(value As Boolean)
+                _showPreview = value
+                RaiseEvent Changed(Me, EventArgs.Empty)
+            End Set
+        End Property
     End Class
 
     Public Class GridViewAppearances
@@ -238,12 +287,27 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Event CustomColumnDisplayText As CustomColumnDisplayTextEventHandler
         Private _grid As GridControl
 
-        Public ReadOnly Property Columns As New GridColumnCollection
+        Public ReadOnly Property Columns As New GridColumnCollection(Me)
         Public ReadOnly Property OptionsBehavior As New OptionsBehavior
         Public ReadOnly Property OptionsMenu As New OptionsMenu
         Public ReadOnly Property OptionsView As New GridOptionsView
         Public ReadOnly Property Appearance As New GridViewAppearances
-        Public Property PreviewFieldName As String = ""
+        Private _previewFieldName As String = ""
+
+        Public Sub New()
+            AddHandler OptionsView.Changed, Sub() ShowPreviewRows()
+        End Sub
+
+        ''' <summary>The field whose text OptionsView.ShowPreview shows under each row.</summary>
+        Public Property PreviewFieldName As String
+            Get
+                Return _previewFieldName
+            End Get
+            Set(value As String)
+                _previewFieldName = If(value, "")
+                ShowPreviewRows()
+            End Set
+        End Property
 
         Public Overrides Property GridControl As GridControl
             Get
@@ -277,6 +341,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             AddHandler g.CellFormatting, AddressOf GridCellFormatting
             AddHandler g.CellPainting, AddressOf GridCellPainting
             AddHandler g.DataError, AddressOf GridDataError
+            AddHandler g.RowPostPaint, AddressOf GridRowPostPaint
         End Sub
 
         Private Sub Unhook(g As DataGridView)
@@ -284,6 +349,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             RemoveHandler g.CellFormatting, AddressOf GridCellFormatting
             RemoveHandler g.CellPainting, AddressOf GridCellPainting
             RemoveHandler g.DataError, AddressOf GridDataError
+            RemoveHandler g.RowPostPaint, AddressOf GridRowPostPaint
         End Sub
 
         ''' <summary>Builds the grid's columns from this view's columns (or from the data when the
@@ -297,7 +363,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             g.AutoSizeColumnsMode = If(OptionsView.ColumnAutoWidth, DataGridViewAutoSizeColumnsMode.Fill, DataGridViewAutoSizeColumnsMode.None)
             Dim src = _grid.DataSource
             If src Is Nothing Then Return
-            Dim cols = Columns.Where(Function(c) c.Visible OrElse c.VisibleIndex >= 0).OrderBy(Function(c) c.VisibleIndex).ToList()
+            ' Hidden columns are built too (after the shown ones), so that showing one needs no new binding.
+            Dim cols = Columns.OrderBy(Function(c) If(c.Visible, c.VisibleIndex, Integer.MaxValue)).ToList()
             Dim fields = ListBindingHelper.GetListItemProperties(src)
             If Columns.Count = 0 Then
                 g.AutoGenerateColumns = True
@@ -306,7 +373,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 For Each c In cols
                     Dim dc As DataGridViewColumn
                     Dim fieldType = fields.Find(c.FieldName, True)?.PropertyType
-                    If TypeOf c.ColumnEdit Is RepositoryItemCheckEdit OrElse fieldType Is GetType(Boolean) Then
+                    Dim check = TryCast(c.ColumnEdit, RepositoryItemCheckEdit)
+                    If check IsNot Nothing Then
+                        dc = New DataGridViewCheckBoxColumn With {.TrueValue = check.ValueChecked, .FalseValue = check.ValueUnchecked, .IndeterminateValue = check.ValueGrayed}
+                    ElseIf fieldType Is GetType(Boolean) Then
                         dc = New DataGridViewCheckBoxColumn
                     ElseIf TypeOf c.ColumnEdit Is RepositoryItemPictureEdit OrElse fieldType Is GetType(Byte()) Then
                         dc = New DataGridViewImageColumn With {.ImageLayout = DataGridViewImageCellLayout.Zoom}
@@ -318,6 +388,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                     dc.HeaderText = If(c.Caption <> "", c.Caption, c.FieldName)
                     dc.Tag = c
                     dc.Width = c.Width
+                    dc.Visible = c.Visible
                     dc.MinimumWidth = 20
                     dc.ReadOnly = Not c.OptionsColumn.AllowEdit OrElse c.OptionsColumn.ReadOnly
                     dc.DefaultCellStyle.Format = c.DisplayFormat.CellFormat
@@ -326,6 +397,62 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 Next
             End If
             g.DataSource = src
+            ShowPreviewRows()
+        End Sub
+
+        ''' <summary>Shows the columns that are visible now and hides the rest. A shown column out of
+        ''' its visible order gets the columns built again (Mono's grid moves no column reliably).</summary>
+        Friend Sub ShowColumns()
+            Dim g = Dgv
+            If g Is Nothing Then Return
+            Dim built = g.Columns.Cast(Of DataGridViewColumn)().Where(Function(dc) TypeOf dc.Tag Is GridColumn).ToList()
+            For Each dc In built
+                dc.Visible = DirectCast(dc.Tag, GridColumn).Visible
+            Next
+            Dim shown = built.Where(Function(dc) dc.Visible).OrderBy(Function(dc) dc.DisplayIndex).Select(Function(dc) DirectCast(dc.Tag, GridColumn)).ToList()
+            If Not shown.SequenceEqual(shown.OrderBy(Function(c) c.VisibleIndex)) Then Bind()
+        End Sub
+
+        ''' <summary>The height of the text under each row that the preview shows, 0 without preview.</summary>
+        Private Function PreviewHeight(g As DataGridView) As Integer
+            Return If(OptionsView.ShowPreview AndAlso PreviewFieldName <> "", 2 * g.Font.Height + 6, 0)
+        End Function
+
+        ''' <summary>Makes the rows tall enough for the preview text (drawn in GridRowPostPaint) and
+        ''' keeps the cells' own content above it.</summary>
+        Private Sub ShowPreviewRows()
+            Dim g = Dgv
+            If g Is Nothing Then Return
+            Dim extra = PreviewHeight(g)
+            g.RowsDefaultCellStyle.Padding = New Padding(0, 0, 0, extra)
+            g.RowTemplate.Height = g.Font.Height + 9 + extra
+            For Each row As DataGridViewRow In g.Rows
+                row.Height = g.RowTemplate.Height
+            Next
+            g.Invalidate()
+        End Sub
+
+        Private Sub GridRowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs)
+            Dim g = Dgv
+            Dim extra = PreviewHeight(g)
+            If extra = 0 OrElse e.RowIndex < 0 Then Return
+            Dim left = e.RowBounds.X + If(g.RowHeadersVisible, g.RowHeadersWidth, 0)
+            Dim columnsWidth = g.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).Sum(Function(c) c.Width)
+            Dim width = Math.Min(columnsWidth - g.HorizontalScrollingOffset, e.RowBounds.Right - left)
+            Dim r As New Rectangle(left, e.RowBounds.Bottom - extra, width, extra - 1)
+            Dim rs As New RowStyleEventArgs(e.RowIndex)
+            RaiseEvent RowStyle(Me, rs)
+            Dim selected = (e.State And DataGridViewElementStates.Selected) <> 0
+            Dim back = If(selected, e.InheritedRowStyle.SelectionBackColor, If(rs.Appearance.BackColor.IsEmpty, e.InheritedRowStyle.BackColor, rs.Appearance.BackColor))
+            Dim fore = If(selected, e.InheritedRowStyle.SelectionForeColor, Color.RoyalBlue)
+            If back.IsEmpty Then back = If(selected, SystemColors.Highlight, g.BackgroundColor)
+            If fore.IsEmpty Then fore = SystemColors.HighlightText
+            Using brush As New SolidBrush(back)
+                e.Graphics.FillRectangle(brush, r)
+            End Using
+            Dim text = Convert.ToString(GetRowCellValue(e.RowIndex, PreviewFieldName))
+            TextRenderer.DrawText(e.Graphics, text, g.Font, Rectangle.Inflate(r, -6, -1), fore,
+                                  TextFormatFlags.Left Or TextFormatFlags.Top Or TextFormatFlags.WordBreak)
         End Sub
 
         Private Function ColumnOf(dc As DataGridViewColumn) As GridColumn
@@ -360,10 +487,25 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End If
         End Sub
 
-        ''' <summary>Progress bar cells draw their percentage as a bar.</summary>
+        ''' <summary>Check-edit cells draw a box ticked by the editor's values (above any preview text);
+        ''' progress bar cells draw their percentage as a bar.</summary>
         Private Sub GridCellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs)
             If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
             Dim col = TryCast(Dgv.Columns(e.ColumnIndex).Tag, GridColumn)
+            Dim check = TryCast(col?.ColumnEdit, RepositoryItemCheckEdit)
+            If check IsNot Nothing Then
+                e.Paint(e.ClipBounds, DataGridViewPaintParts.All And Not DataGridViewPaintParts.ContentForeground)
+                Dim area = e.CellBounds
+                area.Height -= e.CellStyle.Padding.Bottom
+                Dim box As New Rectangle(area.X + (area.Width - 13) \ 2, area.Y + (area.Height - 13) \ 2, 13, 13)
+                Select Case check.CheckStateOf(e.Value)
+                    Case CheckState.Checked : ControlPaint.DrawCheckBox(e.Graphics, box, ButtonState.Checked Or ButtonState.Flat)
+                    Case CheckState.Indeterminate : ControlPaint.DrawMixedCheckBox(e.Graphics, box, ButtonState.Checked Or ButtonState.Flat)
+                    Case Else : ControlPaint.DrawCheckBox(e.Graphics, box, ButtonState.Normal Or ButtonState.Flat)
+                End Select
+                e.Handled = True
+                Return
+            End If
             If col Is Nothing OrElse Not TypeOf col.ColumnEdit Is RepositoryItemProgressBar Then Return
             Dim v As Double
             If e.Value Is Nothing OrElse IsDBNull(e.Value) OrElse Not Double.TryParse(Convert.ToString(e.Value), v) Then v = 0
@@ -537,7 +679,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Sub ShowPrintPreview()
             Dim g = Dgv
             If g Is Nothing Then Return
-            Dim cols = g.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible AndAlso TypeOf c Is DataGridViewTextBoxColumn OrElse TypeOf c Is DataGridViewCheckBoxColumn).OrderBy(Function(c) c.DisplayIndex).ToList()
+            Dim cols = g.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible AndAlso (TypeOf c Is DataGridViewTextBoxColumn OrElse TypeOf c Is DataGridViewCheckBoxColumn)).OrderBy(Function(c) c.DisplayIndex).ToList()
             Dim rowIndex = 0
             Using doc As New PrintDocument, font As New Font("Arial", 8), bold As New Font("Arial", 8, FontStyle.Bold)
                 doc.DocumentName = If(ViewCaption <> "", ViewCaption, Name)

@@ -135,6 +135,21 @@ Namespace DevExpress.XtraEditors.Repository
                 _caption = value : OnChanged()
             End Set
         End Property
+
+        ''' <summary>How a value shows: ticked for ValueChecked, grayed for ValueGrayed, else unticked.
+        ''' Values match as they are or by their text ("1" matches 1).</summary>
+        Friend Function CheckStateOf(value As Object) As CheckState
+            If SameValue(value, ValueChecked) Then Return CheckState.Checked
+            If SameValue(value, ValueUnchecked) Then Return CheckState.Unchecked
+            If ValueGrayed IsNot Nothing AndAlso SameValue(value, ValueGrayed) Then Return CheckState.Indeterminate
+            Return CheckState.Unchecked
+        End Function
+
+        Private Shared Function SameValue(a As Object, b As Object) As Boolean
+            If Equals(a, b) Then Return True
+            If a Is Nothing OrElse b Is Nothing OrElse IsDBNull(a) OrElse IsDBNull(b) Then Return False
+            Return String.Equals(Convert.ToString(a), Convert.ToString(b), StringComparison.OrdinalIgnoreCase)
+        End Function
     End Class
 
     Public Class RepositoryItemProgressBar
