@@ -7,6 +7,10 @@ export MONO_IOMAP=all
 bash scripts/setup-db.sh
 dotnet build CartaPorte.sln -nologo -v q
 log=$(mktemp)
+# Mono's file dialogs start from the folder they remember in $HOME/.mono: the tests get a fresh home.
+export DOTNET_CLI_HOME="${DOTNET_CLI_HOME:-$HOME}" NUGET_PACKAGES="${NUGET_PACKAGES:-$HOME/.nuget/packages}"
+export HOME=$(mktemp -d)
+mkdir -p "$HOME/Desktop"
 set +e
 timeout 2400 xvfb-run -a -s "-screen 0 1280x1024x24" dotnet test CartaPorte.sln --no-build -nologo --logger "console;verbosity=normal" 2>&1 | tee "$log"
 rc=${PIPESTATUS[0]}
