@@ -15,8 +15,7 @@ set +e
 timeout 2400 xvfb-run -a -s "-screen 0 1280x1024x24" dotnet test CartaPorte.sln --no-build -nologo --logger "console;verbosity=normal" 2>&1 | tee "$log"
 rc=${PIPESTATUS[0]}
 set -e
-summary=$(grep -E "Failed: +[0-9]+, Passed: +[0-9]+" "$log" | tail -1)
-failed=$(sed -E 's/.*Failed: +([0-9]+).*/\1/' <<<"$summary")
-passed=$(sed -E 's/.*Passed: +([0-9]+).*/\1/' <<<"$summary")
+passed=$(grep -oE "^ +Passed: +[0-9]+" "$log" | grep -oE "[0-9]+" | tail -1 || true)
+failed=$(grep -oE "^ +Failed: +[0-9]+" "$log" | grep -oE "[0-9]+" | tail -1 || true)
 echo "${passed:-0} passed, ${failed:-0} failed"
 exit $rc
