@@ -6,12 +6,16 @@ cd "$(dirname "$0")/.."
 export MONO_IOMAP=all
 bash scripts/setup-db.sh
 dotnet build CartaPorte.sln -nologo -v q
+log=$(mktemp)
+# Mono's file dialogs start from the folder they remember in $HOME/.mono: the tests get a fresh home.
+export DOTNET_CLI_HOME="${DOTNET_CLI_HOME:-$HOME}" NUGET_PACKAGES="${NUGET_PACKAGES:-$HOME/.nuget/packages}"
+export HOME=$(mktemp -d)
+mkdir -p "$HOME/Desktop"
 set +e
-xvfb-run -a -s "-screen 0 1280x1024x24" dotnet test CartaPorte.sln --no-build -nologo 2>&1 | tee /tmp/cartaporte-test.log
+timeout 2400 xvfb-run -a -s "-screen 0 1280x1024x24" dotnet test CartaPorte.sln --no-build -nologo --logger "console;verbosity=normal" 2>&1 | tee "$log"
 rc=${PIPESTATUS[0]}
 set -e
-summary=$(grep -E "Failed: +[0-9]+, Passed: +[0-9]+" /tmp/cartaporte-test.log | tail -1)
-failed=$(sed -E 's/.*Failed: +([0-9]+).*/\1/' <<<"$summary")
-passed=$(sed -E 's/.*Passed: +([0-9]+).*/\1/' <<<"$summary")
+passed=$(grep -oE "^ +Passed: +[0-9]+" "$log" | grep -oE "[0-9]+" | tail -1 || true)
+failed=$(grep -oE "^ +Failed: +[0-9]+" "$log" | grep -oE "[0-9]+" | tail -1 || true)
 echo "${passed:-0} passed, ${failed:-0} failed"
 exit $rc
