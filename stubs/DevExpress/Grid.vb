@@ -5,7 +5,6 @@
 ' a row handle is the DataGridView row index.
 Imports System.ComponentModel
 Imports System.Drawing
-Imports System.Drawing.Printing
 Imports System.Windows.Forms
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Repository
@@ -470,7 +469,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
 
         Private Sub GridCellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs)
-            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse Dgv Is Nothing Then Return
             Dim rs As New RowStyleEventArgs(e.RowIndex)
             RaiseEvent RowStyle(Me, rs)
             If Not rs.Appearance.BackColor.IsEmpty Then e.CellStyle.BackColor = rs.Appearance.BackColor
@@ -490,7 +489,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         ''' <summary>Check-edit cells draw a box ticked by the editor's values (above any preview text);
         ''' progress bar cells draw their percentage as a bar.</summary>
         Private Sub GridCellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs)
-            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse Dgv Is Nothing Then Return
             Dim col = TryCast(Dgv.Columns(e.ColumnIndex).Tag, GridColumn)
             Dim check = TryCast(col?.ColumnEdit, RepositoryItemCheckEdit)
             If check IsNot Nothing Then
@@ -675,25 +674,30 @@ Namespace DevExpress.XtraGrid.Views.Grid
             _grid.FindBox.Focus()
         End Sub
 
-        ''' <summary>A print preview of the shown columns and rows.</summary>
+        ''' <summary>
+        ''' A print preview of the shown columns and rows. The pages (Letter at 100 dpi) are drawn
+        ''' on bitmaps: Mono's print preview needs an installed printer, which a machine may lack.
+        ''' </summary>
         Public Sub ShowPrintPreview()
             Dim g = Dgv
             If g Is Nothing Then Return
             Dim cols = g.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible AndAlso (TypeOf c Is DataGridViewTextBoxColumn OrElse TypeOf c Is DataGridViewCheckBoxColumn)).OrderBy(Function(c) c.DisplayIndex).ToList()
+            Dim total = Math.Max(1, cols.Sum(Function(c) c.Width))
             Dim rowIndex = 0
-            Using doc As New PrintDocument, font As New Font("Arial", 8), bold As New Font("Arial", 8, FontStyle.Bold)
-                doc.DocumentName = If(ViewCaption <> "", ViewCaption, Name)
-                AddHandler doc.BeginPrint, Sub() rowIndex = 0
-                AddHandler doc.PrintPage,
-                    Sub(s, e)
-                        Dim m = e.MarginBounds
-                        Dim total = Math.Max(1, cols.Sum(Function(c) c.Width))
+            Dim pages As New List(Of Bitmap)
+            Using font As New Font("Arial", 8), bold As New Font("Arial", 8, FontStyle.Bold)
+                Do
+                    Dim page As New Bitmap(850, 1100)
+                    pages.Add(page)
+                    Using gr = Graphics.FromImage(page)
+                        gr.Clear(Color.White)
+                        Dim m As New Rectangle(60, 60, 730, 980)
                         Dim y = m.Top
                         Dim drawRow = Sub(texts As IList(Of String), f As Font)
                                           Dim x = m.Left
                                           For i = 0 To cols.Count - 1
                                               Dim w = CInt(m.Width * cols(i).Width / total)
-                                              e.Graphics.DrawString(texts(i), f, Brushes.Black, New RectangleF(x, y, w - 4, f.Height + 2))
+                                              gr.DrawString(texts(i), f, Brushes.Black, New RectangleF(x, y, w - 4, f.Height + 2))
                                               x += w
                                           Next
                                           y += f.Height + 4
@@ -704,12 +708,20 @@ Namespace DevExpress.XtraGrid.Views.Grid
                             drawRow(cols.Select(Function(c) Convert.ToString(r.Cells(c.Index).FormattedValue)).ToList(), font)
                             rowIndex += 1
                         End While
-                        e.HasMorePages = rowIndex < g.Rows.Count
-                    End Sub
-                Using dlg As New PrintPreviewDialog With {.Document = doc, .Width = 900, .Height = 700}
-                    dlg.ShowDialog(g.FindForm())
-                End Using
+                    End Using
+                Loop While rowIndex < g.Rows.Count
             End Using
+            Using dlg As New Form With {.Text = "Vista previa: " & If(ViewCaption <> "", ViewCaption, Name), .Width = 900, .Height = 700,
+                                        .StartPosition = FormStartPosition.CenterParent}
+                Dim sheets As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True, .FlowDirection = FlowDirection.TopDown,
+                                                        .WrapContents = False, .BackColor = Color.Gray}
+                For Each p In pages
+                    sheets.Controls.Add(New PictureBox With {.Image = p, .SizeMode = PictureBoxSizeMode.AutoSize, .Margin = New Padding(10)})
+                Next
+                dlg.Controls.Add(sheets)
+                dlg.ShowDialog(g.FindForm())
+            End Using
+            pages.ForEach(Sub(p) p.Dispose())
         End Sub
     End Class
 End Namespace

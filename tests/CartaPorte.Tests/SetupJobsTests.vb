@@ -55,15 +55,6 @@ Public Class SetupJobsTests
         Press(dialog, "Aceptar")
     End Sub
 
-    ''' <summary>
-    ''' Plays the user's steps on the next window of type T from that window's message queue, not
-    ''' inside the driver's timer tick: Mono's timer does not tick again while its own handler runs,
-    ''' so message boxes that a step opens would otherwise never be answered.
-    ''' </summary>
-    Private Shared Sub Later(Of T As Form)(ui As UiDriver, steps As Action(Of T))
-        ui.OnForm(Of T)(Sub(f) f.BeginInvoke(New MethodInvoker(Sub() steps(f))))
-    End Sub
-
     ''' <summary>The folio vendor's dialog: Aceptar asks the vendor; a refused request leaves it open.</summary>
     Private Shared Sub AcceptThenCancel(dialog As Form)
         Press(dialog, "Aceptar")
@@ -100,7 +91,7 @@ Public Class SetupJobsTests
         TestDatabase.Reset()
         Dim capture = Sub(values As String(,))
                           Using ui As New UiDriver()
-                              Later(Of DocumentConfigForm)(ui, 
+                              ui.OnForm(Of DocumentConfigForm)(
                                   Sub(f)
                                       For i = 0 To values.GetUpperBound(0)
                                           f.Controls.Find(values(i, 0), True).Single().Text = values(i, 1)
@@ -128,11 +119,11 @@ Public Class SetupJobsTests
         TestDatabase.Reset()
         Dim listed As Integer = -1
         Using ui As New UiDriver()
-            Later(Of xFEC230110)(ui, Sub(f)
+            ui.OnForm(Of xFEC230110)(Sub(f)
                                          AddCertificate(f, "otra")
                                          AddCertificate(f, Password)
                                      End Sub)
-            Later(Of xFEC230011)(ui, Sub(f)
+            ui.OnForm(Of xFEC230011)(Sub(f)
                                          Press(f, "Agregar")
                                          listed = AllControls(f).OfType(Of DataGridView)().Single().Rows.Count
                                          f.Close()
@@ -149,7 +140,7 @@ Public Class SetupJobsTests
     Public Sub Cpac_TaxRegimeIsRequired_SavedVersionPassesTheVersionChecks()
         TestDatabase.Reset()
         Using ui As New UiDriver()
-            Later(Of GeneralConfigurationForm)(ui, Sub(f)
+            ui.OnForm(Of GeneralConfigurationForm)(Sub(f)
                                                        UiDriver.Pump()
                                                        ClickItem(f, "GuardarBarButtonItem")
                                                        CType(Member(Member(f, "CtrL_ConfiguracionGeneral1"), "RegimenFiscalButtonEdit"), Control).Text = "601"
@@ -182,11 +173,11 @@ Public Class SetupJobsTests
         Call New CLS_GeneralConfig_BAL().Save(New CLS_GeneralConfig_Info With {.RegimenFiscal = "601"})
         Dim listed As Integer = -1
         Using ui As New UiDriver()
-            Later(Of xFEC240112)(ui, Sub(f)
+            ui.OnForm(Of xFEC240112)(Sub(f)
                                          AllControls(f).OfType(Of TextBox)().First().Text = "CPA"
                                          Press(f, "Aceptar")
                                      End Sub)
-            Later(Of xFEC240012)(ui, Sub(f)
+            ui.OnForm(Of xFEC240012)(Sub(f)
                                          Press(f, "Agregar")
                                          listed = AllControls(f).OfType(Of DataGridView)().Single().Rows.Count
                                          f.Close()
@@ -204,8 +195,8 @@ Public Class SetupJobsTests
         SqlHelper.Execute("INSERT INTO eFact_FoliosCompra (FechaCompra, Cantidad, SerialKeyDET) VALUES (@p0, @p1, @p2)", Now, 100, "K-100")
         Dim balance As String = Nothing
         Using ui As New UiDriver()
-            Later(Of xFEC270010)(ui, AddressOf AcceptThenCancel)
-            Later(Of xFEC260010)(ui, Sub(f)
+            ui.OnForm(Of xFEC270010)(AddressOf AcceptThenCancel)
+            ui.OnForm(Of xFEC260010)(Sub(f)
                                          Press(f, "Descargar folios")
                                          f.Close()
                                      End Sub)
@@ -216,12 +207,12 @@ Public Class SetupJobsTests
         Environment.SetEnvironmentVariable("CARTAPORTE_LICENSE", "LIC-0001-TEST")
         Try
             Using ui As New UiDriver()
-                Later(Of xFEC270010)(ui, AddressOf AcceptThenCancel)
-                Later(Of xFEC270010)(ui, Sub(f)
+                ui.OnForm(Of xFEC270010)(AddressOf AcceptThenCancel)
+                ui.OnForm(Of xFEC270010)(Sub(f)
                                              AllControls(f).OfType(Of NumericUpDown)().Single().Value = 10
                                              AcceptThenCancel(f)
                                          End Sub)
-                Later(Of xFEC260010)(ui, Sub(f)
+                ui.OnForm(Of xFEC260010)(Sub(f)
                                              balance = AllControls(f).OfType(Of Label)().Single(Function(l) l.Text.StartsWith("Comprados")).Text
                                              Press(f, "Descargar folios")
                                              Press(f, "Devolver folios")
@@ -245,7 +236,7 @@ Public Class SetupJobsTests
         Assert.Equal("El catálogo ""c_CveTransporte"" no existe. Descargue los catálogos del SAT.", absent.Message)
         Dim results As DataTable = Nothing
         Using ui As New UiDriver()
-            Later(Of CatalogosForm)(ui, Sub(f)
+            ui.OnForm(Of CatalogosForm)(Sub(f)
                                             ClickItem(f, "BarButtonDescargarCat")
                                             WaitFor(ui, "Descarga terminada: 52 de 52 catálogos importados.")
                                             results = CType(Member(f, "CtrL_ImportacionCatalogo1"), Controles.CTRL_ImportacionCatalogo).ProcessTable.Copy()
@@ -267,12 +258,12 @@ Public Class SetupJobsTests
     Public Sub Cpaj_EachPageLoadsValidatesWithItsMessageAndCommits()
         TestDatabase.Reset()
         Using ui As New UiDriver()
-            Later(Of xFEC230110)(ui, Sub(f) AddCertificate(f, Password))
-            Later(Of xFEC240112)(ui, Sub(f)
+            ui.OnForm(Of xFEC230110)(Sub(f) AddCertificate(f, Password))
+            ui.OnForm(Of xFEC240112)(Sub(f)
                                          AllControls(f).OfType(Of TextBox)().First().Text = "CPA"
                                          Press(f, "Aceptar")
                                      End Sub)
-            Later(Of CartaPorteWizardForm)(ui, 
+            ui.OnForm(Of CartaPorteWizardForm)(
                 Sub(f)
                     Dim nextPage = Sub() Press(f, "Next >")
                     nextPage()
@@ -326,7 +317,7 @@ Public Class SetupJobsTests
         Dim previewed As String = Nothing
         Dim findShown As Boolean
         Using ui As New UiDriver()
-            Later(Of CartaPorteWizardForm)(ui, 
+            ui.OnForm(Of CartaPorteWizardForm)(
                 Sub(f)
                     Press(f, "Next >")
                     Press(f, "Next >")
@@ -337,10 +328,12 @@ Public Class SetupJobsTests
                     Press(page, "Activar/Desactivar")
                     states.Add(Scalar("SELECT Active FROM eFact_Certificados"))
                     Press(page, "Exportar a Excel")
-                    ui.OnForm(Of Form)(Sub(p)
-                                           previewed = p.Text
-                                           p.Close()
-                                       End Sub)
+                    ' Runs inside the preview's modal loop: the newest modal window is the preview.
+                    f.BeginInvoke(New MethodInvoker(Sub()
+                                                        Dim preview = Application.OpenForms.Cast(Of Form)().Last(Function(x) x.Modal)
+                                                        previewed = preview.Text
+                                                        preview.Close()
+                                                    End Sub))
                     Press(page, "VistaPrevia")
                     Press(page, "Buscar")
                     findShown = CType(Member(Member(page, "GridControl1"), "FindPanel"), Control).Visible
