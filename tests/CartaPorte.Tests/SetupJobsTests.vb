@@ -241,7 +241,7 @@ Public Class SetupJobsTests
                                             WaitFor(ui, "Descarga terminada: 52 de 52 catálogos importados.")
                                             results = CType(Member(f, "CtrL_ImportacionCatalogo1"), Controles.CTRL_ImportacionCatalogo).ProcessTable.Copy()
                                             ClickItem(f, "BarButtonDescargarCat")
-                                            UiDriver.Pump(500)
+                                            UiDriver.Pump(100)
                                             ClickItem(f, "BarButtonItemCancelar")
                                             WaitFor(ui, "Descarga de catálogos cancelada.")
                                             f.Close()

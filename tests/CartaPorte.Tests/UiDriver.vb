@@ -45,9 +45,24 @@ Public NotInheritable Class UiDriver
             steps.RemoveAt(stepIndex)
             ' Posted, not run inside Tick: Mono raises no Tick while one runs, and the step may open
             ' dialogs of its own that the timer must answer.
-            f.BeginInvoke(stepAction, f)
+            f.BeginInvoke(New Action(Sub() RunStep(stepAction, f)))
         Next
     End Sub
+
+    ''' <summary>
+    ''' A step that fails closes its window, so the code under test returns, and the failure is
+    ''' raised again when the driver is disposed instead of stopping the message loop.
+    ''' </summary>
+    Private Sub RunStep(stepAction As Action(Of Form), f As Form)
+        Try
+            stepAction(f)
+        Catch ex As Exception
+            If Failure Is Nothing Then Failure = ex
+            If Not f.IsDisposed Then f.Close()
+        End Try
+    End Sub
+
+    Private Failure As Exception
 
     ''' <summary>Lets the windows process their pending messages for a moment.</summary>
     Public Shared Sub Pump(Optional milliseconds As Integer = 200)
@@ -61,5 +76,6 @@ Public NotInheritable Class UiDriver
     Public Sub Dispose() Implements IDisposable.Dispose
         Ticker.Stop()
         Ticker.Dispose()
+        If Failure IsNot Nothing Then Throw New Exception("A step on a window failed: " & Failure.Message, Failure)
     End Sub
 End Class
