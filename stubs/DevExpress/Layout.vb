@@ -354,6 +354,8 @@ Namespace DevExpress.XtraLayout
             Try
                 _captions.Clear() : _frames.Clear() : _tabs.Clear()
                 Dim placed As New HashSet(Of Control)
+                ' Hidden items too, so that showing one later arranges the layout again.
+                For Each it In AllItems(_root) : it.Owner = Me : Next
                 Dim width = ClientSize.Width - If(VerticalScroll.Visible, 0, SystemInformation.VerticalScrollBarWidth)
                 Dim area As New Rectangle(0, 0, Math.Max(width, 50), 0)
                 ' The tallest grid, tree or tab control takes the height left below the layout.
