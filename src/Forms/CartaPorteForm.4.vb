@@ -399,13 +399,10 @@ Partial Public Class CartaPorteForm
         Me.ShowHelp(sender, $"CodigoPostal = '{Me.CodigoPostalButtonEdit.Text.Trim}'")
     End Sub
     ''' <summary>
-    ''' This one handler serves three buttons and always fills the ATF fields, whichever button was
-    ''' pressed. TAPermisoSCT and TMPermisoSCT are also handled by PermSCTButtonEdit_ButtonClick, so
-    ''' one click on them runs both.
+    ''' Fills the ATF fields from the chosen vehicle. TAPermisoSCT and TMPermisoSCT are handled by
+    ''' PermSCTButtonEdit_ButtonClick alone (their permit row has no vehicle columns).
     ''' </summary>
-    Private Sub ATFButtonEdit_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles ATFButtonEdit.ButtonClick,
-                                                                                                 TAPermisoSCTButtonEdit.ButtonClick,
-                                                                                                 TMPermisoSCTButtonEdit.ButtonClick
+    Private Sub ATFButtonEdit_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles ATFButtonEdit.ButtonClick
         If Not Me.bEnableEvents Then
             Exit Sub
         End If
