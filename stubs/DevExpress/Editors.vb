@@ -219,10 +219,46 @@ Namespace DevExpress.XtraEditors
             End Get
             Set(value As Decimal)
                 If Not Properties.IsFloatValue Then value = Decimal.Round(value)
-                Dim f = Properties.DisplayFormat.CellFormat
-                Text = If(f <> "", value.ToString(f), value.ToString(CultureInfo.CurrentCulture))
+                MyBase.Text = Shown(value)
             End Set
         End Property
+
+        ''' <summary>Text set from code shows its number as Value does; while the user types in the
+        ''' editor the text is kept as typed and shown formatted on leave.</summary>
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(value As String)
+                Dim d As Decimal
+                If Not Focused AndAlso value IsNot Nothing AndAlso Decimal.TryParse(value.Trim(), NumberStyles.Any, CultureInfo.CurrentCulture, d) Then
+                    Me.Value = d
+                Else
+                    MyBase.Text = value
+                End If
+            End Set
+        End Property
+
+        ''' <summary>The number as the designer's DisplayFormat, else its edit mask (e.g. "n2",
+        ''' "N00"), shows it; with neither, plainly, without trailing zeros.</summary>
+        Private Function Shown(value As Decimal) As String
+            Dim f = Properties.DisplayFormat.CellFormat
+            If f = "" Then f = Properties.Mask.EditMask
+            If f <> "" Then
+                Try
+                    Return value.ToString(f, CultureInfo.CurrentCulture)
+                Catch ex As FormatException
+                End Try
+            End If
+            Return value.ToString("0.############################", CultureInfo.CurrentCulture)
+        End Function
+
+        ''' <summary>A format set after the value (the designer's order) applies to the value shown.</summary>
+        Friend Overrides Sub ApplyProperties()
+            MyBase.ApplyProperties()
+            Dim d As Decimal
+            If Not Focused AndAlso Decimal.TryParse(MyBase.Text.Trim(), NumberStyles.Any, CultureInfo.CurrentCulture, d) Then Value = d
+        End Sub
 
         Public Overrides Property EditValue As Object
             Get
