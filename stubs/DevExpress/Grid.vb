@@ -395,6 +395,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
                     g.Columns.Add(dc)
                 Next
             End If
+            ' The form's binding context keeps the list's position; a list that shrank since (a row
+            ' deleted) leaves it past the end, and Mono's grid then throws when bound to it again:
+            ' the grid then takes a binding context of its own.
+            Dim cm = TryCast(g.BindingContext?(src), CurrencyManager)
+            If cm IsNot Nothing AndAlso cm.Position >= cm.Count Then g.BindingContext = New BindingContext()
             g.DataSource = src
             ShowPreviewRows()
         End Sub
