@@ -329,6 +329,8 @@ Partial Public Class CartaPorteForm
                     ' Keeps the row's existing type, so editing never turns an origin into a
                     ' destination or the reverse.
                     xCPC230010AddUbicacionForm.TipoUbicacion = ubicacion_source.TipoUbicacion
+                    ' The grid holds intermediate stops only: an edited stop stays one.
+                    xCPC230010AddUbicacionForm.UbicacionIntermedia = True
                     xCPC230010AddUbicacionForm.TransporteInternacional = Me.TranspInternacionalCheckEdit.Checked
                     ' The dialog edits a clone, so Cancel leaves the grid row unchanged; only on
                     ' OK are the values copied onto the original.
