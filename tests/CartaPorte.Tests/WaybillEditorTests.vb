@@ -111,7 +111,7 @@ Public Class WaybillEditorTests
     End Sub
 
     ''' <summary>The host's call, with the series chosen on PreInvoiceForm; fill runs on the waybill form.</summary>
-    Private Shared Function NewWaybill(ui As UiDriver, fill As Action(Of CartaPorteForm)) As DialogResult
+    Private Shared Function NewWaybill(ui As UiDriver, fill As Action(Of CartaPorteForm), Optional tipo As eTipoTransporte = eTipoTransporte.Autotransporte) As DialogResult
         ui.OnForm(Of PreInvoiceForm)(Sub(f)
                                          Part(Of ComboBox)(f, "OperationTypeComboBox").SelectedValue = 5
                                          Part(Of ComboBox)(f, "SerieComboBox").SelectedIndex = 0
@@ -119,7 +119,7 @@ Public Class WaybillEditorTests
                                      End Sub)
         Dim failure As Exception = Nothing
         ui.OnForm(Of CartaPorteForm)(Sub(f) Guard(f, Sub() fill(f), failure))
-        Dim result = CLS_PerformOption.PerformFormNuevaPrefactura("5,1", "", eTipoTransporte.Autotransporte)
+        Dim result = CLS_PerformOption.PerformFormNuevaPrefactura("5,1", "", tipo)
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
         Return result
     End Function
@@ -136,13 +136,13 @@ Public Class WaybillEditorTests
     End Sub
 
     ''' <summary>Opens a saved waybill as the host does (OperationId &gt; 0) and hands the form to read.</summary>
-    Private Shared Sub Reopen(ui As UiDriver, serie As CLS_SerieInfo, id As Integer, read As Action(Of CartaPorteForm))
+    Private Shared Sub Reopen(ui As UiDriver, serie As CLS_SerieInfo, id As Integer, read As Action(Of CartaPorteForm), Optional tipo As eTipoTransporte = eTipoTransporte.Autotransporte)
         Dim failure As Exception = Nothing
         ui.OnForm(Of CartaPorteForm)(Sub(f)
                                          Guard(f, Sub() read(f), failure)
                                          If f.Visible Then f.Close()
                                      End Sub)
-        Using f As New CartaPorteForm With {.TipoTransporte = eTipoTransporte.Autotransporte, .OperationId = id, .SerieInfo = New CLS_SerieBAL().GetSerie(serie.Id)}
+        Using f As New CartaPorteForm With {.TipoTransporte = tipo, .OperationId = id, .SerieInfo = New CLS_SerieBAL().GetSerie(serie.Id)}
             f.ShowDialog()
         End Using
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
@@ -180,7 +180,7 @@ Public Class WaybillEditorTests
         Type(destino, "DistanciaRecorridaSpinEdit", "540")
     End Sub
 
-    Private Shared Sub AddGoods(ui As UiDriver, f As CartaPorteForm)
+    Private Shared Sub AddGoods(ui As UiDriver, f As CartaPorteForm, Optional detalles As Boolean = False)
         ShowTab(f, "MercanciasLayoutControlGroup")
         Modal(ui, Sub(inner) inner.OnForm(Of CartaPorteForm2)(Sub(m)
                                                                   Lookup(inner, m, "BienesTransportadosButtonEdit", "50202306")
@@ -190,11 +190,23 @@ Public Class WaybillEditorTests
                                                                   Type(m, "PesoEnKgSpinEdit", "480")
                                                                   Type(m, "ValorMercanciaSpinEdit", "36000")
                                                                   Lookup(inner, m, "MonedaButtonEdit", "MXN")
+                                                                  If detalles Then
+                                                                      Lookup(inner, m, "UnidadPesoButtonEdit", "KGM")
+                                                                      Type(m, "PesoBrutoSpinEdit", "500")
+                                                                      Type(m, "PesoNetoSpinEdit", "480")
+                                                                      Type(m, "PesoTaraSpinEdit", "20")
+                                                                      Type(m, "NumPiezasSpinEdit", "120")
+                                                                      If Part(Of Control)(m, "ClaveSTCCButtonEdit").Visible Then Lookup(inner, m, "ClaveSTCCButtonEdit")
+                                                                  End If
                                                                   Click(m, "AceptarBarButtonItem")
                                                               End Sub),
               Sub() Click(f, "MercAgregarSimpleButton"))
         Lookup(ui, f, "MercUnidadPesoButtonEdit", "KGM")
         Type(f, "MercPesoBrutoTotalSpinEdit", "480")
+        If detalles Then
+            Type(f, "MercPesoNetoTotalSpinEdit", "480")
+            Type(f, "MercCargoPorTasacionSpinEdit", "350")
+        End If
     End Sub
 
     Private Shared Sub FillRoad(ui As UiDriver, f As CartaPorteForm)
@@ -227,6 +239,28 @@ Public Class WaybillEditorTests
     Private Shared Function Rows(f As CartaPorteForm, grid As String) As Integer
         Return DirectCast(Part(Of DevExpress.XtraGrid.GridControl)(f, grid).DataSource, ICollection).Count
     End Function
+
+    ''' <summary>Air, sea and rail: the stations of origin and destination, by their lookups.</summary>
+    Private Shared Sub FillStations(ui As UiDriver, f As CartaPorteForm, origen As String, destino As String)
+        Dim o = Part(Of CTRL_Ubicacion)(f, "CtrL_UbicacionOrigen")
+        Dim d = Part(Of CTRL_Ubicacion)(f, "CtrL_UbicacionDestino")
+        If Part(Of Control)(o, "TipoEstacionButtonEdit").Enabled Then Lookup(ui, o, "TipoEstacionButtonEdit", "01")
+        Lookup(ui, o, "NumEstacionButtonEdit", origen)
+        If Part(Of Control)(d, "TipoEstacionButtonEdit").Enabled Then Lookup(ui, d, "TipoEstacionButtonEdit", "03")
+        Lookup(ui, d, "NumEstacionButtonEdit", destino)
+    End Sub
+
+    ''' <summary>An intermediate stop through the stops tab's add button (origin or destination) and UbicacionForm.</summary>
+    Private Shared Sub AddStop(ui As UiDriver, f As CartaPorteForm, button As String, id As String, distancia As String)
+        Modal(ui, Sub(inner) inner.OnForm(Of UbicacionForm)(Sub(u)
+                                                                Dim c = Part(Of CTRL_Ubicacion)(u, "CtrL_Ubicacion1")
+                                                                Lookup(inner, c, "IDUbicacionButtonEdit", id)
+                                                                Part(Of DateEdit)(c, "FechaHoraDateEdit").EditValue = New Date(2024, 5, 1, 20, 0, 0)
+                                                                If distancia IsNot Nothing Then Type(c, "DistanciaRecorridaSpinEdit", distancia)
+                                                                Click(u, "AceptarBarButtonItem")
+                                                            End Sub),
+              Sub() Click(f, button))
+    End Sub
 
 #End Region
 
@@ -363,6 +397,102 @@ Public Class WaybillEditorTests
                 Assert.Equal(If(direction = 1, "Salida", "Entrada"), shown)
             Next
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub RailWaybill_RightOfWayAndCarWithItsContainer_SavedAndReopened()
+        Dim serie = SetUpUserData()
+        Using ui As New UiDriver()
+            NewWaybill(ui, Sub(f)
+                               FillHeader(ui, f)
+                               AddConcept(ui, f, "1", "1500", "16")
+                               FillLocations(ui, f)
+                               FillStations(ui, f, "EF001", "EF002")
+                               AddGoods(ui, f, True)
+                               ShowTab(f, "TransporteLayoutControlGroup")
+                               Lookup(ui, f, "TFTipoDeServicioButtonEdit", "TS02")
+                               Modal(ui, Sub(inner) inner.OnForm(Of RightOfWayForm)(Sub(d)
+                                                                                        Lookup(inner, d, "TipoDerechoDePasoButtonEdit", "CDP002")
+                                                                                        Type(d, "KilometrajePagadoSpinEdit", "120.5")
+                                                                                        Click(d, "AceptarBarButtonItem")
+                                                                                    End Sub),
+                                     Sub() Click(f, "TFDerPasoAgregarSimpleButton"))
+                               Modal(ui, Sub(inner) inner.OnForm(Of RailCarEditForm)(Sub(c)
+                                                                                         Lookup(inner, c, "TipoCarroButtonEdit", "TC07")
+                                                                                         Type(c, "MatriculaCarroTextEdit", "KCSM 123456")
+                                                                                         Type(c, "GuiaCarroTextEdit", "G-778")
+                                                                                         Type(c, "ToneladasNetasCarroSpinEdit", "42.5")
+                                                                                         Modal(inner, Sub(inner2) inner2.OnForm(Of xCPC280010)(Sub(k)
+                                                                                                                                                  Lookup(inner2, k, "TipoContenedorButtonEdit", "TC02")
+                                                                                                                                                  Type(k, "PesoContenedorVacioSpinEdit", "3.8")
+                                                                                                                                                  Type(k, "PesoNetoMercanciaSpinEdit", "26.5")
+                                                                                                                                                  Click(k, "AceptarBarButtonItem")
+                                                                                                                                              End Sub),
+                                                                                               Sub() Click(c, "AgregarSimpleButton"))
+                                                                                         Click(c, "AceptarBarButtonItem")
+                                                                                     End Sub),
+                                     Sub() Click(f, "TFCarrosAgregarSimpleButton"))
+                               Modal(ui, Sub(inner) Return, Sub() Click(f, "GuardarBarButtonItem"))
+                           End Sub, eTipoTransporte.Ferroviario)
+            Dim id = SavedIds().Single()
+            Assert.Contains($"Operación guardada correctamente: Id ({id})", ui.Messages)
+
+            Reopen(ui, serie, id, Sub(f)
+                                      Assert.Equal("TS02", Text(f, "TFTipoDeServicioButtonEdit"))
+                                      Assert.Equal("EF001", Text(Part(Of CTRL_Ubicacion)(f, "CtrL_UbicacionOrigen"), "NumEstacionButtonEdit"))
+                                      Dim derecho = DirectCast(Part(Of DevExpress.XtraGrid.GridControl)(f, "TFDerechosDePasoGridControl").DataSource, IList).Cast(Of Object).Single()
+                                      Assert.Equal("CDP002", derecho.TipoDerechoDePaso)
+                                      Assert.Equal(120.5D, CDec(derecho.KilometrajePagado))
+                                      Dim carro = DirectCast(Part(Of DevExpress.XtraGrid.GridControl)(f, "TFCarrosGridControl").DataSource, IList).Cast(Of Object).Single()
+                                      Assert.Equal("KCSM 123456", carro.MatriculaCarro)
+                                      Assert.Equal(42.5D, CDec(carro.ToneladasNetasCarro))
+                                      Dim contenedor = DirectCast(carro.Contenedores, IList).Cast(Of Object).Single()
+                                      Assert.Equal("TC02", contenedor.TipoContenedor)
+                                      Assert.Equal(26.5D, CDec(contenedor.PesoNetoMercancia))
+                                  End Sub, eTipoTransporte.Ferroviario)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub IntermediateStops_AddedEditedDeleted_KeepTheTotalDistance_AndSurviveAReload()
+        Dim serie = SetUpUserData()
+        Dim totals As New List(Of String)
+        Using ui As New UiDriver()
+            NewWaybill(ui, Sub(f)
+                               FillHeader(ui, f)
+                               AddConcept(ui, f, "1", "1500", "16")
+                               FillLocations(ui, f)
+                               ' Destination 540 km; a stop of 100 km, an origin stop, the stop edited to 150, the origin stop deleted.
+                               Part(Of DevExpress.XtraLayout.TabbedControlGroup)(f, "TabbedControlGroup4").SelectedTabPage = Part(Of DevExpress.XtraLayout.LayoutControlGroup)(f, "LayoutControlGroup24")
+                               AddStop(ui, f, "UbicAgregarDestinoSimpleButton", "000002", "100")
+                               AddStop(ui, f, "UbicAgregarOrigenSimpleButton", "000001", Nothing)
+                               totals.Add(Text(f, "TotalDIstanciaRecorridaSpinEdit"))
+                               Part(Of DevExpress.XtraGrid.Views.Grid.GridView)(f, "UbicacionesGridView").FocusedRowHandle = 0
+                               Modal(ui, Sub(inner) inner.OnForm(Of UbicacionForm)(Sub(u)
+                                                                                       Type(Part(Of CTRL_Ubicacion)(u, "CtrL_Ubicacion1"), "DistanciaRecorridaSpinEdit", "150")
+                                                                                       Click(u, "AceptarBarButtonItem")
+                                                                                   End Sub),
+                                     Sub() Click(f, "UbicEditarSimpleButton"))
+                               totals.Add(Text(f, "TotalDIstanciaRecorridaSpinEdit"))
+                               Part(Of DevExpress.XtraGrid.Views.Grid.GridView)(f, "UbicacionesGridView").FocusedRowHandle = 1
+                               Modal(ui, Sub(inner) Return, Sub() Click(f, "UbicBorrarSimpleButton"))
+                               Assert.Equal(1, Rows(f, "UbicacionesGridControl"))
+                               AddGoods(ui, f)
+                               FillRoad(ui, f)
+                               Modal(ui, Sub(inner) Return, Sub() Click(f, "GuardarBarButtonItem"))
+                           End Sub)
+            Dim id = SavedIds().Single()
+            Assert.Contains($"Operación guardada correctamente: Id ({id})", ui.Messages)
+            Assert.DoesNotContain(ui.Messages, Function(m) m.Contains("_Click:"))
+
+            Reopen(ui, serie, id, Sub(f)
+                                      Dim parada = DirectCast(Part(Of DevExpress.XtraGrid.GridControl)(f, "UbicacionesGridControl").DataSource, IList).Cast(Of Object).Single()
+                                      Assert.Equal("000002", parada.IDUbicacion)
+                                      Assert.Equal(150D, CDec(parada.DistanciaRecorrida))
+                                      totals.Add(Text(f, "TotalDIstanciaRecorridaSpinEdit"))
+                                  End Sub)
+        End Using
+        Assert.Equal({"640", "690", "690"}, totals)
     End Sub
 
 End Class
