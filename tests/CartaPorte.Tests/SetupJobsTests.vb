@@ -241,7 +241,12 @@ Public Class SetupJobsTests
                                             WaitFor(ui, "Descarga terminada: 52 de 52 catálogos importados.")
                                             results = CType(Member(f, "CtrL_ImportacionCatalogo1"), Controles.CTRL_ImportacionCatalogo).ProcessTable.Copy()
                                             ClickItem(f, "BarButtonDescargarCat")
-                                            UiDriver.Pump(100)
+                                            ' Cancel once the second download is under way, whatever the machine's speed.
+                                            Dim control = CType(Member(f, "CtrL_ImportacionCatalogo1"), Controles.CTRL_ImportacionCatalogo)
+                                            Dim until = DateTime.Now.AddSeconds(30)
+                                            Do
+                                                Application.DoEvents()
+                                            Loop Until DateTime.Now > until OrElse control.ProcessTable.Rows.Cast(Of DataRow)().Any(Function(r) CStr(r("Mensaje")) = "Descargando...")
                                             ClickItem(f, "BarButtonItemCancelar")
                                             WaitFor(ui, "Descarga de catálogos cancelada.")
                                             f.Close()
