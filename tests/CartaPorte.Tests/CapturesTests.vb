@@ -65,7 +65,20 @@ Public Class CapturesTests
         Return rows
     End Function
 
-    Private Shared Function Cpaf(ui As UiDriver, ParamArray parameters As String()) As Integer
+    ''' <summary>Enters a detail grid's new-row line and types into the row's cells by name; the last
+    ''' cell is left in edit, as when the user clicks Guardar straight after typing it.</summary>
+    Private Shared Sub TypeRow(grid As DataGridView, ParamArray cells As String())
+        grid.Focus()
+        grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells(0)
+        For i = 0 To cells.Length - 1 Step 2
+            grid.CurrentCell = grid.CurrentRow.Cells(cells(i))
+            grid.BeginEdit(True)
+            grid.EditingControl.Text = cells(i + 1)
+        Next
+    End Sub
+
+    ''' <summary>CPAF with its transport code; capture, when given, works on the capture screen before it is closed.</summary>
+    Private Shared Function Cpaf(ui As UiDriver, parameter As String, Optional capture As Action(Of xEBC850020) = Nothing) As Integer
         Dim opened As Integer = 0
         ui.OnForm(Of PreInvoiceForm)(
             Sub(f)
@@ -75,10 +88,11 @@ Public Class CapturesTests
             End Sub)
         ui.OnForm(Of xEBC850020)(Sub(f)
                                      opened = f.IntegratorId
+                                     capture?.Invoke(f)
                                      f.Close()
                                  End Sub)
         Dim opcion As New CLS_MenuOption("CPAF")
-        opcion.ParameterList.AddRange(parameters)
+        opcion.ParameterList.Add(parameter)
         opcion.PerformOption()
         Return opened
     End Function
@@ -103,14 +117,30 @@ Public Class CapturesTests
     End Sub
 
     <Fact>
-    Public Sub Cpaf_FindsTheSeriesIntegratorAndOpensItsCapture()
+    Public Sub Cpaf_FindsTheSeriesIntegratorAndOpensItsCapture_WhereAPreInvoiceIsTypedAndSaved()
         Prepare("cp-1")
         Using ui As New UiDriver()
             CreateCaptures(ui, "cp-1")
-            Dim opened = Cpaf(ui, "01")
+            Dim opened = Cpaf(ui, "01", Sub(f)
+                                            Find(Of TextBox)(f, "Serie").Text = "cp-1"
+                                            Find(Of TextBox)(f, "OperationType").Text = "1"
+                                            Find(Of TextBox)(f, "IsDraft").Text = "0"
+                                            Dim tabs = f.Controls.OfType(Of TabControl)().Single()
+                                            For Each row In {({"TipoTransporte", "1", "UnidadPeso", "KGM"}),
+                                                             ({"Linea", "1", "IDUbicacion", "OR000001"}),
+                                                             ({"Linea", "1", "BienesTransportados", "50202306"})}
+                                                tabs.SelectedIndex += 1
+                                                TypeRow(tabs.SelectedTab.Controls.OfType(Of DataGridView)().Single(), row)
+                                            Next
+                                            f.Controls.OfType(Of ToolStrip)().Single().Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = "Guardar").PerformClick()
+                                        End Sub)
             Assert.Equal(New CLS_IntegratorConfig_BAL().GetId("CP_PTP_ATF_NAC_CP1_I"), opened)
-            Assert.Equal({"Proceso finalizado"}, ui.Messages)
+            Assert.Equal({"Proceso finalizado", "Documento guardado correctamente."}, ui.Messages)
         End Using
+        Dim id = SqlHelper.Scalar("SELECT Id FROM eFact_Operacion WHERE Serie = @p0 AND OperationType = 1 AND IsDraft = 0", "cp-1")
+        Assert.Equal("KGM", SqlHelper.Scalar("SELECT UnidadPeso FROM CP_Complemento WHERE OperacionId = @p0", id))
+        Assert.Equal("OR000001", SqlHelper.Scalar("SELECT IDUbicacion FROM CP_Ubicacion WHERE OperacionId = @p0", id))
+        Assert.Equal("50202306", SqlHelper.Scalar("SELECT BienesTransportados FROM CP_Mercancia WHERE OperacionId = @p0", id))
     End Sub
 
     <Fact>

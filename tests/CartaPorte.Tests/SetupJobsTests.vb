@@ -209,7 +209,10 @@ Public Class SetupJobsTests
             Using ui As New UiDriver()
                 ui.OnForm(Of xFEC270010)(AddressOf AcceptThenCancel)
                 ui.OnForm(Of xFEC270010)(Sub(f)
-                                             AllControls(f).OfType(Of NumericUpDown)().Single().Value = 10
+                                             ' Typed: a quantity left at 0 would be refused before the vendor is asked.
+                                             Dim quantity = AllControls(f).OfType(Of NumericUpDown)().Single()
+                                             quantity.Focus()
+                                             quantity.Text = "1"
                                              AcceptThenCancel(f)
                                          End Sub)
                 ui.OnForm(Of xFEC260010)(Sub(f)

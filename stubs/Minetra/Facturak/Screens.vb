@@ -93,8 +93,20 @@ Namespace LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms
         End Function
 
         Protected Shared Function Number(min As Integer, max As Integer, value As Integer) As NumericUpDown
-            Return New NumericUpDown With {.Minimum = min, .Maximum = max, .Value = value}
+            Return New TypedNumber With {.Minimum = min, .Maximum = max, .Value = value}
         End Function
+
+        ''' <summary>A NumericUpDown whose value takes the text typed into it under Mono too: Mono
+        ''' keeps its own-change mark when it writes the text the box already shows (0 in a new box),
+        ''' and then takes the next typed change for its own.</summary>
+        Private Class TypedNumber
+            Inherits NumericUpDown
+
+            Protected Overrides Sub UpdateEditText()
+                MyBase.UpdateEditText()
+                ChangingText = False
+            End Sub
+        End Class
     End Class
 
     ''' <summary>Certificates (CSD): list, add, activate/deactivate, delete, the SAT list.</summary>

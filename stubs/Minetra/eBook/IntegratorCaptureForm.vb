@@ -113,8 +113,14 @@ Namespace LORVAVEX.MINETRA.WinForms.eBook.Forms
                 For Each d In details
                     Dim rows = TryCast(d.Item3.DataSource, DataTable)
                     If rows Is Nothing Then Continue For
-                    For Each r As DataRow In rows.Rows
-                        If r.RowState = DataRowState.Added Then r(d.Item1.RelationField) = SelectedId
+                    ' The row still being typed is committed to the table (Validate does not do it under
+                    ' Mono), and a row added but never filled in is dropped (Mono's grid adds one when
+                    ' the user enters its new-row line).
+                    d.Item3.EndEdit()
+                    d.Item3.BindingContext(rows).EndCurrentEdit()
+                    For Each r As DataRow In rows.Rows.Cast(Of DataRow).ToList()
+                        If r.RowState <> DataRowState.Added Then Continue For
+                        If r.ItemArray.All(Function(v) IsDBNull(v)) Then rows.Rows.Remove(r) Else r(d.Item1.RelationField) = SelectedId
                     Next
                     BookData.Save(d.Item2, rows)
                 Next
