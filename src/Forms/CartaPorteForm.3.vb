@@ -439,6 +439,8 @@ Partial Public Class CartaPorteForm
 
                 'Carga el total de mercancias
                 MercNumTotalMercanciaSpinEdit.Value = moviento_list.Count
+                MercPesoBrutoTotalSpinEdit.Value = moviento_list.Sum(Function(m) m.PesoEnKg)
+                MercPesoNetoTotalSpinEdit.Value = moviento_list.Sum(Function(m) m.DetPesoNeto)
 
             Catch ex As Exception
                 MessageBox.Show($"MercAgregarSimpleButton_Click: {ex.Message}", "Información", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -495,8 +497,11 @@ Partial Public Class CartaPorteForm
 
                 'Carga el total de mercancias
                 Dim moviento_list As List(Of CartaPorteCore.EntityObjects.CLS_CartaPorteMercancia_Info) = TryCast(MercanciasGridView.DataSource, List(Of CartaPorteCore.EntityObjects.CLS_CartaPorteMercancia_Info))
-                ' The row count does not change on an edit, but it is set again from the list.
+                ' The row count does not change on an edit, but it is set again from the list,
+                ' and so are the weight totals.
                 MercNumTotalMercanciaSpinEdit.Value = moviento_list.Count
+                MercPesoBrutoTotalSpinEdit.Value = moviento_list.Sum(Function(m) m.PesoEnKg)
+                MercPesoNetoTotalSpinEdit.Value = moviento_list.Sum(Function(m) m.DetPesoNeto)
 
             Catch ex As Exception
                 MessageBox.Show($"MercEditarSimpleButton_Click: {ex.Message}", "Información", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

@@ -34,9 +34,11 @@ Partial Public Class CartaPorteForm
 
                 Dim oDTSource As List(Of CartaPorteCore.EntityObjects.CLS_CartaPorteMercancia_Info) = TryCast(MercanciasGridView.DataSource, List(Of CartaPorteCore.EntityObjects.CLS_CartaPorteMercancia_Info))
                 ' The count is read after DeleteSelectedRows, so it reflects the removal. It runs
-                ' on every click, including No or an empty selection, which keeps the spin edit in
-                ' step with the list. Only the goods grid keeps such a total.
+                ' on every click, including No or an empty selection, which keeps the count and the
+                ' weight totals in step with the list. Only the goods grid keeps such totals.
                 MercNumTotalMercanciaSpinEdit.Value = oDTSource.Count
+                MercPesoBrutoTotalSpinEdit.Value = oDTSource.Sum(Function(m) m.PesoEnKg)
+                MercPesoNetoTotalSpinEdit.Value = oDTSource.Sum(Function(m) m.DetPesoNeto)
 
             Catch ex As Exception
                 ' The handler name in the message shows which click failed. The exception is not

@@ -81,6 +81,13 @@ Namespace DevExpress.XtraEditors
             Return Not e.Cancel
         End Function
 
+        ''' <summary>A validation that passed (on leaving the field or by DoValidate) drops the error
+        ''' of an earlier failed one (only a shown one: under Mono each error set adds an icon window).</summary>
+        Protected Overrides Sub OnValidated(e As EventArgs)
+            If _errorText <> "" Then ErrorText = ""
+            MyBase.OnValidated(e)
+        End Sub
+
         Friend Overridable Sub ApplyProperties()
             MyBase.ReadOnly = _properties.ReadOnly
             MyBase.MaxLength = If(_properties.MaxLength > 0, _properties.MaxLength, 32767)

@@ -118,7 +118,11 @@ Public Class WaybillEditorTests
                                          Click(f, "AceptarSimpleButton")
                                      End Sub)
         Dim failure As Exception = Nothing
-        ui.OnForm(Of CartaPorteForm)(Sub(f) Guard(f, Sub() fill(f), failure))
+        ' A form still open after the steps (a refused save) is closed, so the test fails instead of waiting.
+        ui.OnForm(Of CartaPorteForm)(Sub(f)
+                                         Guard(f, Sub() fill(f), failure)
+                                         If f.Visible Then f.Close()
+                                     End Sub)
         Dim result = CLS_PerformOption.PerformFormNuevaPrefactura("5,1", "", tipo)
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
         Return result
@@ -180,33 +184,32 @@ Public Class WaybillEditorTests
         Type(destino, "DistanciaRecorridaSpinEdit", "540")
     End Sub
 
-    Private Shared Sub AddGoods(ui As UiDriver, f As CartaPorteForm, Optional detalles As Boolean = False)
+    ''' <summary>A goods line of each weight through the goods dialog; the form computes the totals.</summary>
+    Private Shared Sub AddGoods(ui As UiDriver, f As CartaPorteForm, Optional detalles As Boolean = False, Optional pesos As String() = Nothing)
         ShowTab(f, "MercanciasLayoutControlGroup")
-        Modal(ui, Sub(inner) inner.OnForm(Of CartaPorteForm2)(Sub(m)
-                                                                  Lookup(inner, m, "BienesTransportadosButtonEdit", "50202306")
-                                                                  Type(m, "DescripcionTextEdit", "Refrescos en lata")
-                                                                  Type(m, "CantidadSpinEdit", "120")
-                                                                  Lookup(inner, m, "ClaveUnidadButtonEdit", "H87")
-                                                                  Type(m, "PesoEnKgSpinEdit", "480")
-                                                                  Type(m, "ValorMercanciaSpinEdit", "36000")
-                                                                  Lookup(inner, m, "MonedaButtonEdit", "MXN")
-                                                                  If detalles Then
-                                                                      Lookup(inner, m, "UnidadPesoButtonEdit", "KGM")
-                                                                      Type(m, "PesoBrutoSpinEdit", "500")
-                                                                      Type(m, "PesoNetoSpinEdit", "480")
-                                                                      Type(m, "PesoTaraSpinEdit", "20")
-                                                                      Type(m, "NumPiezasSpinEdit", "120")
-                                                                      If Part(Of Control)(m, "ClaveSTCCButtonEdit").Visible Then Lookup(inner, m, "ClaveSTCCButtonEdit")
-                                                                  End If
-                                                                  Click(m, "AceptarBarButtonItem")
-                                                              End Sub),
-              Sub() Click(f, "MercAgregarSimpleButton"))
+        For Each peso In If(pesos, {"480"})
+            Modal(ui, Sub(inner) inner.OnForm(Of CartaPorteForm2)(Sub(m)
+                                                                      Lookup(inner, m, "BienesTransportadosButtonEdit", "50202306")
+                                                                      Type(m, "DescripcionTextEdit", "Refrescos en lata")
+                                                                      Type(m, "CantidadSpinEdit", "120")
+                                                                      Lookup(inner, m, "ClaveUnidadButtonEdit", "H87")
+                                                                      Type(m, "PesoEnKgSpinEdit", peso)
+                                                                      Type(m, "ValorMercanciaSpinEdit", "36000")
+                                                                      Lookup(inner, m, "MonedaButtonEdit", "MXN")
+                                                                      If detalles Then
+                                                                          Lookup(inner, m, "UnidadPesoButtonEdit", "KGM")
+                                                                          Type(m, "PesoBrutoSpinEdit", "500")
+                                                                          Type(m, "PesoNetoSpinEdit", "480")
+                                                                          Type(m, "PesoTaraSpinEdit", "20")
+                                                                          Type(m, "NumPiezasSpinEdit", "120")
+                                                                          If Part(Of Control)(m, "ClaveSTCCButtonEdit").Visible Then Lookup(inner, m, "ClaveSTCCButtonEdit")
+                                                                      End If
+                                                                      Click(m, "AceptarBarButtonItem")
+                                                                  End Sub),
+                  Sub() Click(f, "MercAgregarSimpleButton"))
+        Next
         Lookup(ui, f, "MercUnidadPesoButtonEdit", "KGM")
-        Type(f, "MercPesoBrutoTotalSpinEdit", "480")
-        If detalles Then
-            Type(f, "MercPesoNetoTotalSpinEdit", "480")
-            Type(f, "MercCargoPorTasacionSpinEdit", "350")
-        End If
+        If detalles Then Type(f, "MercCargoPorTasacionSpinEdit", "350")
     End Sub
 
     Private Shared Sub FillRoad(ui As UiDriver, f As CartaPorteForm)
@@ -285,13 +288,14 @@ Public Class WaybillEditorTests
                                       Assert.Equal("Matriz Guadalajara", Text(f, "ExpedidoEnButtonEdit"))
                                       Assert.Equal(1, Rows(f, "ConceptosGridControl"))
                                       FillLocations(ui, f)
-                                      AddGoods(ui, f)
+                                      AddGoods(ui, f, pesos:={"480", "320.5"})
                                       FillRoad(ui, f)
                                       Modal(ui, Sub(inner) Return, Sub() Click(f, "GuardarBarButtonItem"))
                                   End Sub)
             Assert.Contains($"Operación guardada correctamente: Id ({id})", ui.Messages)
             Assert.Equal(id, SavedIds().Single())
             Assert.Equal(0, CInt(SqlHelper.Scalar("SELECT IsDraft FROM eFact_Operacion WHERE Id=@p0", id)))
+            Assert.Equal(800.5D, CDec(SqlHelper.Scalar("SELECT PesoBrutoTotal FROM CP_Complemento WHERE OperacionId=@p0", id)))
 
             Reopen(ui, serie, id, Sub(f)
                                       Dim origen = Part(Of CTRL_Ubicacion)(f, "CtrL_UbicacionOrigen")
@@ -300,7 +304,7 @@ Public Class WaybillEditorTests
                                       Assert.Equal("JAL", Text(origen, "EstadoButtonEdit"))
                                       Assert.Equal("000002", Text(destino, "IDUbicacionButtonEdit"))
                                       Assert.Equal(540D, Part(Of SpinEdit)(f, "TotalDIstanciaRecorridaSpinEdit").Value)
-                                      Assert.Equal(1, Rows(f, "MercanciasGridControl"))
+                                      Assert.Equal(2, Rows(f, "MercanciasGridControl"))
                                       Assert.Equal("KGM", Text(f, "MercUnidadPesoButtonEdit"))
                                       Assert.Equal("TPAF01", Text(f, "ATFPermSCTButtonEdit"))
                                       Assert.Equal("JAL4521", Text(f, "ATFPlacaVMTextEdit"))
@@ -327,26 +331,47 @@ Public Class WaybillEditorTests
     End Sub
 
     <Fact>
-    Public Sub CatalogKeyThatDoesNotExist_IsRefusedOnLeaveAndOnSave()
+    Public Sub CatalogKeyThatDoesNotExist_IsRefusedOnLeaveAndOnSave_UntilCleared()
         SetUpUserData()
         Dim onLeave As String = Nothing, focused As Boolean
         Using ui As New UiDriver()
             NewWaybill(ui, Sub(f)
                                FillHeader(ui, f)
-                               Dim codigoPostal = Part(Of ButtonEdit)(f, "CodigoPostalButtonEdit")
-                               Type(f, "CodigoPostalButtonEdit", "99999")
-                               codigoPostal.DoValidate()
-                               onLeave = codigoPostal.ErrorText
+                               Dim residencia = Part(Of ButtonEdit)(f, "ResidenciaFiscalButtonEdit")
+                               Type(f, "ResidenciaFiscalButtonEdit", "KGM")
+                               residencia.DoValidate()
+                               onLeave = residencia.ErrorText
                                Modal(ui, Sub(inner) Return, Sub() Click(f, "GuardarBarButtonItem"))
-                               focused = f.ActiveControl Is codigoPostal
-                               Type(f, "CodigoPostalButtonEdit", "06000")
+                               focused = f.ActiveControl Is residencia
+                               Type(f, "ResidenciaFiscalButtonEdit", "")
+                               Modal(ui, Sub(inner) Return, Sub() Click(f, "GuardarBarButtonItem"))
                                f.Close()
                            End Sub)
-            Assert.Equal("La clave ""99999"" no existe en el catálogo.", onLeave)
-            Assert.Contains("El valor del campo [Código Postal] no es válido: La clave ""99999"" no existe en el catálogo.", ui.Messages)
+            Assert.Equal("La clave ""KGM"" no existe en el catálogo.", onLeave)
+            ' Refused once: cleared, the key no longer stops the second Guardar.
+            Assert.Equal({"El valor del campo [Residencia Fiscal] no es válido: La clave ""KGM"" no existe en el catálogo."},
+                         ui.Messages.Where(Function(m) m.Contains("KGM")))
             Assert.True(focused)
             Assert.Empty(SavedIds())
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub VehicleLookup_FillsTheRoadSectionFromTheVehicleRecord()
+        SetUpUserData()
+        SqlHelper.Execute("INSERT INTO eAutoTransporteFederal (Clave, PermisoSCT, NumPermisoSCT, NumPolizaSeguro, NombreAseguradora, ConfigVehicular, PlacaVM, AnioModeloVM) " &
+                          "VALUES (@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)", "TR-01", "TPAF01", "0X2XTXZ0X5X0X3X2X1X0", "POL-778812", "Seguros del Bajío", "C2", "JAL4521", 2019)
+        Dim shown As String() = Nothing
+        Using ui As New UiDriver()
+            NewWaybill(ui, Sub(f)
+                               Lookup(ui, f, "ATFButtonEdit", "TR-01")
+                               shown = {"ATFButtonEdit", "ATFPermSCTButtonEdit", "ATFNumPermSCTTextEdit", "ATFNumPolizaSeguroTextEdit", "ATFNombreAsegTextEdit",
+                                        "ATFConfigVehicularButtonEdit", "ATFPlacaVMTextEdit"}.Select(Function(n) Text(f, n)).Append(CStr(Part(Of SpinEdit)(f, "ATFAnioModeloSpinEdit").Value)).ToArray()
+                               f.Close()
+                           End Sub)
+            Assert.Empty(ui.Messages)
+        End Using
+        Assert.Equal({"TR-01", "TPAF01", "0X2XTXZ0X5X0X3X2X1X0", "POL-778812", "Seguros del Bajío", "C2", "JAL4521", "2019"}, shown)
     End Sub
 
     <Fact>

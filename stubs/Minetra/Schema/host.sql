@@ -183,15 +183,13 @@ CREATE TABLE IF NOT EXISTS eNotificados LIKE eOperadores;
 CREATE TABLE IF NOT EXISTS eAutoTransporteFederal (
   Id INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   Clave VARCHAR(50) NOT NULL,
-  PermSCT VARCHAR(10) NULL,
+  PermisoSCT VARCHAR(10) NULL,
   NumPermisoSCT VARCHAR(50) NULL,
+  NumPolizaSeguro VARCHAR(30) NULL,
+  NombreAseguradora VARCHAR(50) NULL,
   ConfigVehicular VARCHAR(10) NULL,
   PlacaVM VARCHAR(10) NULL,
-  AnioModeloVM INT NULL,
-  AseguraRespCivil VARCHAR(50) NULL,
-  PolizaRespCivil VARCHAR(30) NULL,
-  AseguraMedAmbiente VARCHAR(50) NULL,
-  PolizaMedAmbiente VARCHAR(30) NULL
+  AnioModeloVM INT NULL
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE IF NOT EXISTS eMercancias (
