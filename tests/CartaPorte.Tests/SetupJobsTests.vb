@@ -243,14 +243,21 @@ Public Class SetupJobsTests
                                             ClickItem(f, "BarButtonDescargarCat")
                                             WaitFor(ui, "Descarga terminada: 52 de 52 catálogos importados.")
                                             results = CType(Member(f, "CtrL_ImportacionCatalogo1"), Controles.CTRL_ImportacionCatalogo).ProcessTable.Copy()
-                                            ClickItem(f, "BarButtonDescargarCat")
-                                            ' Cancel once the second download is under way, whatever the machine's speed.
                                             Dim control = CType(Member(f, "CtrL_ImportacionCatalogo1"), Controles.CTRL_ImportacionCatalogo)
+                                            ' The second download can start once the loading overlay is gone; Cancel is
+                                            ' pressed as soon as a row shows "Descargando...", whatever the machine's speed.
                                             Dim until = DateTime.Now.AddSeconds(30)
-                                            Do
-                                                Application.DoEvents()
-                                            Loop Until DateTime.Now > until OrElse control.ProcessTable.Rows.Cast(Of DataRow)().Any(Function(r) CStr(r("Mensaje")) = "Descargando...")
-                                            ClickItem(f, "BarButtonItemCancelar")
+                                            While AllControls(control).OfType(Of ProgressBar)().Any(Function(b) b.Visible) AndAlso DateTime.Now < until
+                                                UiDriver.Pump(100)
+                                            End While
+                                            Dim cancelOnce As DataColumnChangeEventHandler = Nothing
+                                            cancelOnce = Sub(s, e)
+                                                             If Convert.ToString(e.ProposedValue) <> "Descargando..." Then Return
+                                                             RemoveHandler control.ProcessTable.ColumnChanged, cancelOnce
+                                                             f.BeginInvoke(Sub() ClickItem(f, "BarButtonItemCancelar"))
+                                                         End Sub
+                                            AddHandler control.ProcessTable.ColumnChanged, cancelOnce
+                                            ClickItem(f, "BarButtonDescargarCat")
                                             WaitFor(ui, "Descarga de catálogos cancelada.")
                                             f.Close()
                                         End Sub)
