@@ -105,11 +105,6 @@ Public Class PendingEmissionTests
     End Function
 
     Private Shared Function GridOf(root As Control) As GridView
-        For Each c As Control In root.Controls
-            If TypeOf c Is GridControl Then Return CType(CType(c, GridControl).MainView, GridView)
-            Dim inner = GridOf(c)
-            If inner IsNot Nothing Then Return inner
-        Next
-        Return Nothing
+        Return CType(UiDriver.AllControls(root).OfType(Of GridControl)().First().MainView, GridView)
     End Function
 End Class

@@ -1,4 +1,5 @@
 Imports System.Reflection
+Imports CartaPorte.Tests.UiDriver
 Imports System.Threading
 Imports System.Windows.Forms
 Imports CartaPorte.Classes
@@ -31,15 +32,6 @@ Public Class SetupJobsTests
         Dim p = owner.GetType().GetProperty(name, flags)
         Return If(p IsNot Nothing, p.GetValue(owner), owner.GetType().GetField(name, flags).GetValue(owner))
     End Function
-
-    Private Shared Function AllControls(root As Control) As IEnumerable(Of Control)
-        Return root.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
-    End Function
-
-    ''' <summary>Clicks the shown button with this caption.</summary>
-    Private Shared Sub Press(root As Control, caption As String)
-        AllControls(root).OfType(Of Button)().First(Function(b) b.Visible AndAlso b.Text.Replace("&", "") = caption).PerformClick()
-    End Sub
 
     Private Shared Sub ClickItem(form As Form, item As String)
         CType(Member(form, item), DevExpress.XtraBars.BarItem).PerformClick()
@@ -242,8 +234,8 @@ Public Class SetupJobsTests
             ui.OnForm(Of CatalogosForm)(Sub(f)
                                             ClickItem(f, "BarButtonDescargarCat")
                                             WaitFor(ui, "Descarga terminada: 52 de 52 catálogos importados.")
-                                            results = CType(Member(f, "CtrL_ImportacionCatalogo1"), Controles.CTRL_ImportacionCatalogo).ProcessTable.Copy()
                                             Dim control = CType(Member(f, "CtrL_ImportacionCatalogo1"), Controles.CTRL_ImportacionCatalogo)
+                                            results = control.ProcessTable.Copy()
                                             ' The second download can start once the loading overlay is gone; Cancel is
                                             ' pressed as soon as a row shows "Descargando...", whatever the machine's speed.
                                             Dim until = DateTime.Now.AddSeconds(30)

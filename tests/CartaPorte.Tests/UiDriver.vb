@@ -64,6 +64,15 @@ Public NotInheritable Class UiDriver
 
     Private Failure As Exception
 
+    Public Shared Function AllControls(root As Control) As IEnumerable(Of Control)
+        Return root.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
+
+    ''' <summary>Clicks the shown button with this caption.</summary>
+    Public Shared Sub Press(root As Control, caption As String)
+        AllControls(root).OfType(Of Button)().First(Function(b) b.Visible AndAlso b.Text.Replace("&", "").Trim() = caption).PerformClick()
+    End Sub
+
     ''' <summary>Lets the windows process their pending messages for a moment.</summary>
     Public Shared Sub Pump(Optional milliseconds As Integer = 200)
         Dim until = DateTime.Now.AddMilliseconds(milliseconds)

@@ -1,4 +1,5 @@
 Imports System.Reflection
+Imports CartaPorte.Tests.UiDriver
 Imports CartaPorte.Classes
 Imports CartaPorte.Controles
 Imports CartaPorte.Forms
@@ -100,14 +101,6 @@ Public Class WaybillEditorTests
     Private Shared Sub Click(owner As Object, name As String)
         Dim item = owner.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(owner)
         If TypeOf item Is BarItem Then DirectCast(item, BarItem).PerformClick() Else DirectCast(item, Button).PerformClick()
-    End Sub
-
-    ''' <summary>Clicks the button with this caption anywhere on the window.</summary>
-    Private Shared Sub Press(f As Control, caption As String)
-        For Each c As Control In f.Controls
-            If TypeOf c Is Button AndAlso c.Text.Replace("&", "").Trim = caption Then DirectCast(c, Button).PerformClick() : Return
-            Press(c, caption)
-        Next
     End Sub
 
     ''' <summary>The host's call, with the series chosen on PreInvoiceForm; fill runs on the waybill form.</summary>
