@@ -116,31 +116,62 @@ Public Class CapturesTests
         Assert.Equal("CP_PTP_ATF_NAC_CP1_I", New CLS_RelacionSerieIntegrador_BAL().GetEntityObject("cp-1").ClaveIntegrador)
     End Sub
 
+    ''' <summary>Types a header and, on each detail tab in turn, its rows; then Guardar. True when a
+    ''' tab showed its key or relation column open to typing.</summary>
+    Private Shared Function TypeDocument(f As xEBC850020, ParamArray tabRows As String()()) As Boolean
+        Dim keysShown = False
+        Find(Of TextBox)(f, "Serie").Text = "cp-1"
+        Find(Of TextBox)(f, "OperationType").Text = "1"
+        Find(Of TextBox)(f, "IsDraft").Text = "0"
+        Dim tabs = f.Controls.OfType(Of TabControl)().Single()
+        tabs.SelectedIndex = 0
+        For Each rows In tabRows
+            tabs.SelectedIndex += 1
+            Dim grid = tabs.SelectedTab.Controls.OfType(Of DataGridView)().Single()
+            keysShown = keysShown OrElse grid.Columns("OperacionId").Visible OrElse (grid.Columns.Contains("Id") AndAlso Not grid.Columns("Id").ReadOnly)
+            For Each row In rows.Select(Function(r) r.Split(" "c))
+                TypeRow(grid, row)
+            Next
+        Next
+        ToolButton(f, "Guardar").PerformClick()
+        Return keysShown
+    End Function
+
+    Private Shared Function ToolButton(f As xEBC850020, caption As String) As ToolStripItem
+        Return f.Controls.OfType(Of ToolStrip)().Single().Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = caption)
+    End Function
+
     <Fact>
     Public Sub Cpaf_FindsTheSeriesIntegratorAndOpensItsCapture_WhereAPreInvoiceIsTypedAndSaved()
         Prepare("cp-1")
+        Dim reopened As New List(Of String), keysShown As Boolean = True
         Using ui As New UiDriver()
             CreateCaptures(ui, "cp-1")
             Dim opened = Cpaf(ui, "01", Sub(f)
-                                            Find(Of TextBox)(f, "Serie").Text = "cp-1"
-                                            Find(Of TextBox)(f, "OperationType").Text = "1"
-                                            Find(Of TextBox)(f, "IsDraft").Text = "0"
-                                            Dim tabs = f.Controls.OfType(Of TabControl)().Single()
-                                            For Each row In {({"TipoTransporte", "1", "UnidadPeso", "KGM"}),
-                                                             ({"Linea", "1", "IDUbicacion", "OR000001"}),
-                                                             ({"Linea", "1", "BienesTransportados", "50202306"})}
-                                                tabs.SelectedIndex += 1
-                                                TypeRow(tabs.SelectedTab.Controls.OfType(Of DataGridView)().Single(), row)
+                                            ' Two rows on Ubicaciones and Mercancías, each typed cell by cell, the second on the new-row line.
+                                            keysShown = TypeDocument(f, {"TipoTransporte 1 UnidadPeso KGM"}, {"Linea 1 IDUbicacion OR000001", "Linea 2 IDUbicacion DE000002"},
+                                                         {"Linea 1 BienesTransportados 50202306", "Linea 2 BienesTransportados 24112700"})
+                                            ToolButton(f, "Nuevo").PerformClick()
+                                            TypeDocument(f, {"TipoTransporte 1 UnidadPeso KGM"}, {"Linea 1 IDUbicacion OR000003"}, {})
+                                            ui.OnForm(Of Form)(Sub(lookup) UiDriver.Press(lookup, "Aceptar"))
+                                            ToolButton(f, "Abrir").PerformClick()
+                                            For Each column In {"UnidadPeso", "IDUbicacion", "BienesTransportados"}
+                                                Dim grid = UiDriver.AllControls(f).OfType(Of DataGridView)().First(Function(g) g.Columns.Contains(column))
+                                                reopened.Add(String.Join(",", grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(column).Value)))
                                             Next
-                                            f.Controls.OfType(Of ToolStrip)().Single().Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = "Guardar").PerformClick()
                                         End Sub)
             Assert.Equal(New CLS_IntegratorConfig_BAL().GetId("CP_PTP_ATF_NAC_CP1_I"), opened)
-            Assert.Equal({"Proceso finalizado", "Documento guardado correctamente."}, ui.Messages)
+            Assert.Equal({"Proceso finalizado", "Documento guardado correctamente.", "Documento guardado correctamente."}, ui.Messages)
         End Using
-        Dim id = SqlHelper.Scalar("SELECT Id FROM eFact_Operacion WHERE Serie = @p0 AND OperationType = 1 AND IsDraft = 0", "cp-1")
-        Assert.Equal("KGM", SqlHelper.Scalar("SELECT UnidadPeso FROM CP_Complemento WHERE OperacionId = @p0", id))
-        Assert.Equal("OR000001", SqlHelper.Scalar("SELECT IDUbicacion FROM CP_Ubicacion WHERE OperacionId = @p0", id))
-        Assert.Equal("50202306", SqlHelper.Scalar("SELECT BienesTransportados FROM CP_Mercancia WHERE OperacionId = @p0", id))
+        Dim ids = SqlHelper.GetTable("SELECT Id FROM eFact_Operacion WHERE Serie = @p0 AND OperationType = 1 AND IsDraft = 0 ORDER BY Id", "cp-1").Rows.Cast(Of DataRow).Select(Function(r) r(0)).ToList()
+        Assert.Equal(2, ids.Count)
+        Dim stored = Function(sql As String, id As Object) String.Join(",", SqlHelper.GetTable(sql, id).Rows.Cast(Of DataRow).Select(Function(r) r(0)))
+        Assert.Equal("KGM", stored("SELECT UnidadPeso FROM CP_Complemento WHERE OperacionId = @p0", ids(0)))
+        Assert.Equal("OR000001,DE000002", stored("SELECT IDUbicacion FROM CP_Ubicacion WHERE OperacionId = @p0 ORDER BY Linea", ids(0)))
+        Assert.Equal("50202306,24112700", stored("SELECT BienesTransportados FROM CP_Mercancia WHERE OperacionId = @p0 ORDER BY Linea", ids(0)))
+        Assert.Equal("OR000003", stored("SELECT IDUbicacion FROM CP_Ubicacion WHERE OperacionId = @p0", ids(1)))
+        Assert.False(keysShown)
+        Assert.Equal({"KGM", "OR000001,DE000002", "50202306,24112700"}, reopened)
     End Sub
 
     <Fact>

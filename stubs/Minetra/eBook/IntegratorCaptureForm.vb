@@ -78,9 +78,30 @@ Namespace LORVAVEX.MINETRA.WinForms.eBook.Forms
             editor.ShowRow(header.KeyField, headerTable.Rows(0))
             For Each d In details
                 Dim rows As DataTable = BookData.Load(d.Item2, CLS_Book.Quote(d.Item1.RelationField) & " = @p0", SelectedId)
-                d.Item3.DataSource = rows
-                If d.Item3.Columns.Contains(d.Item2.KeyField) Then d.Item3.Columns(d.Item2.KeyField).ReadOnly = True
-                If d.Item3.Columns.Contains(d.Item1.RelationField) Then d.Item3.Columns(d.Item1.RelationField).Visible = False
+                ShowRows(d.Item3, rows, d.Item2.KeyField, d.Item1.RelationField)
+            Next
+        End Sub
+
+        ''' <summary>
+        ''' Shows a detail's rows in its grid, each grid row holding its record in Tag. The grid is not
+        ''' bound to the table: Mono's bound grid commits a blank row when the user enters its new-row
+        ''' line and loses the row typed before, and does not rebuild its rows for a new table.
+        ''' </summary>
+        Private Shared Sub ShowRows(grid As DataGridView, rows As DataTable, keyField As String, relationField As String)
+            grid.Tag = rows
+            grid.Rows.Clear()
+            If grid.Columns.Count = 0 Then
+                For Each c As DataColumn In rows.Columns
+                    Dim column As DataGridViewColumn = If(c.DataType Is GetType(Boolean), New DataGridViewCheckBoxColumn(), New DataGridViewTextBoxColumn())
+                    column.Name = c.ColumnName
+                    column.HeaderText = c.ColumnName
+                    column.ReadOnly = c.ReadOnly OrElse String.Equals(c.ColumnName, keyField, StringComparison.OrdinalIgnoreCase)
+                    column.Visible = Not String.Equals(c.ColumnName, relationField, StringComparison.OrdinalIgnoreCase)
+                    grid.Columns.Add(column)
+                Next
+            End If
+            For Each r As DataRow In rows.Rows
+                grid.Rows(grid.Rows.Add(r.ItemArray)).Tag = r
             Next
         End Sub
 
@@ -111,18 +132,34 @@ Namespace LORVAVEX.MINETRA.WinForms.eBook.Forms
                 BookData.Save(header, headerTable)
                 SelectedId = CInt(headerTable.Rows(0)(header.KeyField))
                 For Each d In details
-                    Dim rows = TryCast(d.Item3.DataSource, DataTable)
+                    Dim rows = TryCast(d.Item3.Tag, DataTable)
                     If rows Is Nothing Then Continue For
-                    ' The row still being typed is committed to the table (Validate does not do it under
-                    ' Mono), and a row added but never filled in is dropped (Mono's grid adds one when
-                    ' the user enters its new-row line).
+                    ' The cell still being typed is committed (Validate does not do it under Mono); each
+                    ' typed row goes to its record, a new one with the header's id, and a new row left
+                    ' empty is dropped.
                     d.Item3.EndEdit()
-                    d.Item3.BindingContext(rows).EndCurrentEdit()
-                    For Each r As DataRow In rows.Rows.Cast(Of DataRow).ToList()
-                        If r.RowState <> DataRowState.Added Then Continue For
-                        If r.ItemArray.All(Function(v) IsDBNull(v)) Then rows.Rows.Remove(r) Else r(d.Item1.RelationField) = SelectedId
+                    ' A record whose row the user deleted is deleted (Mono raises no UserDeletingRow).
+                    Dim shown = d.Item3.Rows.Cast(Of DataGridViewRow).Select(Function(g) g.Tag).ToList()
+                    For Each r In rows.Rows.Cast(Of DataRow).Where(Function(x) x.RowState <> DataRowState.Deleted AndAlso Not shown.Contains(x)).ToList()
+                        r.Delete()
+                    Next
+                    For Each g As DataGridViewRow In d.Item3.Rows
+                        If g.IsNewRow Then Continue For
+                        Dim r = TryCast(g.Tag, DataRow)
+                        If r Is Nothing Then
+                            If g.Cells.Cast(Of DataGridViewCell).All(Function(c) Convert.ToString(c.Value) = "") Then Continue For
+                            r = rows.NewRow()
+                            rows.Rows.Add(r)
+                            g.Tag = r
+                        End If
+                        For Each c As DataColumn In rows.Columns
+                            Dim value As Object = g.Cells(c.ColumnName).Value
+                            If Not c.ReadOnly AndAlso Convert.ToString(r(c)) <> Convert.ToString(value) Then r(c) = If(Convert.ToString(value) = "", DBNull.Value, value)
+                        Next
+                        If r.RowState = DataRowState.Added Then r(d.Item1.RelationField) = SelectedId
                     Next
                     BookData.Save(d.Item2, rows)
+                    ShowRows(d.Item3, rows, d.Item2.KeyField, d.Item1.RelationField)
                 Next
                 MessageBox.Show("Documento guardado correctamente.", "Información", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Catch ex As Exception
