@@ -121,7 +121,7 @@ Public Class CTRL_Ubicacion
     End Sub
 
     Private Sub ButtonEdit_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles ResidenciaFiscalButtonEdit.ButtonClick,
-        PaisButtonEdit.ButtonClick, EstadoButtonEdit.ButtonClick, MunicipioButtonEdit.ButtonClick, LocalidadButtonEdit.ButtonClick, ColoniaButtonEdit.ButtonClick, CodigoPostalButtonEdit.ButtonClick
+        PaisButtonEdit.ButtonClick, EstadoButtonEdit.ButtonClick, MunicipioButtonEdit.ButtonClick, LocalidadButtonEdit.ButtonClick, ColoniaButtonEdit.ButtonClick, CodigoPostalButtonEdit.ButtonClick, TipoEstacionButtonEdit.ButtonClick
         ' The lookup is filtered by the parent address field. For example, Colonia lists only
         ' entries for the current postal code.
         ShowHelp(sender, GetFilter(sender))

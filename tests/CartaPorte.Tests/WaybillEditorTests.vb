@@ -61,8 +61,19 @@ Public Class WaybillEditorTests
         Return CType(owner.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(owner), T)
     End Function
 
+    ''' <summary>An editor as a user reaches it: shown and enabled, its button or (to type) its text not
+    ''' read-only; else the step fails.</summary>
+    Private Shared Function Reachable(Of T As Control)(owner As Object, name As String, typing As Boolean) As T
+        Dim c = Part(Of T)(owner, name)
+        Dim edit = TryCast(c, TextEdit)
+        If Not c.Visible OrElse Not c.Enabled OrElse (edit IsNot Nothing AndAlso (edit.Properties.ReadOnly OrElse (typing AndAlso edit.ReadOnly))) Then
+            Throw New InvalidOperationException(name & " is not open to the user.")
+        End If
+        Return c
+    End Function
+
     Private Shared Sub Type(owner As Object, name As String, text As String)
-        Dim c = Part(Of Control)(owner, name)
+        Dim c = Reachable(Of Control)(owner, name, True)
         c.Focus()
         c.Text = text
     End Sub
@@ -74,11 +85,14 @@ Public Class WaybillEditorTests
     ''' <summary>Presses the editor's lookup button and takes the first row the lookup offers for
     ''' the typed text.</summary>
     Private Shared Sub Lookup(ui As UiDriver, owner As Object, name As String, Optional typed As String = Nothing)
-        Dim editor = Part(Of ButtonEdit)(owner, name)
+        Dim editor = Reachable(Of ButtonEdit)(owner, name, typed IsNot Nothing)
         If typed IsNot Nothing Then editor.Text = typed
+        Dim opened = False
         Modal(ui, Sub(inner) inner.OnForm(Of Form)(Sub(f)
+                                                       opened = True
                                                        Press(f, "Aceptar")
                                                    End Sub), Sub() editor.PerformButtonClick(editor.Properties.Buttons(0)))
+        If Not opened Then Throw New InvalidOperationException(name & " opened no lookup.")
     End Sub
 
     ''' <summary>
@@ -94,8 +108,8 @@ Public Class WaybillEditorTests
     End Sub
 
     ''' <summary>Brings a tab page of the waybill to the front, as a click on its header does.</summary>
-    Private Shared Sub ShowTab(f As CartaPorteForm, page As String)
-        Part(Of DevExpress.XtraLayout.TabbedControlGroup)(f, "TabbedControlGroup3").SelectedTabPage = Part(Of DevExpress.XtraLayout.LayoutControlGroup)(f, page)
+    Private Shared Sub ShowTab(f As CartaPorteForm, page As String, Optional tabs As String = "TabbedControlGroup3")
+        Part(Of DevExpress.XtraLayout.TabbedControlGroup)(f, tabs).SelectedTabPage = Part(Of DevExpress.XtraLayout.LayoutControlGroup)(f, page)
     End Sub
 
     Private Shared Sub Click(owner As Object, name As String)
@@ -168,44 +182,47 @@ Public Class WaybillEditorTests
 
     Private Shared Sub FillLocations(ui As UiDriver, f As CartaPorteForm)
         ShowTab(f, "UbicacionesLayoutControlGroup")
+        ShowTab(f, "LayoutControlGroup22", "TabbedControlGroup4")
         Dim origen = Part(Of CTRL_Ubicacion)(f, "CtrL_UbicacionOrigen")
         Lookup(ui, origen, "IDUbicacionButtonEdit", "000001")
         Part(Of DateEdit)(origen, "FechaHoraDateEdit").EditValue = New Date(2024, 5, 1, 8, 0, 0)
+        ShowTab(f, "LayoutControlGroup23", "TabbedControlGroup4")
         Dim destino = Part(Of CTRL_Ubicacion)(f, "CtrL_UbicacionDestino")
         Lookup(ui, destino, "IDUbicacionButtonEdit", "000002")
         Part(Of DateEdit)(destino, "FechaHoraDateEdit").EditValue = New Date(2024, 5, 2, 9, 30, 0)
-        Type(destino, "DistanciaRecorridaSpinEdit", "540")
+        If f.TipoTransporte = eTipoTransporte.Autotransporte Then Type(destino, "DistanciaRecorridaSpinEdit", "540")
     End Sub
 
-    ''' <summary>A goods line of each weight through the goods dialog; the form computes the totals.</summary>
-    Private Shared Sub AddGoods(ui As UiDriver, f As CartaPorteForm, Optional detalles As Boolean = False, Optional pesos As String() = Nothing)
+    ''' <summary>A goods line of each weight through the goods dialog, with what the mode shows (the
+    ''' goods detail in sea, the STCC key in rail, Cargo por Tasación in air); the form computes the totals.</summary>
+    Private Shared Sub AddGoods(ui As UiDriver, f As CartaPorteForm, Optional pesos As String() = Nothing)
         ShowTab(f, "MercanciasLayoutControlGroup")
         For Each peso In If(pesos, {"480"})
             Modal(ui, Sub(inner) inner.OnForm(Of CartaPorteForm2)(Sub(m)
                                                                       Lookup(inner, m, "BienesTransportadosButtonEdit", "50202306")
-                                                                      Type(m, "DescripcionTextEdit", "Refrescos en lata")
                                                                       Type(m, "CantidadSpinEdit", "120")
                                                                       Lookup(inner, m, "ClaveUnidadButtonEdit", "H87")
                                                                       Type(m, "PesoEnKgSpinEdit", peso)
                                                                       Type(m, "ValorMercanciaSpinEdit", "36000")
                                                                       Lookup(inner, m, "MonedaButtonEdit", "MXN")
-                                                                      If detalles Then
+                                                                      If f.TipoTransporte = eTipoTransporte.Maritimo Then
                                                                           Lookup(inner, m, "UnidadPesoButtonEdit", "KGM")
                                                                           Type(m, "PesoBrutoSpinEdit", "500")
-                                                                          Type(m, "PesoNetoSpinEdit", "480")
+                                                                          Type(m, "PesoNetoSpinEdit", peso)
                                                                           Type(m, "PesoTaraSpinEdit", "20")
                                                                           Type(m, "NumPiezasSpinEdit", "120")
-                                                                          If Part(Of Control)(m, "ClaveSTCCButtonEdit").Visible Then Lookup(inner, m, "ClaveSTCCButtonEdit")
                                                                       End If
+                                                                      If f.TipoTransporte = eTipoTransporte.Ferroviario Then Lookup(inner, m, "ClaveSTCCButtonEdit")
                                                                       Click(m, "AceptarBarButtonItem")
                                                                   End Sub),
                   Sub() Click(f, "MercAgregarSimpleButton"))
         Next
         Lookup(ui, f, "MercUnidadPesoButtonEdit", "KGM")
-        If detalles Then Type(f, "MercCargoPorTasacionSpinEdit", "350")
+        If f.TipoTransporte = eTipoTransporte.Aereo Then Type(f, "MercCargoPorTasacionSpinEdit", "350")
     End Sub
 
     Private Shared Sub FillRoad(ui As UiDriver, f As CartaPorteForm)
+        ShowTab(f, "TransporteLayoutControlGroup")
         Lookup(ui, f, "ATFPermSCTButtonEdit", "TPAF01")
         Type(f, "ATFNumPermSCTTextEdit", "0X2XTXZ0X5X0X3X2X1X0")
         Type(f, "ATFNombreAsegTextEdit", "Seguros del Bajío")
@@ -213,7 +230,6 @@ Public Class WaybillEditorTests
         Lookup(ui, f, "ATFConfigVehicularButtonEdit", "C2")
         Type(f, "ATFPlacaVMTextEdit", "JAL4521")
         Type(f, "ATFAnioModeloSpinEdit", "2019")
-        ShowTab(f, "TransporteLayoutControlGroup")
         Modal(ui, Sub(inner) inner.OnForm(Of TrailerEditForm)(Sub(t)
                                                                   Lookup(inner, t, "SubTipoRemolqueButtonEdit", "CTR002")
                                                                   Type(t, "PlacaTextEdit", "REM1234")
@@ -236,14 +252,26 @@ Public Class WaybillEditorTests
         Return DirectCast(Part(Of DevExpress.XtraGrid.GridControl)(f, grid).DataSource, ICollection).Count
     End Function
 
-    ''' <summary>Air, sea and rail: the stations of origin and destination, by their lookups.</summary>
+    ''' <summary>Air, sea and rail: the stations of origin and destination, by their lookups, with
+    ''' their station types where the mode shows them (air and sea).</summary>
     Private Shared Sub FillStations(ui As UiDriver, f As CartaPorteForm, origen As String, destino As String)
-        Dim o = Part(Of CTRL_Ubicacion)(f, "CtrL_UbicacionOrigen")
-        Dim d = Part(Of CTRL_Ubicacion)(f, "CtrL_UbicacionDestino")
-        If Part(Of Control)(o, "TipoEstacionButtonEdit").Enabled Then Lookup(ui, o, "TipoEstacionButtonEdit", "01")
-        Lookup(ui, o, "NumEstacionButtonEdit", origen)
-        If Part(Of Control)(d, "TipoEstacionButtonEdit").Enabled Then Lookup(ui, d, "TipoEstacionButtonEdit", "03")
-        Lookup(ui, d, "NumEstacionButtonEdit", destino)
+        For Each place In {({"LayoutControlGroup22", "CtrL_UbicacionOrigen", "01", origen}), ({"LayoutControlGroup23", "CtrL_UbicacionDestino", "03", destino})}
+            ShowTab(f, place(0), "TabbedControlGroup4")
+            Dim u = Part(Of CTRL_Ubicacion)(f, place(1))
+            If f.TipoTransporte <> eTipoTransporte.Ferroviario Then Lookup(ui, u, "TipoEstacionButtonEdit", place(2))
+            Lookup(ui, u, "NumEstacionButtonEdit", place(3))
+        Next
+    End Sub
+
+    ''' <summary>Air and rail: header, a concept, the locations with their stations and two goods; then
+    ''' the mode's transport tab is shown.</summary>
+    Private Shared Sub FillUpToTheTransport(ui As UiDriver, f As CartaPorteForm, origen As String, destino As String)
+        FillHeader(ui, f)
+        AddConcept(ui, f, "1", "1500", "16")
+        FillLocations(ui, f)
+        FillStations(ui, f, origen, destino)
+        AddGoods(ui, f, {"480", "320.5"})
+        ShowTab(f, "TransporteLayoutControlGroup")
     End Sub
 
     ''' <summary>An intermediate stop through the stops tab's add button (origin or destination) and UbicacionForm.</summary>
@@ -357,6 +385,7 @@ Public Class WaybillEditorTests
         Dim shown As String() = Nothing
         Using ui As New UiDriver()
             NewWaybill(ui, Sub(f)
+                               ShowTab(f, "TransporteLayoutControlGroup")
                                Lookup(ui, f, "ATFButtonEdit", "TR-01")
                                shown = {"ATFButtonEdit", "ATFPermSCTButtonEdit", "ATFNumPermSCTTextEdit", "ATFNumPolizaSeguroTextEdit", "ATFNombreAsegTextEdit",
                                         "ATFConfigVehicularButtonEdit", "ATFPlacaVMTextEdit"}.Select(Function(n) Text(f, n)).Append(CStr(Part(Of SpinEdit)(f, "ATFAnioModeloSpinEdit").Value)).ToArray()
@@ -418,16 +447,33 @@ Public Class WaybillEditorTests
     End Sub
 
     <Fact>
+    Public Sub AirWaybill_StationTypesPickedFromTheirCatalog_SavedFinalAndReopened()
+        Dim serie = SetUpUserData()
+        Using ui As New UiDriver()
+            NewWaybill(ui, Sub(f)
+                               FillUpToTheTransport(ui, f, "EA002", "EA001")
+                               Lookup(ui, f, "TAPermisoSCTButtonEdit", "TPTA01")
+                               Type(f, "TANumPermisoSCTTextEdit", "TA-2024-0117")
+                               Type(f, "TANumeroGuiaTextEdit", "139-12345675")
+                               Lookup(ui, f, "TACodigoTransportistaButtonEdit", "CA001")
+                               Modal(ui, Sub(inner) Return, Sub() Click(f, "GuardarBarButtonItem"))
+                           End Sub, eTipoTransporte.Aereo)
+            Dim id = SavedIds().Single()
+            Assert.Contains($"Operación guardada correctamente: Id ({id})", ui.Messages)
+            Reopen(ui, serie, id, Sub(f)
+                                      Assert.Equal("01", Text(Part(Of CTRL_Ubicacion)(f, "CtrL_UbicacionOrigen"), "TipoEstacionButtonEdit"))
+                                      Assert.Equal("03", Text(Part(Of CTRL_Ubicacion)(f, "CtrL_UbicacionDestino"), "TipoEstacionButtonEdit"))
+                                      Assert.Equal("CA001", Text(f, "TACodigoTransportistaButtonEdit"))
+                                  End Sub, eTipoTransporte.Aereo)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RailWaybill_RightOfWayAndCarWithItsContainer_SavedAndReopened()
         Dim serie = SetUpUserData()
         Using ui As New UiDriver()
             NewWaybill(ui, Sub(f)
-                               FillHeader(ui, f)
-                               AddConcept(ui, f, "1", "1500", "16")
-                               FillLocations(ui, f)
-                               FillStations(ui, f, "EF001", "EF002")
-                               AddGoods(ui, f, True)
-                               ShowTab(f, "TransporteLayoutControlGroup")
+                               FillUpToTheTransport(ui, f, "EF001", "EF002")
                                Lookup(ui, f, "TFTipoDeServicioButtonEdit", "TS02")
                                Modal(ui, Sub(inner) inner.OnForm(Of RightOfWayForm)(Sub(d)
                                                                                         Lookup(inner, d, "TipoDerechoDePasoButtonEdit", "CDP002")
@@ -481,7 +527,7 @@ Public Class WaybillEditorTests
                                AddConcept(ui, f, "1", "1500", "16")
                                FillLocations(ui, f)
                                ' Destination 540 km; a stop of 100 km, an origin stop, the stop edited to 150, the origin stop deleted.
-                               Part(Of DevExpress.XtraLayout.TabbedControlGroup)(f, "TabbedControlGroup4").SelectedTabPage = Part(Of DevExpress.XtraLayout.LayoutControlGroup)(f, "LayoutControlGroup24")
+                               ShowTab(f, "LayoutControlGroup24", "TabbedControlGroup4")
                                AddStop(ui, f, "UbicAgregarDestinoSimpleButton", "000002", "100")
                                AddStop(ui, f, "UbicAgregarOrigenSimpleButton", "000001", Nothing)
                                totals.Add(Text(f, "TotalDIstanciaRecorridaSpinEdit"))
