@@ -93,7 +93,7 @@ Public Class CLS_Funciones
 
                 Case "c_CodigoTransporteAereo"
 
-                    dr = Funciones.ayudaF4x_(dt, "", "Transporte Aéreo", "CLAVE", "Clave", "NOMBRE_AEROLINEA", "Aerolínea", "NACIONALIDAD", "Nacionalidad", "DESIGNADOR_OACI", "Designador OACI")
+                    dr = Funciones.ayudaF4x_(dt, filter, "Transporte Aéreo", "CLAVE", "Clave", "NOMBRE_AEROLINEA", "Aerolínea", "NACIONALIDAD", "Nacionalidad", "DESIGNADOR_OACI", "Designador OACI")
 
                 Case "c_ClaveProdSTCC"
 
@@ -654,7 +654,8 @@ Public Class CLS_Funciones
                 Throw New Exception("No se ha configurado un integrador para la captura.")
             End If
 
-            With New LORVAVEX.MINETRA.WinForms.eBOOK.Forms.xEBC850020()
+            Using frm As New LORVAVEX.MINETRA.WinForms.eBOOK.Forms.xEBC850020()
+            With frm
 
                 .WindowState = FormWindowState.Maximized
                 .IntegratorId = config.Id
@@ -668,6 +669,7 @@ Public Class CLS_Funciones
                 .ShowDialog()
 
             End With
+            End Using
 
         Catch ex As Exception
             ' Errors, including a missing integrator configuration, are shown as a warning and not

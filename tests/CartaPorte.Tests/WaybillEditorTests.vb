@@ -455,7 +455,7 @@ Public Class WaybillEditorTests
                                Lookup(ui, f, "TAPermisoSCTButtonEdit", "TPTA01")
                                Type(f, "TANumPermisoSCTTextEdit", "TA-2024-0117")
                                Type(f, "TANumeroGuiaTextEdit", "139-12345675")
-                               Lookup(ui, f, "TACodigoTransportistaButtonEdit", "CA001")
+                               Lookup(ui, f, "TACodigoTransportistaButtonEdit", "CA002")
                                Modal(ui, Sub(inner) Return, Sub() Click(f, "GuardarBarButtonItem"))
                            End Sub, eTipoTransporte.Aereo)
             Dim id = SavedIds().Single()
@@ -463,7 +463,7 @@ Public Class WaybillEditorTests
             Reopen(ui, serie, id, Sub(f)
                                       Assert.Equal("01", Text(Part(Of CTRL_Ubicacion)(f, "CtrL_UbicacionOrigen"), "TipoEstacionButtonEdit"))
                                       Assert.Equal("03", Text(Part(Of CTRL_Ubicacion)(f, "CtrL_UbicacionDestino"), "TipoEstacionButtonEdit"))
-                                      Assert.Equal("CA001", Text(f, "TACodigoTransportistaButtonEdit"))
+                                      Assert.Equal("CA002", Text(f, "TACodigoTransportistaButtonEdit"))
                                   End Sub, eTipoTransporte.Aereo)
         End Using
     End Sub
