@@ -23,6 +23,7 @@ Public Class CLS_PerformOption
                     xViewPendientesPorEmitir.ViewOperation = ViewOperation
                     xViewPendientesPorEmitir.ViewSeries = ViewSeries
                     xViewPendientesPorEmitir.ShowDialog()
+                    xViewPendientesPorEmitir.Dispose()
                 End If
             End If
         End If
@@ -166,6 +167,7 @@ Public Class CLS_PerformOption
             Else
                 xViewComprobantesEmitidos.ViewSeries = ViewSeries
                 xViewComprobantesEmitidos.ShowDialog()
+                xViewComprobantesEmitidos.Dispose()
             End If
         End If
     End Sub
