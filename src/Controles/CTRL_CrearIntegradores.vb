@@ -187,7 +187,7 @@ Public Class CTRL_CrearIntegradores
                 Case "ERROR"
                     If e.Response.Obj IsNot Nothing Then
                         Dim msg As String = e.Response.Obj
-                        MessageBox.Show(msg, "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        MessageBox.Show(msg, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
             End Select
 
@@ -275,7 +275,7 @@ Public Class CTRL_CrearIntegradores
                         Dim book As New LORVAVEX.MINETRA.CoreFoundation.eBOOK.BusinessLayer.CLS_Book
                         Dim book_info = book.GetBook(BookId)
                         If book_info Is Nothing Then
-                            Return
+                            Continue For
                         End If
                         Dim OperationType As Integer = rw("OperationType")
 
