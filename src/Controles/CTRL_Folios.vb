@@ -17,6 +17,7 @@ Public Class CTRL_Folios
         Dim frmControl = New LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.xFEC270010
         frmControl.IsDownload = True
         frmControl.ShowDialog()
+        frmControl.Dispose()
         ' ShowDialog blocks until the folio dialog closes, so the counters and grid reload only
         ' after the download ends.
         InitData()
@@ -30,6 +31,7 @@ Public Class CTRL_Folios
         Dim frmControl = New LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.xFEC270010
         frmControl.IsDownload = False
         frmControl.ShowDialog()
+        frmControl.Dispose()
         ' Refreshes after the return dialog closes, the same way as after a download.
         InitData()
     End Sub
