@@ -46,6 +46,7 @@ Public Class CTRL_Ubicacion
         Try
             SetupCapture()
         Catch ex As Exception
+            MessageBox.Show(String.Format("CTRL_Ubicacion_Load: {0}", ex.Message), "Información", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Sub
 #Region "EVENTOS"
@@ -177,6 +178,7 @@ Public Class CTRL_Ubicacion
         ' BeginUpdate and EndUpdate batch the caption, visibility and mandatory changes into one
         ' layout pass.
         Me.LayoutControl1.BeginUpdate()
+        Try
 
         ' Replaces the designer's fixed date with the current time. SetControlsValues overwrites
         ' it afterward.
@@ -253,7 +255,9 @@ Public Class CTRL_Ubicacion
         Me.RFCButtonEdit.Properties.Buttons.Clear()
         CheckMandatoryTipoEstacion()
 
+        Finally
         Me.LayoutControl1.EndUpdate()
+        End Try
     End Sub
     ''' <summary>
     ''' The given object is kept, and GetControlsValues writes into that same instance, so the
