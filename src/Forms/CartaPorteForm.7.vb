@@ -213,10 +213,10 @@ Namespace Forms
                         With .Transporte
                             ' These grids are bound whatever the check boxes say, so a section
                             ' whose Id is 0 still shows its lists.
-                            Me.ATFRemolquesGridControl.DataSource = .AutotransporteFederal.Remolques
-                            Me.TMContenedoresGridControl.DataSource = .TransporteMaritimo.Contenedores
-                            Me.TFDerechosDePasoGridControl.DataSource = .TransporteFerroviario.DerechosDePaso
-                            Me.TFCarrosGridControl.DataSource = .TransporteFerroviario.Carros
+                            If .AutotransporteFederal IsNot Nothing Then Me.ATFRemolquesGridControl.DataSource = .AutotransporteFederal.Remolques
+                            If .TransporteMaritimo IsNot Nothing Then Me.TMContenedoresGridControl.DataSource = .TransporteMaritimo.Contenedores
+                            If .TransporteFerroviario IsNot Nothing Then Me.TFDerechosDePasoGridControl.DataSource = .TransporteFerroviario.DerechosDePaso
+                            If .TransporteFerroviario IsNot Nothing Then Me.TFCarrosGridControl.DataSource = .TransporteFerroviario.Carros
                         End With ' .Transporte
 
                         With .FiguraTransporte
