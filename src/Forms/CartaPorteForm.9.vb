@@ -149,10 +149,9 @@ Partial Public Class CartaPorteForm
         If ds_helps Is Nothing Then
             ds_helps = New DataSet("Ayudas")
         End If
-        ' A non-blank filter drops the cached table and fetches it again, and the filtered result
-        ' stays cached, so a later blank-filter call for the same catalogue returns that last
-        ' filtered table.
-        If ds_helps.Tables.Contains(catalogo) AndAlso Not String.IsNullOrWhiteSpace(filter) Then ds_helps.Tables.Remove(catalogo)
+        ' A non-blank filter fetches the catalogue again and returns that result without caching
+        ' it, so a later blank-filter call for the same catalogue gets the full table.
+        If Not String.IsNullOrWhiteSpace(filter) Then Return CLS_Catalogos_BAL.GetSimpleHelpTable(catalogo, filter)
         If ds_helps.Tables.Contains(catalogo) Then
             Return ds_helps.Tables(catalogo)
         Else
