@@ -108,9 +108,9 @@ Partial Public Class CartaPorteForm2
 
             Try
 
-                ' With no focused row, info is Nothing and the dialog opens without a record to
-                ' edit.
+                ' No focused row means nothing to edit. Finally still re-enables events.
                 Dim info As CLS_CartaPorteMercancia_Info.CLS_CantidadTransporta_Info = TryCast(CantidadTransportaGridView.GetFocusedRow, CLS_CartaPorteMercancia_Info.CLS_CantidadTransporta_Info)
+                If info Is Nothing Then Return
 
                 Using form As New CantidadTransportaForm
 
