@@ -39,6 +39,7 @@ Partial Public Class CartaPorteForm2
             ' Batches all visibility and mandatory changes into a single relayout, applied at
             ' EndUpdate.
             LayoutControl1.BeginUpdate()
+            Try
 
             'Detalles de la mercancia
             'Mostrar elementos por sección
@@ -117,7 +118,9 @@ Partial Public Class CartaPorteForm2
                 End If
             End If
 
-            LayoutControl1.EndUpdate()
+            Finally
+                LayoutControl1.EndUpdate()
+            End Try
 
         Catch ex As Exception
             ' Adds the method name to the message and keeps the original exception as the inner
@@ -336,9 +339,8 @@ Partial Public Class CartaPorteForm2
 
     ''' <summary>
     ''' Catalogue tables are cached in ds_helps by name. A non-blank filter drops the cached table
-    ''' and reloads it. A blank filter reuses whatever is cached, which may be a table loaded
-    ''' earlier with a filter. For example, a call with "A" caches the filtered rows, and a later
-    ''' call with "" returns those same rows.
+    ''' and loads the filtered rows without caching them. A blank filter reuses the cached full
+    ''' table, or loads and caches it when none is cached.
     ''' </summary>
     Public Function GetHelpTable(ByVal catalogo As String, ByVal filter As String) As DataTable
 
@@ -355,7 +357,9 @@ Partial Public Class CartaPorteForm2
         Else
             Dim dt = CartaPorteCore.BusinessLayer.CLS_Catalogos_BAL.GetSimpleHelpTable(catalogo, filter)
             ' The lookup above finds this table again only if its TableName equals catalogo.
-            ds_helps.Tables.Add(dt)
+            If String.IsNullOrWhiteSpace(filter) Then
+                ds_helps.Tables.Add(dt)
+            End If
             Return dt
         End If
 
