@@ -261,6 +261,7 @@ Public Class CartaPorteWizardForm
             End If
 
         Catch ex As Exception
+            HideButtons(True)
             MessageBox.Show(String.Format("CrearIntegradorWizardButton_Click: {0}", ex.Message))
         End Try
     End Sub
