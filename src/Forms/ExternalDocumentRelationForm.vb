@@ -34,6 +34,10 @@ Public Class ExternalDocumentRelationForm
                 MessageBox.Show("Debe capturar el UUID de la factura")
                 Return False
             End If
+            If Not EsNumeroOVacio(IVATextEdit.Text) OrElse Not EsNumeroOVacio(SubTotalTextEdit.Text) OrElse Not EsNumeroOVacio(TotalTextEdit.Text) OrElse Not EsNumeroOVacio(MontoTextEdit.Text) Then
+                MessageBox.Show("Los importes deben ser valores numéricos")
+                Return False
+            End If
             ' Amount checks run only when Monto or Total is filled in, so a UUID alone passes and
             ' blank amounts become 0 in SetData.
             If Not String.IsNullOrWhiteSpace(MontoTextEdit.Text) OrElse Not String.IsNullOrWhiteSpace(TotalTextEdit.Text) Then
@@ -56,6 +60,11 @@ Public Class ExternalDocumentRelationForm
         Catch ex As Exception
             Throw New Exception(String.Format("FormIsValid: {0}", ex.Message))
         End Try
+    End Function
+
+    Private Function EsNumeroOVacio(texto As String) As Boolean
+        Dim valor As Double
+        Return String.IsNullOrWhiteSpace(texto) OrElse Double.TryParse(texto, valor)
     End Function
 
     Private Sub ExternalDocumentRelationForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
