@@ -495,6 +495,10 @@ Partial Public Class InterfaceConfigForm
       ' The book structure is checked before its id is looked up, so GetId below refers to the
       ' structure this assembly defines.
       BO.VerifyBookStruct(CLS_XMLQRBAL.GetBookStructure(AssemblyName.GetAssemblyName), FError)
+      If Not FError Then
+        MessageBox.Show("No fue posible verificar la estructura del libro de configuración.")
+        Exit Sub
+      End If
 
       Using frm As New DocumentConfigForm
         With frm
@@ -520,6 +524,10 @@ Partial Public Class InterfaceConfigForm
       Dim FError As Boolean
 
       BO.VerifyBookStruct(CLS_InterfaseMonyorBAL.GetBookStructure(AssemblyName.GetAssemblyName), FError)
+      If Not FError Then
+        MessageBox.Show("No fue posible verificar la estructura del libro de configuración.")
+        Exit Sub
+      End If
 
       Using frm As New DocumentConfigForm
         With frm
@@ -543,6 +551,10 @@ Partial Public Class InterfaceConfigForm
       Dim FError As Boolean
 
       BO.VerifyBookStruct(CLS_InterfazAdminPaqBAL.GetBookStructure(AssemblyName.GetAssemblyName), FError)
+      If Not FError Then
+        MessageBox.Show("No fue posible verificar la estructura del libro de configuración.")
+        Exit Sub
+      End If
       Using frm As New DocumentConfigForm
         With frm
           .BookId = BO.GetId("AdminPaqDBFCfg")
