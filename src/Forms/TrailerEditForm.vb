@@ -121,10 +121,12 @@ Public Class TrailerEditForm
 
         ' Batching the visibility changes lets the layout recalculate once.
         LayoutControl1.BeginUpdate()
-
-        ShowHideField(SubTipoRemolqueLayoutControlItem, "SubTipoRem", CLS_Enumeradores.eCartaPorteSeccion.AutoTransporteFederal)
-        ShowHideField(PlacaLayoutControlItem, "Placa", CLS_Enumeradores.eCartaPorteSeccion.AutoTransporteFederal)
-        LayoutControl1.EndUpdate()
+        Try
+            ShowHideField(SubTipoRemolqueLayoutControlItem, "SubTipoRem", CLS_Enumeradores.eCartaPorteSeccion.AutoTransporteFederal)
+            ShowHideField(PlacaLayoutControlItem, "Placa", CLS_Enumeradores.eCartaPorteSeccion.AutoTransporteFederal)
+        Finally
+            LayoutControl1.EndUpdate()
+        End Try
 
     End Sub
 
