@@ -203,10 +203,9 @@ Public Class CTRL_SeleccionarIntegradores
                 Dim oBookBal As New LORVAVEX.MINETRA.CoreFoundation.eBOOK.BusinessLayer.CLS_Book
                 Dim mBook = oBookBal.GetBook(bookId)
 
-                ' The book only gates the result. A missing book for any selected series returns
-                ' Nothing and drops every integrator already built.
+                ' The book only gates the result: a selected series with no book is passed over.
                 If mBook Is Nothing Then
-                    Return Nothing
+                    Continue For
                 End If
 
                 Dim tipoOperacion As Integer = itm("OperationType")

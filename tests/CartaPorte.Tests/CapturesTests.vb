@@ -42,13 +42,15 @@ Public Class CapturesTests
 
     ''' <summary>CPAU as the user runs it: checks the series and the owner's own-transport road
     ''' capture, clicks Crear and waits for the end. Returns the progress rows.</summary>
-    Private Shared Function CreateCaptures(ui As UiDriver, serie As String) As DataTable
+    Private Shared Function CreateCaptures(ui As UiDriver, ParamArray series As String()) As DataTable
         Dim rows As DataTable = Nothing
         ui.OnForm(Of IntegratorWizardForm)(
             Sub(f)
                 Dim capturas = Find(Of TreeList)(f, "TreeListCapturas")
                 AllNodes(capturas.Nodes).First(Function(n) "CP_PTP_ATF_NAC".Equals(n.Tag)).Checked = True
-                Find(Of TreeList)(f, "TreeListSeries").FindNodeByFieldValue("Series", serie).Checked = True
+                For Each serie In series
+                    Find(Of TreeList)(f, "TreeListSeries").FindNodeByFieldValue("Series", serie).Checked = True
+                Next
                 f.RibbonControl.Items.OfType(Of BarButtonItem)().First(Function(b) b.Caption = "Crear").PerformClick()
                 ' The worker reports while the window stays open; it is closed once the end is told.
                 Dim until = Date.Now.AddSeconds(90)
@@ -100,8 +102,10 @@ Public Class CapturesTests
     <Fact>
     Public Sub Cpau_CreatesTheSeriesCaptures_StoresItsIntegratorAndRelation()
         Prepare("cp-1")
+        ' A series with no operation book, listed before cp-1: it is passed over and the rest is still created.
+        Call New CLS_SerieBAL().Save(New CLS_SerieInfo With {.Serie = "cp-0", .OperationType = 1, .FirstFolio = 1, .LastFolio = 100, .Active = True})
         Using ui As New UiDriver()
-            Dim rows = CreateCaptures(ui, "cp-1")
+            Dim rows = CreateCaptures(ui, "cp-0", "cp-1")
             Assert.Equal({"Proceso finalizado"}, ui.Messages)
             Dim mensajes = rows.Rows.Cast(Of DataRow).ToDictionary(Function(r) CStr(r("Elemento")), Function(r) Convert.ToString(r("Mensaje")))
             Assert.Equal("Vistas Autotransporte federal creadas", mensajes("VISTAS AUTOTRASNPORTE FEDERAL"))
