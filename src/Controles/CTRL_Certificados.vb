@@ -7,6 +7,7 @@ Public Class CTRL_Certificados
         Try
             Dim frm As New xFEC230110
             frm.ShowDialog(Me)
+            frm.Dispose()
             ' The grid is reloaded however the dialog closes.
             InitData()
         Catch ex As Exception
@@ -81,6 +82,7 @@ Public Class CTRL_Certificados
         Try
             Dim frm As New xFEC230210
             frm.ShowDialog(Me)
+            frm.Dispose()
             InitData()
         Catch ex As Exception
             MessageBox.Show(ex.Message)

@@ -32,6 +32,7 @@ Public Class CTRL_Series
             Dim _Edit As New eFacturasWinForms.xFEC240112
             _Edit.Text = "Alta de Serie"
             _Edit.ShowDialog(Me)
+            _Edit.Dispose()
 
             ' The list reloads whenever the dialog closes, whether or not a series was added.
             InitData()
