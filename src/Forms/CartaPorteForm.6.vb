@@ -118,6 +118,7 @@ Partial Public Class CartaPorteForm
         ' This is paired with EndUpdate after the layout changes. Every path through the Select
         ' Case reaches that EndUpdate, including Ducto, because Close does not leave this method.
         LayoutControl1.BeginUpdate()
+        Try
 
         ' When TipoTransporte is zero, the mode checkboxes, group captions and the tabbed group
         ' stay as designed. In that case the user picks the modes with the checkboxes.
@@ -308,9 +309,11 @@ Partial Public Class CartaPorteForm
 
         ' This is the last layout change inside the BeginUpdate/EndUpdate pair.
         ShowHideField(ATFLayoutControlItem, "AutoTransporteFederal", General.CLS_Enumeradores.eCartaPorteSeccion.AutoTransporteFedSCT)
+        Finally
         ' The layout is redrawn once here with all visibility changes applied. Without this call
         ' the layout stays in update mode and does not repaint.
         LayoutControl1.EndUpdate()
+        End Try
 
         ' All lookup editors share one click handler, which must tell them apart from the sender.
         ' This list differs from the validation list below: Pais gets only the click handler here,
