@@ -15,7 +15,7 @@ Imports LORVAVEX.MINETRA.Satelites.Facturak
 Imports LORVAVEX.MINETRA.WinForms.eBook.Forms
 Imports Xunit
 
-''' <summary>Jobs 15 and 8: the captures per series (CPAU) and the new pre-invoice capture (CPAF).</summary>
+''' <summary>The captures per series (CPAU) and the new pre-invoice capture (CPAF).</summary>
 Public Class CapturesTests
     Private Const SinIntegrador As String = "No se ha configurado un integrador para la captura."
 

@@ -9,7 +9,7 @@ Imports Xunit
 Imports ImportProcess = LORVAVEX.MINETRA.Satelites.Facturak.CLS_ConfiguracionInfo.eImportProcess
 Imports InterfaseType = LORVAVEX.MINETRA.Satelites.Facturak.CLS_ConfiguracionInfo.eInterfaseType
 
-''' <summary>Job 16 (CPAV): the interface configuration, its connection and the interface database.</summary>
+''' <summary>CPAV: the interface configuration, its connection and the interface database.</summary>
 Public Class InterfaceConfigTests
     Private Shared Function Member(Of T)(form As Form, name As String) As T
         Return CType(form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(form), T)

@@ -8,7 +8,7 @@ Imports LORVAVEX.MINETRA.Satelites.Facturak
 Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 Imports Xunit
 
-''' <summary>Jobs 9 and 10: pending pre-invoices issued from CPAG, then listed among the issued vouchers of CPAH.</summary>
+''' <summary>Pending pre-invoices issued from CPAG, then listed among the issued vouchers of CPAH.</summary>
 Public Class PendingEmissionTests
     Private Shared ReadOnly CsdFolder As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Outside", "SAT", "SampleCSD")
 

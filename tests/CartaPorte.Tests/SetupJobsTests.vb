@@ -18,7 +18,7 @@ Imports HostConfig = LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Factura
 Imports HostVersion = LORVAVEX.MINETRA.Satelites.Facturak.eFacturasCore.General.eVersion
 
 ''' <summary>
-''' Jobs 3-7, 11 and 12: company (CPAA), certificates (CPAB), general configuration (CPAC), series
+''' Company (CPAA), certificates (CPAB), general configuration (CPAC), series
 ''' (CPAD), folios (CPAE), SAT catalogs (CPAI) and the setup wizard (CPAJ), each run as the program
 ''' runs it (CLS_MenuOption) with the user's clicks played on its screens.
 ''' </summary>

@@ -4,7 +4,7 @@ Imports CartaPorte.Classes
 Imports LORVAVEX.EVRERA.DataAccess
 Imports Xunit
 
-''' <summary>Jobs 1, 2 and 17: the table check from the menu, the silent check over the pipe, an unknown key.</summary>
+''' <summary>The table check from the menu, the silent check over the pipe, an unknown key.</summary>
 Public Class TableCheckTests
     <Fact>
     Public Sub Chk_OnAnEmptyDatabase_CreatesTheTablesAndReportsSuccess()

@@ -19,7 +19,7 @@ Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 Imports Xunit
 
 ''' <summary>
-''' Job 18: the host's call CLS_PerformOption.PerformFormNuevaPrefactura opens PreInvoiceForm and
+''' The host's call CLS_PerformOption.PerformFormNuevaPrefactura opens PreInvoiceForm and
 ''' then CartaPorteForm; the waybill is filled through the form's controls and dialogs, saved, and
 ''' read back by opening the form with its OperationId.
 ''' </summary>
