@@ -490,12 +490,12 @@ Partial Public Class InterfaceConfigForm
     Try
       Dim BAL As New CLS_XMLQRBAL
       Dim BO As New CLS_Book
-      Dim FError As Boolean
+      Dim IsOKStructure As Boolean
 
       ' The book structure is checked before its id is looked up, so GetId below refers to the
       ' structure this assembly defines.
-      BO.VerifyBookStruct(CLS_XMLQRBAL.GetBookStructure(AssemblyName.GetAssemblyName), FError)
-      If Not FError Then
+      BO.VerifyBookStruct(CLS_XMLQRBAL.GetBookStructure(AssemblyName.GetAssemblyName), IsOKStructure)
+      If Not IsOKStructure Then
         MessageBox.Show("No fue posible verificar la estructura del libro de configuración.")
         Exit Sub
       End If
@@ -521,10 +521,10 @@ Partial Public Class InterfaceConfigForm
     Try
       Dim BAL As New CLS_InterfaseMonyorBAL
       Dim BO As New CLS_Book
-      Dim FError As Boolean
+      Dim IsOKStructure As Boolean
 
-      BO.VerifyBookStruct(CLS_InterfaseMonyorBAL.GetBookStructure(AssemblyName.GetAssemblyName), FError)
-      If Not FError Then
+      BO.VerifyBookStruct(CLS_InterfaseMonyorBAL.GetBookStructure(AssemblyName.GetAssemblyName), IsOKStructure)
+      If Not IsOKStructure Then
         MessageBox.Show("No fue posible verificar la estructura del libro de configuración.")
         Exit Sub
       End If
@@ -548,10 +548,10 @@ Partial Public Class InterfaceConfigForm
     Try
       Dim BAL As New CLS_InterfazAdminPaqBAL
       Dim BO As New CLS_Book
-      Dim FError As Boolean
+      Dim IsOKStructure As Boolean
 
-      BO.VerifyBookStruct(CLS_InterfazAdminPaqBAL.GetBookStructure(AssemblyName.GetAssemblyName), FError)
-      If Not FError Then
+      BO.VerifyBookStruct(CLS_InterfazAdminPaqBAL.GetBookStructure(AssemblyName.GetAssemblyName), IsOKStructure)
+      If Not IsOKStructure Then
         MessageBox.Show("No fue posible verificar la estructura del libro de configuración.")
         Exit Sub
       End If
