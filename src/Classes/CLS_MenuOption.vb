@@ -114,7 +114,7 @@ Namespace Classes
                 ' Connect with no timeout blocks until the server is listening. The handler is
                 ' attached after it, so progress is only written to a connected pipe.
                 namedPipeClientStream.Connect()
-                AddHandler ChkBal.ProgressPercent, AddressOf ProgressPerce
+                AddHandler ChkBal.ProgressPercent, AddressOf ProgressPercent
                 ChkBal.ExecuteAssemblyBookStructure()
             Catch ex As Exception
                 ' Errors go over the same pipe with an "[ERROR]:" prefix. If the pipe never
@@ -127,7 +127,7 @@ Namespace Classes
             End Try
         End Sub
 
-        Private Sub ProgressPerce(ByVal porcentaje As Integer)
+        Private Sub ProgressPercent(ByVal porcentaje As Integer)
             ' For example, 45 is sent as "[PROGRESS]45".
             SendMessage("[PROGRESS]" & porcentaje.ToString)
         End Sub

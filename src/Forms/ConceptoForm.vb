@@ -30,7 +30,7 @@ Public Class ConceptoForm
     Private Sub ConceptoForm_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
             FormNameBarStaticItem.Caption = Me.Name
-            SetupCature()
+            SetupCapture()
 
         Catch ex As Exception
             MessageBox.Show(String.Format("xCPC210010_Load: {0}", ex.Message), "Información", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -202,7 +202,7 @@ Public Class ConceptoForm
 #End Region
 
 #Region " Methods/Functions "
-    Private Sub SetupCature()
+    Private Sub SetupCapture()
         ' This must run before any lookup or validation, because those read the CLS_Field_Info
         ' stored in each editor's Tag. Only fields given a catalog name and key field get a
         ' lookup.
@@ -410,7 +410,7 @@ Public Class ConceptoForm
         If FieldsControls Is Nothing Then
             FieldsControls = New List(Of Control)
         End If
-        ' The list keeps the order of the SetupCature calls and is passed to VerifyHelpsValues in
+        ' The list keeps the order of the SetupCapture calls and is passed to VerifyHelpsValues in
         ' FormIsValid.
         FieldsControls.Add(item_control)
 
