@@ -162,7 +162,7 @@ Public Class CTRL_SeleccionarIntegradores
                     ' Single quotes are doubled for the Select filter expression. First throws
                     ' when no row matches, and the Catch below rethrows that with the "getSeries:"
                     ' prefix.
-                    Dim Row = dtSERIES.Select(String.Format("Series = '{0}'", CType(item.GetValue(0), Object).ToString.Replace("'", "''"))).First
+                    Dim Row = dtSERIES.Select(String.Format("Series = '{0}'", item.GetValue(0).ToString.Replace("'", "''"))).First
                     dt.Rows.Add(Row.ItemArray)
                 End If
             Next

@@ -588,7 +588,7 @@ Public Class CTRL_Ubicacion
     End Sub
 
     Private Function GetFilter(sender As Object) As String
-        Dim info_obj As CLS_Field_Info = TryCast(CType(sender, Object).tag, CLS_Field_Info)
+        Dim info_obj As CLS_Field_Info = TryCast(sender.tag, CLS_Field_Info)
         If info_obj IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(info_obj.FieldName) Then
             Select Case info_obj.FieldName.Trim.ToUpper
                 Case "COLONIA"

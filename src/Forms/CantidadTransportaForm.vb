@@ -266,12 +266,12 @@ Public Class CantidadTransportaForm
 
             If Not String.IsNullOrWhiteSpace(IDOrigenButtonEdit.ErrorText) Then
                 IDOrigenButtonEdit.Focus()
-                Throw New Exception(String.Format("El valor del campo [ID Origen] no es válido: {0}", CType(IDOrigenButtonEdit.ErrorText, String).Trim()))
+                Throw New Exception(String.Format("El valor del campo [ID Origen] no es válido: {0}", IDOrigenButtonEdit.ErrorText.Trim()))
             End If
 
             If Not String.IsNullOrWhiteSpace(IDDestinoButtonEdit.ErrorText) Then
                 IDDestinoButtonEdit.Focus()
-                Throw New Exception(String.Format("El valor del campo [ID Destino] no es válido: {0}", CType(IDDestinoButtonEdit.ErrorText, String).Trim()))
+                Throw New Exception(String.Format("El valor del campo [ID Destino] no es válido: {0}", IDDestinoButtonEdit.ErrorText.Trim()))
             End If
 
             If String.IsNullOrWhiteSpace(IDOrigenButtonEdit.Text) Then

@@ -122,7 +122,7 @@ Partial Public Class CartaPorteForm
 
             ' The control's Tag must hold the CLS_Field_Info set by AddFieldControl with help
             ' names; otherwise ctl_help_tag is Nothing and the call fails.
-            Dim ctl_help_tag = TryCast(CType(ctl_help, Control).Tag, CLS_Field_Info)
+            Dim ctl_help_tag = TryCast(ctl_help.Tag, CLS_Field_Info)
             Dim help_table = GetHelpTable(ctl_help_tag.HelpBookName, filter)
 
 

@@ -389,7 +389,7 @@ Partial Public Class CartaPorteForm2
         End If
 
         ' Adds on every call, with no duplicate check.
-        FieldsControls.Add(CType(item.Control, Control))
+        FieldsControls.Add(item.Control)
 
     End Sub
 
