@@ -6,7 +6,7 @@ Namespace General
 
         ' Transport mode; the numbers are the SAT c_CveTransporte keys (01 .. 05).
         ' 0 = NoDefinido = Ninguno = Desconocido = SinPlantillaTransporte: no fixed mode (the form's
-        '     unset value, `TipoTransporte <> 0`; NoDefinido in a catalog field means "any mode").
+        '     unset value; in a catalog field it means "any mode").
         ' 1 = Autotransporte = AutoTransporteFederal = Autotransporte_federal = Federal = Terrestre
         '     (menu code 01; Terrestre is the road mode beside Aereo and Maritimo in CTRL_Ubicacion).
         ' 2 = Maritimo = TransporteMaritimo = Transporte_maritimo = TrasporteMaritimo = PASAJEROS

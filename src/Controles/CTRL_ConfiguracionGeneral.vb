@@ -65,7 +65,7 @@ Public Class CTRL_ConfiguracionGeneral
             Me.VersionCFDIComboBoxEdit.Properties.Items.AddRange([Enum].GetNames(GetType(LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo.eCFDVersion)))
             ' The version is fixed here whatever was stored, and the editor is disabled, so this
             ' index is what gets saved.
-            Me.VersionCFDIComboBoxEdit.SelectedIndex = 4
+            Me.VersionCFDIComboBoxEdit.SelectedIndex = CartaPorteCore.General.CLS_Enumeradores.eVersion.V33
 
             Me.RegimenFiscalButtonEdit.Text = GeneralConfigInfo.RegimenFiscal
             Me.EnProduccionCheckEdit.Checked = GeneralConfigInfo.EnProduccion

@@ -131,7 +131,7 @@ Partial Public Class CartaPorteForm
 
                 ' With a transport type set, the key box is overwritten from the catalogue before
                 ' being read. With type 0, whatever the user typed is kept.
-                If Me.TipoTransporte <> 0 Then
+                If Me.TipoTransporte <> General.CLS_Enumeradores.eTipoTransporte.NoDefinido Then
                     CveTransporteButtonEdit.Text = CLS_CveTransporte_BAL.GetClaveTransporte(Me.TipoTransporte)
                 End If
                 .FiguraCveTransporte = CveTransporteButtonEdit.Text.Trim

@@ -122,7 +122,7 @@ Partial Public Class CartaPorteForm
 
         ' When TipoTransporte is zero, the mode checkboxes, group captions and the tabbed group
         ' stay as designed. In that case the user picks the modes with the checkboxes.
-        If TipoTransporte <> 0 Then
+        If TipoTransporte <> General.CLS_Enumeradores.eTipoTransporte.NoDefinido Then
             'desaparecer los datos de seleccion/inclusion de tipo de transporte 
             AutoTransporteFederalCheckLayoutControlItem.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
             ' With a fixed mode the checkboxes are hidden. The user can no longer change them;
