@@ -255,8 +255,6 @@ Public Class CTRL_CrearIntegradores
     Private Sub CrearIntegradores(Series As DataTable, Integradores As List(Of String), CallBack As CLS_BackgroundCallBack)
 
         Try
-            Dim dt As DataTable = Series
-
             ' With a Nothing or empty list, nothing is created, but FINISHED is still fired.
             If Integradores IsNot Nothing AndAlso Integradores.Count > 0 Then
 
@@ -267,8 +265,8 @@ Public Class CTRL_CrearIntegradores
                 ' The series loop runs only when at least one name is not a CP_PPL_ integrator.
                 Dim lstAux = Integradores.FindAll(Function(x) Not x.Contains("CP_PPL_"))
 
-                If dt IsNot Nothing AndAlso dt.Rows.Count > 0 AndAlso lstAux IsNot Nothing AndAlso lstAux.Count > 0 Then
-                    For Each rw As DataRow In dt.Rows
+                If Series IsNot Nothing AndAlso Series.Rows.Count > 0 AndAlso lstAux IsNot Nothing AndAlso lstAux.Count > 0 Then
+                    For Each rw As DataRow In Series.Rows
                         ' Each Series row must provide the BookId, OperationType and Series
                         ' columns.
                         Dim BookId As Integer = rw("BookId")
