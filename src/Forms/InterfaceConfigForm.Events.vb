@@ -495,10 +495,7 @@ Partial Public Class InterfaceConfigForm
       ' The book structure is checked before its id is looked up, so GetId below refers to the
       ' structure this assembly defines.
       BO.VerifyBookStruct(CLS_XMLQRBAL.GetBookStructure(AssemblyName.GetAssemblyName), IsOKStructure)
-      If Not IsOKStructure Then
-        MessageBox.Show("No fue posible verificar la estructura del libro de configuración.")
-        Exit Sub
-      End If
+      If Not IsOKStructure Then Throw New Exception("No fue posible verificar la estructura del libro de configuración.")
 
       Using frm As New DocumentConfigForm
         With frm
@@ -524,10 +521,7 @@ Partial Public Class InterfaceConfigForm
       Dim IsOKStructure As Boolean
 
       BO.VerifyBookStruct(CLS_InterfaseMonyorBAL.GetBookStructure(AssemblyName.GetAssemblyName), IsOKStructure)
-      If Not IsOKStructure Then
-        MessageBox.Show("No fue posible verificar la estructura del libro de configuración.")
-        Exit Sub
-      End If
+      If Not IsOKStructure Then Throw New Exception("No fue posible verificar la estructura del libro de configuración.")
 
       Using frm As New DocumentConfigForm
         With frm
@@ -551,10 +545,7 @@ Partial Public Class InterfaceConfigForm
       Dim IsOKStructure As Boolean
 
       BO.VerifyBookStruct(CLS_InterfazAdminPaqBAL.GetBookStructure(AssemblyName.GetAssemblyName), IsOKStructure)
-      If Not IsOKStructure Then
-        MessageBox.Show("No fue posible verificar la estructura del libro de configuración.")
-        Exit Sub
-      End If
+      If Not IsOKStructure Then Throw New Exception("No fue posible verificar la estructura del libro de configuración.")
       Using frm As New DocumentConfigForm
         With frm
           .BookId = BO.GetId("AdminPaqDBFCfg")

@@ -21,10 +21,7 @@ Partial Public Class InterfaceConfigForm
             ' The layout is checked before GetId and GetDocumentId run, so the editor is only set
             ' up after the check has been made.
             EBookBAL.VerifyBookStruct(CLS_InterfazDradaLinBAL.GetBookStructure(AssemblyName.GetAssemblyName), IsOKStructure)
-            If Not IsOKStructure Then
-                MessageBox.Show("No fue posible verificar la estructura del libro de configuración.")
-                Exit Sub
-            End If
+            If Not IsOKStructure Then Throw New Exception("No fue posible verificar la estructura del libro de configuración.")
 
             ' Using is needed because a form shown with ShowDialog is not disposed when it closes;
             ' this releases the editor once the dialog returns.
@@ -66,10 +63,7 @@ Partial Public Class InterfaceConfigForm
             Dim EBookBAL As New CLS_Book()
             Dim IsOKStructure As Boolean
             EBookBAL.VerifyBookStruct(CLS_InterfazStoreProcedureBAL.GetBookStructure(AssemblyName.GetAssemblyName), IsOKStructure)
-            If Not IsOKStructure Then
-                MessageBox.Show("No fue posible verificar la estructura del libro de configuración.")
-                Exit Sub
-            End If
+            If Not IsOKStructure Then Throw New Exception("No fue posible verificar la estructura del libro de configuración.")
 
             Using xForm As New DocumentConfigForm()
                 With xForm
@@ -95,10 +89,7 @@ Partial Public Class InterfaceConfigForm
             Dim EBookBAL As New CLS_Book()
             Dim IsOKStructure As Boolean
             EBookBAL.VerifyBookStruct(CLS_InterfazMsDynamicsGPBAL.GetBookStructure(AssemblyName.GetAssemblyName), IsOKStructure)
-            If Not IsOKStructure Then
-                MessageBox.Show("No fue posible verificar la estructura del libro de configuración.")
-                Exit Sub
-            End If
+            If Not IsOKStructure Then Throw New Exception("No fue posible verificar la estructura del libro de configuración.")
 
             Using xForm As New DocumentConfigForm()
                 With xForm
