@@ -338,28 +338,23 @@ Partial Public Class CartaPorteForm2
 
 
     ''' <summary>
-    ''' Catalogue tables are cached in ds_helps by name. A non-blank filter drops the cached table
-    ''' and loads the filtered rows without caching them. A blank filter reuses the cached full
-    ''' table, or loads and caches it when none is cached.
+    ''' Catalogue tables are cached in ds_helps by name. A non-blank filter loads the filtered rows
+    ''' without caching them. A blank filter reuses the cached full table, or loads and caches it
+    ''' when none is cached.
     ''' </summary>
     Public Function GetHelpTable(ByVal catalogo As String, ByVal filter As String) As DataTable
 
         If ds_helps Is Nothing Then
             ds_helps = New DataSet("Ayudas")
-        Else
-            If ds_helps.Tables.Contains(catalogo) AndAlso Not String.IsNullOrWhiteSpace(filter) Then
-                ds_helps.Tables.Remove(catalogo)
-            End If
         End If
+        If Not String.IsNullOrWhiteSpace(filter) Then Return CartaPorteCore.BusinessLayer.CLS_Catalogos_BAL.GetSimpleHelpTable(catalogo, filter)
 
         If ds_helps.Tables.Contains(catalogo) Then
             Return ds_helps.Tables(catalogo)
         Else
             Dim dt = CartaPorteCore.BusinessLayer.CLS_Catalogos_BAL.GetSimpleHelpTable(catalogo, filter)
             ' The lookup above finds this table again only if its TableName equals catalogo.
-            If String.IsNullOrWhiteSpace(filter) Then
-                ds_helps.Tables.Add(dt)
-            End If
+            ds_helps.Tables.Add(dt)
             Return dt
         End If
 
