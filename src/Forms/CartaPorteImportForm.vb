@@ -211,7 +211,7 @@ Public Class CartaPorteImportForm
 
             Catch ex As Exception
 
-                Throw New Exception($"StartImportBarButtonItem_ItemClick: {ex.Message}")
+                MessageBox.Show($"StartImportBarButtonItem_ItemClick: {ex.Message}", "Informacion", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             Finally
                 bEnableEvents = True
